@@ -1,0 +1,51 @@
+Partial Class frmNewMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pnlTop As System.Windows.Forms.Panel
+    Friend WithEvents pnlMenu As System.Windows.Forms.Panel
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents pnlBottom As System.Windows.Forms.Panel
+    Friend WithEvents ProductDetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RawProductToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents picClose As System.Windows.Forms.PictureBox
+    Friend WithEvents picMin As System.Windows.Forms.PictureBox
+    Friend WithEvents RawProductListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PurchaseOrderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewOrderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OrderListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChallanOrderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblCompNm As System.Windows.Forms.Label
+    Friend WithEvents lblLogNm As System.Windows.Forms.Label
+    Friend WithEvents lblWorkYr As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents btnShow As System.Windows.Forms.PictureBox
+    Friend WithEvents txtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents SettingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnitDetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnitListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GRNToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewGRNToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GRNListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PendingOrderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewChallanToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChallanListToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VoucherDetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReceiptVoucherToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VoucherListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SettingToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InvoiceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewInvoiceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InvoiceLisToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TaxDetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TaxListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewUserToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UserListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ApplyPaymentToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PaymentLIstToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FinaYearToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GetDetailsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

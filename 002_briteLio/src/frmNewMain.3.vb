@@ -1,0 +1,4 @@
+Partial Public Class frmNewMain
+    Inherits System.Windows.Forms.Form
+
+End Class
