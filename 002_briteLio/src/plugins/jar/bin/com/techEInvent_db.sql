@@ -1,0 +1,1086 @@
+-- briteLio database (SQLite): every table the program uses, and the rows it needs at first start.
+-- Setup and licence (constrTemp)
+CREATE TABLE MultiUser_Path (
+  Path TEXT COLLATE NOCASE
+);
+CREATE TABLE SerialKey_tb (
+  SerialID INTEGER PRIMARY KEY AUTOINCREMENT,
+  CompId INTEGER,
+  Licence_Dt DATETIME,
+  LicenceeComp TEXT COLLATE NOCASE,
+  LicenceKey TEXT COLLATE NOCASE,
+  Mode TEXT COLLATE NOCASE,
+  ProductKey TEXT COLLATE NOCASE,
+  SerialKey TEXT COLLATE NOCASE
+);
+CREATE TABLE CurrentSysDate (
+  CurrSysDt DATETIME
+);
+CREATE TABLE TotalCntNumber_tb (
+  ID INTEGER,
+  TotalPendTime INTEGER
+);
+-- Company, users and application settings
+CREATE TABLE Company_Details_tb (
+  CompId INTEGER,
+  BarCode TEXT COLLATE NOCASE,
+  BusnLine TEXT COLLATE NOCASE,
+  Chl_Cmp_StrpYN TEXT COLLATE NOCASE,
+  Chl_RptId INTEGER,
+  Chl_SignDtls TEXT COLLATE NOCASE,
+  Chl_StationaryType TEXT COLLATE NOCASE,
+  Chl_Terms TEXT COLLATE NOCASE,
+  Chl_YrPrefix TEXT COLLATE NOCASE,
+  ChlCopy1 TEXT COLLATE NOCASE,
+  ChlCopy2 TEXT COLLATE NOCASE,
+  ChlCopy3 TEXT COLLATE NOCASE,
+  ChlHeader TEXT COLLATE NOCASE,
+  Comp_SecAddress TEXT COLLATE NOCASE,
+  Company_Address TEXT COLLATE NOCASE,
+  Company_CSTNo TEXT COLLATE NOCASE,
+  Company_GST_No TEXT COLLATE NOCASE,
+  Company_Images TEXT COLLATE NOCASE,
+  Company_LBTNo TEXT COLLATE NOCASE,
+  Company_Name TEXT COLLATE NOCASE,
+  Company_PANNo TEXT COLLATE NOCASE,
+  Company_ServiceTxNo TEXT COLLATE NOCASE,
+  Company_State TEXT COLLATE NOCASE,
+  Company_VatNo TEXT COLLATE NOCASE,
+  Condition1 TEXT COLLATE NOCASE,
+  Condition2 TEXT COLLATE NOCASE,
+  Crd_Cmp_StrpYN TEXT COLLATE NOCASE,
+  Crd_RptId INTEGER,
+  Crd_SignDtls TEXT COLLATE NOCASE,
+  Crd_StationaryType TEXT COLLATE NOCASE,
+  Crd_Terms TEXT COLLATE NOCASE,
+  Crd_YrPreFix TEXT COLLATE NOCASE,
+  CrdCopy1 TEXT COLLATE NOCASE,
+  CrdCopy2 TEXT COLLATE NOCASE,
+  CrdCopy3 TEXT COLLATE NOCASE,
+  CrdHeader TEXT COLLATE NOCASE,
+  Dbt_Cmp_StrpYN TEXT COLLATE NOCASE,
+  Dbt_RptId INTEGER,
+  Dbt_SignDtls TEXT COLLATE NOCASE,
+  Dbt_StationaryType TEXT COLLATE NOCASE,
+  Dbt_Terms TEXT COLLATE NOCASE,
+  Dbt_YrPreFix TEXT COLLATE NOCASE,
+  DbtCopy1 TEXT COLLATE NOCASE,
+  DbtCopy2 TEXT COLLATE NOCASE,
+  DbtCopy3 TEXT COLLATE NOCASE,
+  DbtHeader TEXT COLLATE NOCASE,
+  E_Mail TEXT COLLATE NOCASE,
+  GodNm TEXT COLLATE NOCASE,
+  GRN_Cmp_StrpYN TEXT COLLATE NOCASE,
+  GRN_RptId INTEGER,
+  GRN_SignDtls TEXT COLLATE NOCASE,
+  GRN_StationaryType TEXT COLLATE NOCASE,
+  GRN_Terms TEXT COLLATE NOCASE,
+  GRN_YrPrefix TEXT COLLATE NOCASE,
+  GRNCopy1 TEXT COLLATE NOCASE,
+  GRNCopy2 TEXT COLLATE NOCASE,
+  GRNCopy3 TEXT COLLATE NOCASE,
+  GRNHeader TEXT COLLATE NOCASE,
+  GRNRequire TEXT COLLATE NOCASE,
+  Inv_Cmp_StrpYN TEXT COLLATE NOCASE,
+  Inv_RptId INTEGER,
+  Inv_SignDtls TEXT COLLATE NOCASE,
+  Inv_StationaryType TEXT COLLATE NOCASE,
+  Inv_YrPreFix TEXT COLLATE NOCASE,
+  InvCopy1 TEXT COLLATE NOCASE,
+  InvCopy2 TEXT COLLATE NOCASE,
+  InvCopy3 TEXT COLLATE NOCASE,
+  InvHeader TEXT COLLATE NOCASE,
+  InvType TEXT COLLATE NOCASE,
+  KindAttention TEXT COLLATE NOCASE,
+  Owner_Mobile TEXT COLLATE NOCASE,
+  Owner_Telephone TEXT COLLATE NOCASE,
+  PO_Cmp_StrpYN TEXT COLLATE NOCASE,
+  PO_RptId INTEGER,
+  PO_SignDtls TEXT COLLATE NOCASE,
+  PO_StationaryType TEXT COLLATE NOCASE,
+  PO_Terms TEXT COLLATE NOCASE,
+  PO_YrPrefix TEXT COLLATE NOCASE,
+  POCopy1 TEXT COLLATE NOCASE,
+  POCopy2 TEXT COLLATE NOCASE,
+  POCopy3 TEXT COLLATE NOCASE,
+  POHeader TEXT COLLATE NOCASE,
+  UpdatedBy INTEGER,
+  UpdationDate DATETIME,
+  Web_site TEXT COLLATE NOCASE
+);
+CREATE TABLE Comapany_General_Setting_tb (
+  CompId INTEGER,
+  ChlCopyDef TEXT COLLATE NOCASE,
+  DelAllow TEXT COLLATE NOCASE,
+  DirectChllan TEXT COLLATE NOCASE,
+  DirectCust TEXT COLLATE NOCASE,
+  EscapAllow TEXT COLLATE NOCASE,
+  InvCopyDef TEXT COLLATE NOCASE,
+  InvoiceDef TEXT COLLATE NOCASE,
+  IsCopyDef TEXT COLLATE NOCASE,
+  POCopyDef TEXT COLLATE NOCASE,
+  PrintFrmAllow TEXT COLLATE NOCASE,
+  PrintListAllow TEXT COLLATE NOCASE,
+  QtCopyDef TEXT COLLATE NOCASE,
+  SaveAllow TEXT COLLATE NOCASE
+);
+CREATE TABLE SMTPdata_tb (
+  Email_From TEXT COLLATE NOCASE,
+  Email_Pass TEXT COLLATE NOCASE,
+  Port_No TEXT COLLATE NOCASE,
+  SMTP_Value TEXT COLLATE NOCASE
+);
+CREATE TABLE MasterPassword_tb (
+  MastrPass varchar(100) COLLATE NOCASE
+);
+CREATE TABLE AutoBackUp_db (
+  BackUp_Day TEXT COLLATE NOCASE,
+  BackUp_Path TEXT COLLATE NOCASE,
+  BackUp_Time TEXT COLLATE NOCASE
+);
+CREATE TABLE UserLog_BackUp_dtls (
+  BackUpDate TEXT COLLATE NOCASE,
+  BackupPath TEXT COLLATE NOCASE,
+  BackUpTime TEXT COLLATE NOCASE
+);
+CREATE TABLE Working_dates (
+  wrk_dts TEXT COLLATE NOCASE,
+  wrk_Enable TEXT COLLATE NOCASE,
+  User_Id INTEGER
+);
+CREATE TABLE IdealTime_tb (
+  UserID INTEGER,
+  IdealTimeMin INTEGER,
+  Status TEXT COLLATE NOCASE
+);
+CREATE TABLE User_List_tb (
+  UserID INTEGER PRIMARY KEY AUTOINCREMENT,
+  User_Name TEXT COLLATE NOCASE,
+  User_Password TEXT COLLATE NOCASE,
+  User_Status TEXT COLLATE NOCASE,
+  User_Type TEXT COLLATE NOCASE,
+  CreatedBy INTEGER,
+  CreationDate DATETIME,
+  UpdatedBy INTEGER,
+  UpdationDate DATETIME
+);
+CREATE TABLE Personal_tb (
+  UserID INTEGER,
+  Person_FirstName TEXT COLLATE NOCASE,
+  Person_MiddleName TEXT COLLATE NOCASE,
+  Person_LastName TEXT COLLATE NOCASE,
+  Person_DOB DATETIME,
+  Person_Address TEXT COLLATE NOCASE,
+  Person_City TEXT COLLATE NOCASE,
+  Person_Telephone TEXT COLLATE NOCASE,
+  Person_Mobile TEXT COLLATE NOCASE,
+  Person_Gender TEXT COLLATE NOCASE,
+  Person_Pincode TEXT COLLATE NOCASE,
+  Email_ID TEXT COLLATE NOCASE
+);
+CREATE TABLE User_Control (
+  User_Name INTEGER,
+  Cmp_ID INTEGER,
+  Form_Name TEXT COLLATE NOCASE,
+  Desc_Control TEXT COLLATE NOCASE
+);
+-- Document-number settings per financial year
+CREATE TABLE PO_No_Setting (
+  PO_IDSett TEXT COLLATE NOCASE,
+  PO_Prefix TEXT COLLATE NOCASE,
+  PO_Setting_Year TEXT COLLATE NOCASE,
+  PO_StartId INTEGER
+);
+CREATE TABLE GRN_No_Setting (
+  GRN_IDSett TEXT COLLATE NOCASE,
+  GRN_Prefix TEXT COLLATE NOCASE,
+  GRN_Setting_Year TEXT COLLATE NOCASE,
+  GRN_StartId INTEGER
+);
+CREATE TABLE Chl_No_Setting (
+  Chl_IDSett TEXT COLLATE NOCASE,
+  Chl_Prefix TEXT COLLATE NOCASE,
+  Chl_Setting_Year TEXT COLLATE NOCASE,
+  Chl_StartId INTEGER
+);
+CREATE TABLE Inv_No_Setting (
+  Inv_IDSett TEXT COLLATE NOCASE,
+  Inv_Prefix TEXT COLLATE NOCASE,
+  Inv_Setting_Year TEXT COLLATE NOCASE,
+  Inv_StartId INTEGER
+);
+CREATE TABLE CreditNote_No_Setting (
+  Cmp_ID INTEGER,
+  Crd_IDSett TEXT COLLATE NOCASE,
+  Crd_Prefix TEXT COLLATE NOCASE,
+  Crd_Setting_Year TEXT COLLATE NOCASE,
+  Crd_StartId INTEGER
+);
+CREATE TABLE DebitNote_No_Setting (
+  Dbt_IDSett TEXT COLLATE NOCASE,
+  Dbt_Prefix TEXT COLLATE NOCASE,
+  Dbt_Setting_Year TEXT COLLATE NOCASE,
+  Dbt_StartId INTEGER
+);
+-- Print templates and screen layouts
+CREATE TABLE Report_Details (
+  RepID INTEGER,
+  Align_Format TEXT COLLATE NOCASE,
+  BottomMargin REAL,
+  Cmp_StripImg TEXT COLLATE NOCASE,
+  Crystal_Name TEXT COLLATE NOCASE,
+  img1 TEXT COLLATE NOCASE,
+  img2 TEXT COLLATE NOCASE,
+  img3 TEXT COLLATE NOCASE,
+  img4 TEXT COLLATE NOCASE,
+  LeftMargin REAL,
+  RightMargin REAL,
+  TopMargin REAL
+);
+CREATE TABLE Report_Concat_Details_tb (
+  Align_FieldObjNm TEXT COLLATE NOCASE,
+  Align_Formula TEXT COLLATE NOCASE,
+  ApplyFormat TEXT COLLATE NOCASE,
+  RepID INTEGER
+);
+CREATE TABLE Challan_AlignCumFormulaSetting_tb (
+  Challan_Set_Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  Chal_ColNm TEXT COLLATE NOCASE,
+  Challan_CharWidth INTEGER,
+  Challan_ColumnNm TEXT COLLATE NOCASE,
+  Challan_Compulsary TEXT COLLATE NOCASE,
+  Challan_CustomizedText TEXT COLLATE NOCASE,
+  Challan_DataType TEXT COLLATE NOCASE,
+  Challan_HiddenFormula TEXT COLLATE NOCASE,
+  Challan_lblVisible TEXT COLLATE NOCASE,
+  Challan_lblWidth INTEGER,
+  Challan_TextNm TEXT COLLATE NOCASE,
+  Challan_TextWidth INTEGER,
+  Challan_Visible TEXT COLLATE NOCASE,
+  RepId INTEGER,
+  Rpt_Obj TEXT COLLATE NOCASE
+);
+CREATE TABLE GRN_AlignCumFormulaSetting_tb (
+  GRN_Set_Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  GRN_CharWidth INTEGER,
+  GRN_ColumnNm TEXT COLLATE NOCASE,
+  GRN_CustomizedText TEXT COLLATE NOCASE,
+  GRN_DataType TEXT COLLATE NOCASE,
+  GRN_HiddenFormula TEXT COLLATE NOCASE,
+  GRN_lblVisible TEXT COLLATE NOCASE,
+  GRN_lblWidth INTEGER,
+  GRN_TextNm TEXT COLLATE NOCASE,
+  GRN_TextWidth INTEGER,
+  GRN_Visible TEXT COLLATE NOCASE,
+  RepId INTEGER
+);
+CREATE TABLE PO_AlignCumFormulaSetting_tb (
+  Pur_Set_Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  Pur_ColumnNm TEXT COLLATE NOCASE,
+  Pur_Compulsary TEXT COLLATE NOCASE,
+  Pur_CustomizedText TEXT COLLATE NOCASE,
+  Pur_TextNm TEXT COLLATE NOCASE,
+  RepId INTEGER,
+  Rpt_Obj TEXT COLLATE NOCASE
+);
+CREATE TABLE POGrd_AlignCumFormulaSetting_tb (
+  PurGrd_Set_Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  PurGrd_ColumnNm TEXT COLLATE NOCASE,
+  PurGrd_Compulsary TEXT COLLATE NOCASE,
+  PurGrd_CustomizedText TEXT COLLATE NOCASE,
+  PurGrd_TextNm TEXT COLLATE NOCASE,
+  RepId INTEGER,
+  Rpt_Obj TEXT COLLATE NOCASE
+);
+CREATE TABLE Inv_AlignCumFormulaSetting_tb (
+  Inv_ColumnNm TEXT COLLATE NOCASE,
+  Inv_CustomizedText TEXT COLLATE NOCASE,
+  RepId INTEGER,
+  Rpt_Obj TEXT COLLATE NOCASE
+);
+CREATE TABLE InvGrd_AlignCumFormulaSetting_tb (
+  InvGrd_ColumnNm TEXT COLLATE NOCASE,
+  InvGrd_CustomizedText TEXT COLLATE NOCASE,
+  RepId INTEGER,
+  Rpt_Obj TEXT COLLATE NOCASE
+);
+CREATE TABLE Crd_AlignCumFormulaSetting_tb (
+  Crd_ColumnNm TEXT COLLATE NOCASE,
+  Crd_CustomizedText TEXT COLLATE NOCASE,
+  RepId INTEGER,
+  Rpt_Obj TEXT COLLATE NOCASE
+);
+CREATE TABLE CrdGrd_AlignCumFormulaSetting_tb (
+  CrdGrd_ColumnNm TEXT COLLATE NOCASE,
+  CrdGrd_CustomizedText TEXT COLLATE NOCASE,
+  RepId INTEGER,
+  Rpt_Obj TEXT COLLATE NOCASE
+);
+CREATE TABLE Dbt_AlignCumFormulaSetting_tb (
+  Dbt_ColumnNm TEXT COLLATE NOCASE,
+  Dbt_CustomizedText TEXT COLLATE NOCASE,
+  RepId INTEGER,
+  Rpt_Obj TEXT COLLATE NOCASE
+);
+CREATE TABLE DbtGrd_AlignCumFormulaSetting_tb (
+  DbtGrd_ColumnNm TEXT COLLATE NOCASE,
+  DbtGrd_CustomizedText TEXT COLLATE NOCASE,
+  RepId INTEGER,
+  Rpt_Obj TEXT COLLATE NOCASE
+);
+-- Masters
+CREATE TABLE Customer_Details_tb (
+  Customer_ID INTEGER PRIMARY KEY AUTOINCREMENT,
+  CreatedBy INTEGER,
+  CreationDate DATETIME,
+  CreditLmt REAL,
+  Customer_Aadhar_No TEXT COLLATE NOCASE,
+  Customer_AddressB1 TEXT COLLATE NOCASE,
+  Customer_AddressB2 TEXT COLLATE NOCASE,
+  Customer_AddressB3 TEXT COLLATE NOCASE,
+  Customer_AddressS1 TEXT COLLATE NOCASE,
+  Customer_AddressS2 TEXT COLLATE NOCASE,
+  Customer_AddressS3 TEXT COLLATE NOCASE,
+  Customer_Email1 TEXT COLLATE NOCASE,
+  Customer_Email2 TEXT COLLATE NOCASE,
+  Customer_GST_NO TEXT COLLATE NOCASE,
+  Customer_GSTApplicable TEXT COLLATE NOCASE,
+  Customer_Mob1 TEXT COLLATE NOCASE,
+  Customer_Mob2 TEXT COLLATE NOCASE,
+  Customer_Name TEXT COLLATE NOCASE,
+  Customer_PAN_No TEXT COLLATE NOCASE,
+  Customer_Tele1 TEXT COLLATE NOCASE,
+  Customer_Tele2 TEXT COLLATE NOCASE,
+  Customer_Tele3 TEXT COLLATE NOCASE,
+  Customer_Tele4 TEXT COLLATE NOCASE,
+  Customer_Website TEXT COLLATE NOCASE,
+  Flu_Variable REAL,
+  Kind_Attention TEXT COLLATE NOCASE,
+  Master_ID INTEGER,
+  Master_ID2 INTEGER,
+  Pincode TEXT COLLATE NOCASE,
+  Pincode2 TEXT COLLATE NOCASE,
+  TDS REAL,
+  UpdatedBy INTEGER,
+  UpdationDate DATETIME
+);
+CREATE TABLE Supplier_Details_tb (
+  Supplier_ID INTEGER PRIMARY KEY AUTOINCREMENT,
+  CreatedBy INTEGER,
+  CreationDate DATETIME,
+  Flu_Variable REAL,
+  Kind_Attention TEXT COLLATE NOCASE,
+  Master_ID INTEGER,
+  Master_ID2 INTEGER,
+  Pincode TEXT COLLATE NOCASE,
+  Pincode2 TEXT COLLATE NOCASE,
+  Supplier_Aadhar_No TEXT COLLATE NOCASE,
+  Supplier_AddressB1 TEXT COLLATE NOCASE,
+  Supplier_AddressB2 TEXT COLLATE NOCASE,
+  Supplier_AddressB3 TEXT COLLATE NOCASE,
+  Supplier_AddressS1 TEXT COLLATE NOCASE,
+  Supplier_AddressS2 TEXT COLLATE NOCASE,
+  Supplier_AddressS3 TEXT COLLATE NOCASE,
+  Supplier_Email1 TEXT COLLATE NOCASE,
+  Supplier_Email2 TEXT COLLATE NOCASE,
+  Supplier_GST_NO TEXT COLLATE NOCASE,
+  Supplier_GSTApplicable TEXT COLLATE NOCASE,
+  Supplier_Mob1 TEXT COLLATE NOCASE,
+  Supplier_Mob2 TEXT COLLATE NOCASE,
+  Supplier_Name TEXT COLLATE NOCASE,
+  Supplier_PAN_No TEXT COLLATE NOCASE,
+  Supplier_Tele1 TEXT COLLATE NOCASE,
+  Supplier_Tele2 TEXT COLLATE NOCASE,
+  Supplier_Tele3 TEXT COLLATE NOCASE,
+  Supplier_Tele4 TEXT COLLATE NOCASE,
+  Supplier_Website TEXT COLLATE NOCASE,
+  UpdatedBy INTEGER,
+  UpdationDate DATETIME
+);
+CREATE TABLE VendorType_Dtls (
+  Vendor_Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  Kind_Attention TEXT COLLATE NOCASE,
+  Master_ID INTEGER,
+  Master_ID2 INTEGER,
+  Pincode TEXT COLLATE NOCASE,
+  Pincode2 TEXT COLLATE NOCASE,
+  Vendor_AddressB1 TEXT COLLATE NOCASE,
+  Vendor_AddressB2 TEXT COLLATE NOCASE,
+  Vendor_AddressB3 TEXT COLLATE NOCASE,
+  Vendor_AddressS1 TEXT COLLATE NOCASE,
+  Vendor_AddressS2 TEXT COLLATE NOCASE,
+  Vendor_AddressS3 TEXT COLLATE NOCASE,
+  Vendor_Code TEXT COLLATE NOCASE,
+  Vendor_CSTNo TEXT COLLATE NOCASE,
+  Vendor_ECCNo TEXT COLLATE NOCASE,
+  Vendor_Email1 TEXT COLLATE NOCASE,
+  Vendor_Email2 TEXT COLLATE NOCASE,
+  Vendor_ExEnable TEXT COLLATE NOCASE,
+  Vendor_LBTNo TEXT COLLATE NOCASE,
+  Vendor_Mob1 TEXT COLLATE NOCASE,
+  Vendor_Mob2 TEXT COLLATE NOCASE,
+  Vendor_Name TEXT COLLATE NOCASE,
+  Vendor_PanNo TEXT COLLATE NOCASE,
+  Vendor_STNo TEXT COLLATE NOCASE,
+  Vendor_Tele1 TEXT COLLATE NOCASE,
+  Vendor_Tele2 TEXT COLLATE NOCASE,
+  Vendor_Tele3 TEXT COLLATE NOCASE,
+  Vendor_Tele4 TEXT COLLATE NOCASE,
+  Vendor_Type TEXT COLLATE NOCASE,
+  Vendor_VATNo TEXT COLLATE NOCASE,
+  Vendor_Website TEXT COLLATE NOCASE,
+  CreatedBy INTEGER,
+  CreationDate DATETIME,
+  UpdatedBy INTEGER,
+  UpdationDate DATETIME
+);
+CREATE TABLE Master_City_info (
+  Master_ID INTEGER PRIMARY KEY AUTOINCREMENT,
+  CreatedBy INTEGER,
+  CreationDate DATETIME,
+  Master_City TEXT COLLATE NOCASE,
+  Master_Country TEXT COLLATE NOCASE,
+  Master_State TEXT COLLATE NOCASE,
+  UpdatedBy INTEGER,
+  UpdationDate DATETIME
+);
+CREATE TABLE GST_StateDetails_tb (
+  State_Name TEXT COLLATE NOCASE,
+  Tin_No TEXT COLLATE NOCASE
+);
+CREATE TABLE Unit_Dtls (
+  Unit_Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  CreatedBy INTEGER,
+  CreationDate DATETIME,
+  Unit_Desc TEXT COLLATE NOCASE,
+  Unit_Name TEXT COLLATE NOCASE,
+  UpdatedBy INTEGER,
+  UpdationDate DATETIME
+);
+CREATE TABLE Tax_Details_tb (
+  Tax_Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  Tax_Name TEXT COLLATE NOCASE,
+  Tax_Value REAL,
+  CreatedBy INTEGER,
+  CreationDate DATETIME,
+  UpdatedBy INTEGER,
+  UpdationDate DATETIME
+);
+CREATE TABLE Product_Details_tb (
+  Prod_Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  CreatedBy INTEGER,
+  CreationDate DATETIME,
+  Opening_Stock REAL,
+  Prod_HSN TEXT COLLATE NOCASE,
+  Prod_Location TEXT COLLATE NOCASE,
+  Prod_Type TEXT COLLATE NOCASE,
+  Product_Code TEXT COLLATE NOCASE,
+  Product_Description TEXT COLLATE NOCASE,
+  Product_Name TEXT COLLATE NOCASE,
+  Product_Price REAL,
+  Product_size1 TEXT COLLATE NOCASE,
+  Product_size2 TEXT COLLATE NOCASE,
+  Product_size3 TEXT COLLATE NOCASE,
+  Tax1 REAL,
+  Tax2 REAL,
+  Tax3 REAL,
+  Unit_Id INTEGER,
+  WQty REAL,
+  UpdatedBy INTEGER,
+  UpdationDate DATETIME
+);
+CREATE TABLE Product_Unit_dtls (
+  Prod_Id INTEGER,
+  Unit_Id INTEGER
+);
+CREATE TABLE Product_CustProvider_dtls (
+  Cust_Rate REAL,
+  Customer_Id INTEGER,
+  Prod_Id INTEGER
+);
+CREATE TABLE Product_SupProvider_dtls (
+  Prod_Id INTEGER,
+  Sup_Rate REAL,
+  Supplier_Id INTEGER
+);
+CREATE TABLE Product_Sub_Rlation_tb (
+  Prod_Rel_Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  SubHeading TEXT COLLATE NOCASE
+);
+CREATE TABLE ItemCode_Details (
+  ItemCode TEXT COLLATE NOCASE,
+  Prod_Id INTEGER,
+  SrCode TEXT COLLATE NOCASE
+);
+-- Documents and vouchers
+CREATE TABLE PO_Details_tb (
+  POID INTEGER PRIMARY KEY AUTOINCREMENT,
+  Cess TEXT COLLATE NOCASE,
+  CessAmt REAL,
+  CessPer REAL,
+  comp_DelAdd TEXT COLLATE NOCASE,
+  CreatedBy INTEGER,
+  CreationDate DATETIME,
+  DeliveryType TEXT COLLATE NOCASE,
+  Dis_Amt REAL,
+  Dis_Per REAL,
+  EdCess TEXT COLLATE NOCASE,
+  EdCessAmt REAL,
+  EdCessPer REAL,
+  ExiseAmt REAL,
+  ExiseNm TEXT COLLATE NOCASE,
+  ExisePer REAL,
+  Grd_Amt REAL,
+  InvYear TEXT COLLATE NOCASE,
+  OrderDetails TEXT COLLATE NOCASE,
+  Other_Amt REAL,
+  Other_ChrNm TEXT COLLATE NOCASE,
+  P_F_Charg REAL,
+  PO_Cust1 TEXT COLLATE NOCASE,
+  PO_Cust2 TEXT COLLATE NOCASE,
+  PO_Cust3 TEXT COLLATE NOCASE,
+  PO_Cust4 TEXT COLLATE NOCASE,
+  PO_Date DATETIME,
+  PO_No TEXT COLLATE NOCASE,
+  PO_Note TEXT COLLATE NOCASE,
+  PO_Tot_Amt REAL,
+  Print_Type TEXT COLLATE NOCASE,
+  RepId INTEGER,
+  Req_Date DATETIME,
+  Req_No TEXT COLLATE NOCASE,
+  Round_Off REAL,
+  Sub_Total REAL,
+  Supplier_ID INTEGER,
+  Tax_Amt1 REAL,
+  Tax_Amt2 REAL,
+  Tax_Amt3 REAL,
+  Tax_Name1 TEXT COLLATE NOCASE,
+  Tax_Name2 TEXT COLLATE NOCASE,
+  Tax_Name3 TEXT COLLATE NOCASE,
+  Tax_Per1 REAL,
+  Tax_Per2 REAL,
+  Tax_Per3 REAL,
+  UpdatedBy INTEGER,
+  UpdationDate DATETIME
+);
+CREATE TABLE PO_Oth_Details (
+  PO_Oth_ID INTEGER PRIMARY KEY AUTOINCREMENT,
+  Ass_Value REAL,
+  Cess TEXT COLLATE NOCASE,
+  CessAmt REAL,
+  CessPer REAL,
+  Dis_Amt REAL,
+  Dis_Per REAL,
+  EdCess TEXT COLLATE NOCASE,
+  EdCessAmt REAL,
+  EdCessPer REAL,
+  ExiseAmt REAL,
+  ExiseNm TEXT COLLATE NOCASE,
+  ExisePer REAL,
+  InvYear TEXT COLLATE NOCASE,
+  LBT_Amt REAL,
+  LBT_Per REAL,
+  LBTNm TEXT COLLATE NOCASE,
+  Ord_OtherNo TEXT COLLATE NOCASE,
+  Other_Amt REAL,
+  Other_ChrNm TEXT COLLATE NOCASE,
+  P_F_Charg REAL,
+  Per REAL,
+  PO_Amt REAL,
+  PO_Cust1 TEXT COLLATE NOCASE,
+  PO_Cust2 TEXT COLLATE NOCASE,
+  PO_Cust3 TEXT COLLATE NOCASE,
+  PO_Cust4 TEXT COLLATE NOCASE,
+  PO_Cust5 TEXT COLLATE NOCASE,
+  PO_Depth TEXT COLLATE NOCASE,
+  PO_Flag TEXT COLLATE NOCASE,
+  PO_Height TEXT COLLATE NOCASE,
+  PO_Length TEXT COLLATE NOCASE,
+  PO_No TEXT COLLATE NOCASE,
+  PO_Wdth TEXT COLLATE NOCASE,
+  Prod_Id INTEGER,
+  Prod_Rel_Id INTEGER,
+  Qty REAL,
+  Rate REAL,
+  Tax_Amt REAL,
+  Tax_Amt1 REAL,
+  Tax_Amt2 REAL,
+  Tax_Amt3 REAL,
+  Tax_Name1 TEXT COLLATE NOCASE,
+  Tax_Name2 TEXT COLLATE NOCASE,
+  Tax_Name3 TEXT COLLATE NOCASE,
+  Tax_Per1 REAL,
+  Tax_Per2 REAL,
+  Tax_Per3 REAL,
+  TaxNm TEXT COLLATE NOCASE,
+  TaxPer REAL,
+  Unit_Id INTEGER
+);
+CREATE TABLE PO_OthJobDtls_tb (
+  Ord_Details TEXT COLLATE NOCASE,
+  Ord_OtherNo TEXT COLLATE NOCASE,
+  PO_No TEXT COLLATE NOCASE
+);
+CREATE TABLE GRN_Details_tb (
+  GRNID INTEGER PRIMARY KEY AUTOINCREMENT,
+  Bill_Date DATETIME,
+  Bill_No TEXT COLLATE NOCASE,
+  Cess TEXT COLLATE NOCASE,
+  CessAmt REAL,
+  CessPer REAL,
+  DeliveryType TEXT COLLATE NOCASE,
+  Dis_Amt REAL,
+  Dis_Per REAL,
+  EdCess TEXT COLLATE NOCASE,
+  EdCessAmt REAL,
+  EdCessPer REAL,
+  ExiseAmt REAL,
+  ExiseNm TEXT COLLATE NOCASE,
+  ExisePer REAL,
+  Grd_Amt REAL,
+  GRN_Cust1 TEXT COLLATE NOCASE,
+  GRN_Cust2 TEXT COLLATE NOCASE,
+  GRN_Cust3 TEXT COLLATE NOCASE,
+  GRN_Cust4 TEXT COLLATE NOCASE,
+  GRN_Date DATETIME,
+  GRN_No TEXT COLLATE NOCASE,
+  GRN_Note TEXT COLLATE NOCASE,
+  InvYear TEXT COLLATE NOCASE,
+  Other_Amt REAL,
+  Other_ChrNm TEXT COLLATE NOCASE,
+  P_F_Charg REAL,
+  PO_Cust1 TEXT COLLATE NOCASE,
+  PO_Cust2 TEXT COLLATE NOCASE,
+  PO_Cust3 TEXT COLLATE NOCASE,
+  PO_Cust4 TEXT COLLATE NOCASE,
+  PO_Date DATETIME,
+  PO_No TEXT COLLATE NOCASE,
+  PO_Note TEXT COLLATE NOCASE,
+  PO_Tot_Amt REAL,
+  RepId INTEGER,
+  Req_Date DATETIME,
+  Req_No TEXT COLLATE NOCASE,
+  Round_Off REAL,
+  Sub_Total REAL,
+  Supplier_ID INTEGER,
+  Tax_Amt1 REAL,
+  Tax_Amt2 REAL,
+  Tax_Amt3 REAL,
+  Tax_Name1 TEXT COLLATE NOCASE,
+  Tax_Name2 TEXT COLLATE NOCASE,
+  Tax_Name3 TEXT COLLATE NOCASE,
+  Tax_Per1 REAL,
+  Tax_Per2 REAL,
+  Tax_Per3 REAL,
+  Total_Amt REAL,
+  CreatedBy INTEGER,
+  CreationDate DATETIME,
+  UpdatedBy INTEGER,
+  UpdationDate DATETIME
+);
+CREATE TABLE GRN_Oth_Details (
+  GRN_Oth_ID INTEGER PRIMARY KEY AUTOINCREMENT,
+  Ass_Value REAL,
+  Dis_Amt REAL,
+  Dis_Per REAL,
+  GRN_Amt REAL,
+  GRN_Cust1 TEXT COLLATE NOCASE,
+  GRN_Cust2 TEXT COLLATE NOCASE,
+  GRN_Cust3 TEXT COLLATE NOCASE,
+  GRN_Cust4 TEXT COLLATE NOCASE,
+  GRN_Cust5 TEXT COLLATE NOCASE,
+  GRN_Depth TEXT COLLATE NOCASE,
+  GRN_Height TEXT COLLATE NOCASE,
+  GRN_Length TEXT COLLATE NOCASE,
+  GRN_No TEXT COLLATE NOCASE,
+  GRN_Wdth TEXT COLLATE NOCASE,
+  InvYear TEXT COLLATE NOCASE,
+  Ord_OtherNo TEXT COLLATE NOCASE,
+  Other_Amt REAL,
+  Other_ChrNm TEXT COLLATE NOCASE,
+  P_F_Charg REAL,
+  Per REAL,
+  Prod_Id INTEGER,
+  Qty REAL,
+  Rate REAL,
+  Tax_Amt1 REAL,
+  Tax_Amt2 REAL,
+  Tax_Amt3 REAL,
+  Tax_Name1 TEXT COLLATE NOCASE,
+  Tax_Name2 TEXT COLLATE NOCASE,
+  Tax_Name3 TEXT COLLATE NOCASE,
+  Tax_Per1 REAL,
+  Tax_Per2 REAL,
+  Tax_Per3 REAL,
+  Unit_Id INTEGER
+);
+CREATE TABLE Challan_Details_tb (
+  ChlID INTEGER PRIMARY KEY AUTOINCREMENT,
+  Chl_Cust1 TEXT COLLATE NOCASE,
+  Chl_Cust2 TEXT COLLATE NOCASE,
+  Chl_Cust3 TEXT COLLATE NOCASE,
+  Chl_Cust4 TEXT COLLATE NOCASE,
+  Chl_Date DATETIME,
+  Chl_No TEXT COLLATE NOCASE,
+  Chl_Note TEXT COLLATE NOCASE,
+  Chl_Tot_Amt REAL,
+  CreatedBy INTEGER,
+  CreationDate DATETIME,
+  Cust_DelAdd TEXT COLLATE NOCASE,
+  Customer_ID INTEGER,
+  InvYear TEXT COLLATE NOCASE,
+  OrderDetails TEXT COLLATE NOCASE,
+  Print_Type TEXT COLLATE NOCASE,
+  RepId INTEGER,
+  Req_Date DATETIME,
+  Req_No TEXT COLLATE NOCASE,
+  UpdatedBy INTEGER,
+  UpdationDate DATETIME
+);
+CREATE TABLE Challan_Oth_Details (
+  Chl_Oth_ID INTEGER PRIMARY KEY AUTOINCREMENT,
+  Ass_Value REAL,
+  Chl_Cust1 TEXT COLLATE NOCASE,
+  Chl_Cust2 TEXT COLLATE NOCASE,
+  Chl_Cust3 TEXT COLLATE NOCASE,
+  Chl_Cust4 TEXT COLLATE NOCASE,
+  Chl_Cust5 TEXT COLLATE NOCASE,
+  Chl_Depth TEXT COLLATE NOCASE,
+  Chl_Flag TEXT COLLATE NOCASE,
+  Chl_Height TEXT COLLATE NOCASE,
+  Chl_Length TEXT COLLATE NOCASE,
+  Chl_No TEXT COLLATE NOCASE,
+  Chl_Wdth TEXT COLLATE NOCASE,
+  InvYear TEXT COLLATE NOCASE,
+  Item_Code TEXT COLLATE NOCASE,
+  Ord_OtherNo TEXT COLLATE NOCASE,
+  Per REAL,
+  Prod_Id INTEGER,
+  Prod_Rel_Id INTEGER,
+  Qty REAL,
+  Rate REAL,
+  Unit_Id INTEGER
+);
+CREATE TABLE Inv_Details_tb (
+  Inv_Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  Advance_Amt REAL,
+  Balance_Amt REAL,
+  Bill_No TEXT COLLATE NOCASE,
+  Bill_Note TEXT COLLATE NOCASE,
+  Cess TEXT COLLATE NOCASE,
+  CessAmt REAL,
+  CessPer REAL,
+  Challan_Dt DATETIME,
+  Challan_No TEXT COLLATE NOCASE,
+  CreatedBy INTEGER,
+  CreationDate DATETIME,
+  Cust_AddOf TEXT COLLATE NOCASE,
+  Customer_ID INTEGER,
+  DeliveryType TEXT COLLATE NOCASE,
+  Dis_Amt REAL,
+  Dis_Per REAL,
+  Dispatch_through TEXT COLLATE NOCASE,
+  EdCess TEXT COLLATE NOCASE,
+  EdCessAmt REAL,
+  EdCessPer REAL,
+  ExiseAmt REAL,
+  ExiseNm TEXT COLLATE NOCASE,
+  ExisePer REAL,
+  Grd_Amt REAL,
+  Inv_Cust1 TEXT COLLATE NOCASE,
+  Inv_Cust2 TEXT COLLATE NOCASE,
+  Inv_Cust3 TEXT COLLATE NOCASE,
+  Inv_Cust4 TEXT COLLATE NOCASE,
+  Inv_Date DATETIME,
+  Inv_No TEXT COLLATE NOCASE,
+  Inv_Note TEXT COLLATE NOCASE,
+  Inv_Tot_Amt REAL,
+  InvYear TEXT COLLATE NOCASE,
+  LR_Dt DATETIME,
+  LR_No TEXT COLLATE NOCASE,
+  Ord_Dt DATETIME,
+  Order_No TEXT COLLATE NOCASE,
+  Other_Amt REAL,
+  Other_ChrNm TEXT COLLATE NOCASE,
+  P_F_Charg REAL,
+  POID INTEGER,
+  RepId INTEGER,
+  Req_Date DATETIME,
+  Req_No TEXT COLLATE NOCASE,
+  Round_Off REAL,
+  Sub_Total REAL,
+  Supplier_Id INTEGER,
+  Tax_Amt1 REAL,
+  Tax_Amt2 REAL,
+  Tax_Amt3 REAL,
+  Tax_Name1 TEXT COLLATE NOCASE,
+  Tax_Name2 TEXT COLLATE NOCASE,
+  Tax_Name3 TEXT COLLATE NOCASE,
+  Tax_Per1 REAL,
+  Tax_Per2 REAL,
+  Tax_Per3 REAL,
+  UpdatedBy INTEGER,
+  UpdationDate DATETIME
+);
+CREATE TABLE Inv_Oth_Details (
+  Inv_Oth_ID INTEGER PRIMARY KEY AUTOINCREMENT,
+  Ass_Value REAL,
+  Bill_No TEXT COLLATE NOCASE,
+  Cess TEXT COLLATE NOCASE,
+  CessAmt REAL,
+  CessPer REAL,
+  Dis_Amt REAL,
+  Dis_Per REAL,
+  EdCess TEXT COLLATE NOCASE,
+  EdCessAmt REAL,
+  EdCessPer REAL,
+  ExiseAmt REAL,
+  ExiseNm TEXT COLLATE NOCASE,
+  ExisePer REAL,
+  Inv_Amt REAL,
+  Inv_Cust1 TEXT COLLATE NOCASE,
+  Inv_Cust2 TEXT COLLATE NOCASE,
+  Inv_Cust3 TEXT COLLATE NOCASE,
+  Inv_Cust4 TEXT COLLATE NOCASE,
+  Inv_Cust5 TEXT COLLATE NOCASE,
+  Inv_Depth REAL,
+  Inv_Height REAL,
+  Inv_Length REAL,
+  Inv_No TEXT COLLATE NOCASE,
+  Inv_Wdth REAL,
+  InvYear TEXT COLLATE NOCASE,
+  Item_Code TEXT COLLATE NOCASE,
+  LBT_Amt REAL,
+  LBT_Per REAL,
+  LBTNm TEXT COLLATE NOCASE,
+  Ord_OtherNo TEXT COLLATE NOCASE,
+  Other_Amt REAL,
+  Other_ChrNm TEXT COLLATE NOCASE,
+  P_F_Charg REAL,
+  Per REAL,
+  Prod_Id INTEGER,
+  Prod_Rel_Id INTEGER,
+  Qty REAL,
+  Rate REAL,
+  Tax_Amt REAL,
+  Tax_Amt1 REAL,
+  Tax_Amt2 REAL,
+  Tax_Amt3 REAL,
+  Tax_Name1 TEXT COLLATE NOCASE,
+  Tax_Name2 TEXT COLLATE NOCASE,
+  Tax_Name3 TEXT COLLATE NOCASE,
+  Tax_Per1 REAL,
+  Tax_Per2 REAL,
+  Tax_Per3 REAL,
+  TaxNm TEXT COLLATE NOCASE,
+  TaxPer REAL,
+  Unit_Id INTEGER
+);
+CREATE TABLE Inv_OthJobDtls_tb (
+  Bill_No TEXT COLLATE NOCASE,
+  Inv_No TEXT COLLATE NOCASE,
+  Ord_Details TEXT COLLATE NOCASE,
+  Ord_OtherNo TEXT COLLATE NOCASE
+);
+CREATE TABLE CreditNote_Details_tb (
+  Crd_Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  Crd_Cust1 TEXT COLLATE NOCASE,
+  Crd_Cust2 TEXT COLLATE NOCASE,
+  Crd_Cust3 TEXT COLLATE NOCASE,
+  Crd_Cust4 TEXT COLLATE NOCASE,
+  Crd_Date DATETIME,
+  Crd_No TEXT COLLATE NOCASE,
+  Crd_Note TEXT COLLATE NOCASE,
+  Crd_Tot_Amt REAL,
+  Cust_AddOf TEXT COLLATE NOCASE,
+  Customer_ID INTEGER,
+  Dis_Amt REAL,
+  Dis_Per REAL,
+  Dispatch_through TEXT COLLATE NOCASE,
+  Grd_Amt REAL,
+  Inv_Dt DATETIME,
+  Inv_No TEXT COLLATE NOCASE,
+  InvYear TEXT COLLATE NOCASE,
+  LR_Dt DATETIME,
+  LR_No TEXT COLLATE NOCASE,
+  Ord_Dt DATETIME,
+  Order_No TEXT COLLATE NOCASE,
+  Other_Amt REAL,
+  Other_ChrNm TEXT COLLATE NOCASE,
+  P_F_Charg REAL,
+  Round_Off REAL,
+  Sub_Total REAL,
+  Tax_Amt1 REAL,
+  Tax_Amt2 REAL,
+  Tax_Amt3 REAL,
+  Tax_Name1 TEXT COLLATE NOCASE,
+  Tax_Name2 TEXT COLLATE NOCASE,
+  Tax_Name3 TEXT COLLATE NOCASE,
+  Tax_Per1 REAL,
+  Tax_Per2 REAL,
+  Tax_Per3 REAL,
+  CreatedBy INTEGER,
+  CreationDate DATETIME,
+  UpdatedBy INTEGER,
+  UpdationDate DATETIME
+);
+CREATE TABLE CreditNote_Oth_Details (
+  Crd_Oth_ID INTEGER PRIMARY KEY AUTOINCREMENT,
+  Ass_Value REAL,
+  Crd_Amt REAL,
+  Crd_No TEXT COLLATE NOCASE,
+  Dis_Amt REAL,
+  P_F_Charg REAL,
+  Prod_Id INTEGER,
+  Prod_Rel_Id INTEGER,
+  Qty REAL,
+  Tax_Amt1 REAL,
+  Tax_Amt2 REAL,
+  Tax_Amt3 REAL,
+  Tax_Name1 TEXT COLLATE NOCASE,
+  Tax_Name2 TEXT COLLATE NOCASE,
+  Tax_Name3 TEXT COLLATE NOCASE,
+  Tax_Per1 REAL,
+  Tax_Per2 REAL,
+  Tax_Per3 REAL,
+  Unit_Id INTEGER
+);
+CREATE TABLE DebitNote_Details_tb (
+  Dbt_Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  Bill_Date DATETIME,
+  Bill_No TEXT COLLATE NOCASE,
+  Dbt_Cust1 TEXT COLLATE NOCASE,
+  Dbt_Cust2 TEXT COLLATE NOCASE,
+  Dbt_Cust3 TEXT COLLATE NOCASE,
+  Dbt_Cust4 TEXT COLLATE NOCASE,
+  Dbt_Date DATETIME,
+  Dbt_No TEXT COLLATE NOCASE,
+  Dbt_Tot_Amt REAL,
+  Dis_Amt REAL,
+  Dis_Per REAL,
+  Dispatch_through TEXT COLLATE NOCASE,
+  Grd_Amt REAL,
+  InvYear TEXT COLLATE NOCASE,
+  Other_Amt REAL,
+  Other_ChrNm TEXT COLLATE NOCASE,
+  P_F_Charg REAL,
+  Round_Off REAL,
+  Sub_Total REAL,
+  Supplier_ID INTEGER,
+  Tax_Amt1 REAL,
+  Tax_Amt2 REAL,
+  Tax_Amt3 REAL,
+  Tax_Name1 TEXT COLLATE NOCASE,
+  Tax_Name2 TEXT COLLATE NOCASE,
+  Tax_Name3 TEXT COLLATE NOCASE,
+  Tax_Per1 REAL,
+  Tax_Per2 REAL,
+  Tax_Per3 REAL,
+  CreatedBy INTEGER,
+  CreationDate DATETIME,
+  UpdatedBy INTEGER,
+  UpdationDate DATETIME
+);
+CREATE TABLE DebitNote_Oth_Details (
+  Dbt_Oth_ID INTEGER PRIMARY KEY AUTOINCREMENT,
+  Dbt_No TEXT COLLATE NOCASE,
+  Dis_Amt REAL,
+  P_F_Charg REAL,
+  Prod_Id INTEGER,
+  Prod_Rel_Id INTEGER,
+  Qty REAL,
+  Tax_Per1 REAL,
+  Tax_Per2 REAL,
+  Tax_Per3 REAL,
+  Unit_Id INTEGER
+);
+CREATE TABLE Cust_ReceptVoucher_Dtls (
+  ReciptId INTEGER PRIMARY KEY AUTOINCREMENT,
+  Bank_Name TEXT COLLATE NOCASE,
+  Branch_Name TEXT COLLATE NOCASE,
+  Cheque_Date DATETIME,
+  Cheque_No TEXT COLLATE NOCASE,
+  Customer_ID INTEGER,
+  Inv_No TEXT COLLATE NOCASE,
+  LumpsumpID INTEGER,
+  Payment_Type TEXT COLLATE NOCASE,
+  Receipt_Amt REAL,
+  Recpt_Date DATETIME,
+  Recpt_No TEXT COLLATE NOCASE,
+  Status_Cancel TEXT COLLATE NOCASE,
+  TDSAmt REAL,
+  UTR_No TEXT COLLATE NOCASE,
+  CreatedBy INTEGER,
+  CreationDate DATETIME,
+  UpdatedBy INTEGER,
+  UpdationDate DATETIME
+);
+CREATE TABLE Sup_ReceptVoucher_Dtls (
+  ReciptId INTEGER PRIMARY KEY AUTOINCREMENT,
+  Bank_Name TEXT COLLATE NOCASE,
+  Bill_No TEXT COLLATE NOCASE,
+  Branch_Name TEXT COLLATE NOCASE,
+  Cheque_Date DATETIME,
+  Cheque_No TEXT COLLATE NOCASE,
+  LumpsumpID INTEGER,
+  Payment_Type TEXT COLLATE NOCASE,
+  Receipt_Amt REAL,
+  Recpt_Date DATETIME,
+  Recpt_No TEXT COLLATE NOCASE,
+  Status_Cancel TEXT COLLATE NOCASE,
+  Supplier_ID INTEGER,
+  TDSAmt REAL,
+  UTR_No TEXT COLLATE NOCASE,
+  CreatedBy INTEGER,
+  CreationDate DATETIME,
+  UpdatedBy INTEGER,
+  UpdationDate DATETIME
+);
+CREATE TABLE Cust_ExtraLumSum_tb (
+  Customer_ID INTEGER,
+  Extr_Amt REAL
+);
+CREATE TABLE Sup_ExtraLumSum_tb (
+  Extr_Amt REAL,
+  Supplier_ID INTEGER
+);
+-- First-start rows
+INSERT INTO TotalCntNumber_tb (ID, TotalPendTime) VALUES (1, 0);
+INSERT INTO CurrentSysDate (CurrSysDt) VALUES ('2026-04-01 00:00:00');
+INSERT INTO Company_Details_tb (CompId, Company_Name, KindAttention, BusnLine, Company_Address, Comp_SecAddress, Owner_Telephone, Owner_Mobile, E_Mail, Web_site, Company_Images, Company_VatNo, Company_CSTNo, Company_LBTNo, Company_PANNo, Company_ServiceTxNo, Company_State, Company_GST_No, Condition1, Condition2, GodNm, InvType, GRNRequire, BarCode,
+  PO_RptId, POHeader, PO_Terms, PO_SignDtls, PO_StationaryType, PO_Cmp_StrpYN, PO_YrPrefix, POCopy1, POCopy2, POCopy3,
+  GRN_RptId, GRNHeader, GRN_Terms, GRN_SignDtls, GRN_StationaryType, GRN_Cmp_StrpYN, GRN_YrPrefix, GRNCopy1, GRNCopy2, GRNCopy3,
+  Chl_RptId, ChlHeader, Chl_Terms, Chl_SignDtls, Chl_StationaryType, Chl_Cmp_StrpYN, Chl_YrPrefix, ChlCopy1, ChlCopy2, ChlCopy3,
+  Inv_RptId, InvHeader, Inv_SignDtls, Inv_StationaryType, Inv_Cmp_StrpYN, Inv_YrPreFix, InvCopy1, InvCopy2, InvCopy3,
+  Crd_RptId, CrdHeader, Crd_Terms, Crd_SignDtls, Crd_StationaryType, Crd_Cmp_StrpYN, Crd_YrPreFix, CrdCopy1, CrdCopy2, CrdCopy3,
+  Dbt_RptId, DbtHeader, Dbt_Terms, Dbt_SignDtls, Dbt_StationaryType, Dbt_Cmp_StrpYN, Dbt_YrPreFix, DbtCopy1, DbtCopy2, DbtCopy3, UpdatedBy, UpdationDate)
+  VALUES (1, 'Sample Traders', '', '', '', '', '', '', '', '', '', '', '', '', '', '', 'Maharashtra', '', '', '', '', 'Bill', 'True', 'DP',
+  1, 'Purchase Order', '', 'Authorised Signatory', 'blank', 'False', 'False', 'Original', 'Duplicate', 'Triplicate',
+  3, 'Goods Received Note', '', 'Authorised Signatory', 'blank', 'False', 'False', 'Original', 'Duplicate', 'Triplicate',
+  2, 'Delivery Challan', '', 'Authorised Signatory', 'blank', 'False', 'False', 'Original', 'Duplicate', 'Triplicate',
+  4, 'Tax Invoice', 'Authorised Signatory', 'blank', 'False', 'False', 'Original', 'Duplicate', 'Triplicate',
+  5, 'Credit Note', '', 'Authorised Signatory', 'blank', 'False', 'False', 'Original', 'Duplicate', 'Triplicate',
+  6, 'Debit Note', '', 'Authorised Signatory', 'blank', 'False', 'False', 'Original', 'Duplicate', 'Triplicate', 1, '2026-04-01 00:00:00');
+INSERT INTO Comapany_General_Setting_tb (CompId, SaveAllow, EscapAllow, DelAllow, PrintFrmAllow, PrintListAllow, InvCopyDef, POCopyDef, QtCopyDef, ChlCopyDef, IsCopyDef, DirectCust, DirectChllan, InvoiceDef)
+  VALUES (1, 'False', 'False', 'True', 'True', 'True', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'Tax');
+INSERT INTO MasterPassword_tb VALUES ('del@321');
+INSERT INTO User_List_tb (UserID, User_Name, User_Password, User_Status, User_Type, CreatedBy, CreationDate) VALUES (1, 'admin', 'admin', 'Active', 'Admin', 1, '2026-04-01 00:00:00');
+INSERT INTO Working_dates VALUES ('2026/27', 'Disable', 1);
+INSERT INTO PO_No_Setting (PO_Setting_Year, PO_IDSett, PO_StartId, PO_Prefix) VALUES ('2026/27', 'auto', 1, 'PO');
+INSERT INTO GRN_No_Setting (GRN_Setting_Year, GRN_IDSett, GRN_StartId, GRN_Prefix) VALUES ('2026/27', 'auto', 1, 'GRN');
+INSERT INTO Chl_No_Setting (Chl_Setting_Year, Chl_IDSett, Chl_StartId, Chl_Prefix) VALUES ('2026/27', 'auto', 1, 'CH');
+INSERT INTO Inv_No_Setting (Inv_Setting_Year, Inv_IDSett, Inv_StartId, Inv_Prefix) VALUES ('2026/27', 'auto', 1, 'INV');
+INSERT INTO CreditNote_No_Setting (Cmp_ID, Crd_Setting_Year, Crd_IDSett, Crd_StartId, Crd_Prefix) VALUES (1, '2026/27', 'auto', 1, 'CN');
+INSERT INTO DebitNote_No_Setting (Dbt_Setting_Year, Dbt_IDSett, Dbt_StartId, Dbt_Prefix) VALUES ('2026/27', 'auto', 1, 'DN');
+INSERT INTO Tax_Details_tb (Tax_Name, Tax_Value, CreatedBy, CreationDate) VALUES ('CGST', 9, 1, '2026-04-01 00:00:00');
+INSERT INTO Tax_Details_tb (Tax_Name, Tax_Value, CreatedBy, CreationDate) VALUES ('SGST', 9, 1, '2026-04-01 00:00:00');
+INSERT INTO Tax_Details_tb (Tax_Name, Tax_Value, CreatedBy, CreationDate) VALUES ('IGST', 18, 1, '2026-04-01 00:00:00');
+INSERT INTO GST_StateDetails_tb (Tin_No, State_Name) VALUES
+  ('01', 'Jammu and Kashmir'), ('02', 'Himachal Pradesh'), ('03', 'Punjab'), ('04', 'Chandigarh'), ('05', 'Uttarakhand'),
+  ('06', 'Haryana'), ('07', 'Delhi'), ('08', 'Rajasthan'), ('09', 'Uttar Pradesh'), ('10', 'Bihar'),
+  ('11', 'Sikkim'), ('12', 'Arunachal Pradesh'), ('13', 'Nagaland'), ('14', 'Manipur'), ('15', 'Mizoram'),
+  ('16', 'Tripura'), ('17', 'Meghalaya'), ('18', 'Assam'), ('19', 'West Bengal'), ('20', 'Jharkhand'),
+  ('21', 'Odisha'), ('22', 'Chhattisgarh'), ('23', 'Madhya Pradesh'), ('24', 'Gujarat'), ('25', 'Daman and Diu'),
+  ('26', 'Dadra and Nagar Haveli and Daman and Diu'), ('27', 'Maharashtra'), ('28', 'Andhra Pradesh (Before Division)'), ('29', 'Karnataka'), ('30', 'Goa'),
+  ('31', 'Lakshadweep'), ('32', 'Kerala'), ('33', 'Tamil Nadu'), ('34', 'Puducherry'), ('35', 'Andaman and Nicobar Islands'),
+  ('36', 'Telangana'), ('37', 'Andhra Pradesh'), ('38', 'Ladakh');
