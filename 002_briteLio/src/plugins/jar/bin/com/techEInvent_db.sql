@@ -186,41 +186,46 @@ CREATE TABLE User_Control (
 );
 -- Document-number settings per financial year
 CREATE TABLE PO_No_Setting (
-  PO_IDSett TEXT COLLATE NOCASE,
-  PO_Prefix TEXT COLLATE NOCASE,
   PO_Setting_Year TEXT COLLATE NOCASE,
-  PO_StartId INTEGER
+  PO_IDSett TEXT COLLATE NOCASE,
+  PO_StartId INTEGER,
+  PO_Prefix TEXT COLLATE NOCASE,
+  Cmp_ID INTEGER DEFAULT 1
 );
 CREATE TABLE GRN_No_Setting (
-  GRN_IDSett TEXT COLLATE NOCASE,
-  GRN_Prefix TEXT COLLATE NOCASE,
   GRN_Setting_Year TEXT COLLATE NOCASE,
-  GRN_StartId INTEGER
+  GRN_IDSett TEXT COLLATE NOCASE,
+  GRN_StartId INTEGER,
+  GRN_Prefix TEXT COLLATE NOCASE,
+  Cmp_ID INTEGER DEFAULT 1
 );
 CREATE TABLE Chl_No_Setting (
-  Chl_IDSett TEXT COLLATE NOCASE,
-  Chl_Prefix TEXT COLLATE NOCASE,
   Chl_Setting_Year TEXT COLLATE NOCASE,
-  Chl_StartId INTEGER
+  Chl_IDSett TEXT COLLATE NOCASE,
+  Chl_StartId INTEGER,
+  Chl_Prefix TEXT COLLATE NOCASE,
+  Cmp_ID INTEGER DEFAULT 1
 );
 CREATE TABLE Inv_No_Setting (
-  Inv_IDSett TEXT COLLATE NOCASE,
-  Inv_Prefix TEXT COLLATE NOCASE,
   Inv_Setting_Year TEXT COLLATE NOCASE,
-  Inv_StartId INTEGER
+  Inv_IDSett TEXT COLLATE NOCASE,
+  Inv_StartId INTEGER,
+  Inv_Prefix TEXT COLLATE NOCASE,
+  Cmp_ID INTEGER DEFAULT 1
 );
 CREATE TABLE CreditNote_No_Setting (
-  Cmp_ID INTEGER,
-  Crd_IDSett TEXT COLLATE NOCASE,
-  Crd_Prefix TEXT COLLATE NOCASE,
   Crd_Setting_Year TEXT COLLATE NOCASE,
-  Crd_StartId INTEGER
+  Crd_IDSett TEXT COLLATE NOCASE,
+  Crd_StartId INTEGER,
+  Crd_Prefix TEXT COLLATE NOCASE,
+  Cmp_ID INTEGER DEFAULT 1
 );
 CREATE TABLE DebitNote_No_Setting (
-  Dbt_IDSett TEXT COLLATE NOCASE,
-  Dbt_Prefix TEXT COLLATE NOCASE,
   Dbt_Setting_Year TEXT COLLATE NOCASE,
-  Dbt_StartId INTEGER
+  Dbt_IDSett TEXT COLLATE NOCASE,
+  Dbt_StartId INTEGER,
+  Dbt_Prefix TEXT COLLATE NOCASE,
+  Cmp_ID INTEGER DEFAULT 1
 );
 -- Print templates and screen layouts
 CREATE TABLE Report_Details (
@@ -505,6 +510,7 @@ CREATE TABLE Product_SupProvider_dtls (
 );
 CREATE TABLE Product_Sub_Rlation_tb (
   Prod_Rel_Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  Prod_Id INTEGER,
   SubHeading TEXT COLLATE NOCASE
 );
 CREATE TABLE ItemCode_Details (
@@ -1070,7 +1076,7 @@ INSERT INTO PO_No_Setting (PO_Setting_Year, PO_IDSett, PO_StartId, PO_Prefix) VA
 INSERT INTO GRN_No_Setting (GRN_Setting_Year, GRN_IDSett, GRN_StartId, GRN_Prefix) VALUES ('2026/27', 'auto', 1, 'GRN');
 INSERT INTO Chl_No_Setting (Chl_Setting_Year, Chl_IDSett, Chl_StartId, Chl_Prefix) VALUES ('2026/27', 'auto', 1, 'CH');
 INSERT INTO Inv_No_Setting (Inv_Setting_Year, Inv_IDSett, Inv_StartId, Inv_Prefix) VALUES ('2026/27', 'auto', 1, 'INV');
-INSERT INTO CreditNote_No_Setting (Cmp_ID, Crd_Setting_Year, Crd_IDSett, Crd_StartId, Crd_Prefix) VALUES (1, '2026/27', 'auto', 1, 'CN');
+INSERT INTO CreditNote_No_Setting (Crd_Setting_Year, Crd_IDSett, Crd_StartId, Crd_Prefix) VALUES ('2026/27', 'auto', 1, 'CN');
 INSERT INTO DebitNote_No_Setting (Dbt_Setting_Year, Dbt_IDSett, Dbt_StartId, Dbt_Prefix) VALUES ('2026/27', 'auto', 1, 'DN');
 INSERT INTO Tax_Details_tb (Tax_Name, Tax_Value, CreatedBy, CreationDate) VALUES ('CGST', 9, 1, '2026-04-01 00:00:00');
 INSERT INTO Tax_Details_tb (Tax_Name, Tax_Value, CreatedBy, CreationDate) VALUES ('SGST', 9, 1, '2026-04-01 00:00:00');
