@@ -383,7 +383,7 @@ Partial Public Class frmChallanDetails
 
     End Sub
 #Region "event"
-    Private Sub cmbCustNM_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbCustNM_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCustNM.Leave
 
         ' "FT" stops the lookup and the new-customer prompt while strFirstTime holds it.
         If strFirstTime = "FT" Then
@@ -427,7 +427,7 @@ Partial Public Class frmChallanDetails
 
     End Sub
 
-    Private Sub cmbCustNM_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbCustNM_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCustNM.SelectedIndexChanged
 
         If strFirstTime = "FT" Then
         Else

@@ -201,7 +201,7 @@ Partial Public Class frmChallanDetails
         End If
     End Sub
 
-    Private Sub txtProdCode_LostFocus(sender As Object, e As System.EventArgs)
+    Private Sub txtProdCode_LostFocus(sender As Object, e As System.EventArgs) Handles txtProdCode.LostFocus
         Dim strProdId, strItemCodeNoWholeSale As String
         strItemCodeNoWholeSale = ""
 
@@ -328,12 +328,12 @@ Partial Public Class frmChallanDetails
 
     End Sub
 
-    Private Sub btnSave_Click(sender As System.Object, e As System.EventArgs) Handles btnSave.Click
+    Private Sub btnSave_Click(sender As System.Object, e As System.EventArgs) Handles btnSave.Click, SaveToolStripMenuItem.Click
         ' An empty string saves without printing. "Print" saves and then prints.
         save("")
     End Sub
 
-    Private Sub btnSavePri_Click(sender As System.Object, e As System.EventArgs) Handles btnSavePri.Click
+    Private Sub btnSavePri_Click(sender As System.Object, e As System.EventArgs) Handles btnSavePri.Click, SavePrintToolStripMenuItem.Click
         save("Print")
     End Sub
 End Class

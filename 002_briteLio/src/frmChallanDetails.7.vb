@@ -14,7 +14,7 @@ Partial Public Class frmChallanDetails
     ''' Rebuilds the size list for the typed product name; any error is swallowed, leaving the list
     ''' empty or partly filled.
     ''' </summary>
-    Private Sub txtParti_LostFocus(sender As Object, e As System.EventArgs)
+    Private Sub txtParti_LostFocus(sender As Object, e As System.EventArgs) Handles txtParti.LostFocus
 
         ' Cleared first so sizes of the previously chosen product do not remain.
         cmbSize.Items.Clear()
@@ -94,7 +94,7 @@ Partial Public Class frmChallanDetails
     ''' Fills product ID, description, unit choices and rate for the chosen size; failures are
     ''' swallowed and leave earlier values in place.
     ''' </summary>
-    Private Sub cmbSize_LostFocus(sender As Object, e As System.EventArgs)
+    Private Sub cmbSize_LostFocus(sender As Object, e As System.EventArgs) Handles cmbSize.LostFocus
         Dim strWhereCnd As String
         Dim adpt As OleDbDataAdapter
         Dim set1 As DataSet
@@ -214,7 +214,7 @@ Partial Public Class frmChallanDetails
             IsFormBeingDragged = False
         End If
     End Sub
-    Private Sub OpenNewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenNewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenNewToolStripMenuItem.Click
         ' The title label's colour decides the dialog: customer when it is 114, 115, 118,
         ' otherwise product.
         If lblCustTitle.BackColor = System.Drawing.ColorTranslator.FromHtml("114, 115, 118") Then
@@ -243,7 +243,7 @@ Partial Public Class frmChallanDetails
         End If
     End Sub
 
-    Private Sub btnAdd_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnAdd.Click
         If lblcustID.Text = "" Then
             frmCustomerDetails.strCustNM = cmbCustNM.Text
         Else
@@ -254,7 +254,7 @@ Partial Public Class frmChallanDetails
         frmCustomerDetails.ShowDialog(Me)
     End Sub
 
-    Private Sub btnEdit_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnEdit_Click(sender As System.Object, e As System.EventArgs) Handles btnEdit.Click
 
         ' Editing needs an existing customer ID; otherwise nothing opens.
         If lblcustID.Text <> "" Then
@@ -271,7 +271,7 @@ Partial Public Class frmChallanDetails
 
     End Sub
 
-    Private Sub SearchDataToolStripMenuItem_Click(sender As Object, e As System.EventArgs)
+    Private Sub SearchDataToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles SearchDataToolStripMenuItem.Click
         Try
             frmMessgage.strMsgType = "Info"
             frmMessgage.strMsgButton = "Diff"
@@ -304,7 +304,7 @@ Partial Public Class frmChallanDetails
 
     End Sub
 
-    Private Sub AddNewDataToolStripMenuItem_Click(sender As Object, e As System.EventArgs)
+    Private Sub AddNewDataToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles AddNewDataToolStripMenuItem.Click
         If dgvChallan.Rows.Count = 0 Then
             Exit Sub
         End If
@@ -315,7 +315,7 @@ Partial Public Class frmChallanDetails
 
     End Sub
 
-    Private Sub dgvOrdOth_CellFormatting(sender As Object, e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+    Private Sub dgvOrdOth_CellFormatting(sender As Object, e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgvOrdOth.CellFormatting
         ' Cells showing "Error" keep their default formatting.
         If e.Value.Equals("Error") Then
             Exit Sub
