@@ -308,8 +308,8 @@ Partial Public Class frmChallanDetails
         If dgvChallan.Rows.Count = 0 Then
             Exit Sub
         End If
-        ' Column 40 carries the row's serial number and column 0 the product code.
-        frmPOOtherDtls.strSrNo = dgvChallan.Item(40, dgvChallan.CurrentRow.Index).Value
+        ' Column 19 holds the line's other-details number (Ord_OtherNo) and column 0 the product.
+        frmPOOtherDtls.strSrNo = dgvChallan.Item(19, dgvChallan.CurrentRow.Index).Value
         frmPOOtherDtls.txtProdCode.Text = dgvChallan.Item(0, dgvChallan.CurrentRow.Index).Value
         frmPOOtherDtls.ShowDialog(Me)
 

@@ -41,7 +41,7 @@ Partial Public Class frmInvoiceDtls
                 strPreCustNm = Trim(cmbCustNM.Text)
             End If
         Else
-            comboFill(Me.cmbChallanNo, "Challan_No", "Challan_Details_tb", "Chl_No not in ( Select Challan_No from Inv_Details_tb where Inv_No not in('" & StrQuoteReplace(strInvNo) & "'))  and  Customer_ID=" & lblcustID.Text)
+            comboFill(Me.cmbChallanNo, "Chl_No", "Challan_Details_tb", "Chl_No not in ( Select Challan_No from Inv_Details_tb where Inv_No not in('" & StrQuoteReplace(strInvNo) & "'))  and  Customer_ID=" & lblcustID.Text)
             cmbChallanNo.Text = strChlNo
         End If
     End Sub

@@ -11,7 +11,7 @@ Partial Public Class frmInvoiceDtls
     Friend WithEvents txtParti As System.Windows.Forms.ComboBox
     Friend WithEvents txtProdCode As System.Windows.Forms.TextBox
 
-    Private Sub txtParti_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtParti_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtParti.LostFocus
         cmbSize.Items.Clear()
         cmbSize.SelectedIndex = -1
         Dim strName As String = ""
@@ -389,8 +389,8 @@ Partial Public Class frmInvoiceDtls
 
     Private Sub AddNewDataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNewDataToolStripMenuItem.Click
         If dgvPurOrd.Rows.Count = 0 Then Exit Sub
-        ' Column 40 holds the serial number and column 0 the product code of the current line.
-        frmPOOtherDtls.strSrNo = dgvPurOrd.Item(40, dgvPurOrd.CurrentRow.Index).Value
+        ' Column 37 holds the line's other-details number (Ord_OtherNo) and column 0 the product.
+        frmPOOtherDtls.strSrNo = dgvPurOrd.Item(37, dgvPurOrd.CurrentRow.Index).Value
 
         frmPOOtherDtls.txtProdCode.Text = dgvPurOrd.Item(0, dgvPurOrd.CurrentRow.Index).Value
 
