@@ -195,6 +195,21 @@ Partial Public Class frmPurchase_Dtls
                     End If
                     sqlselect.ExecuteNonQuery()
                 Next
+                ' The other-details lines of the order (frmPOOtherDtls) are written again as a whole.
+                sqlselect.Parameters.Clear()
+                sqlselect.Parameters.AddWithValue("?", strPurNo)
+                sqlselect.CommandText = "delete from PO_OthJobDtls_tb where PO_No=?"
+                sqlselect.ExecuteNonQuery()
+                sqlselect.CommandText = "insert into PO_OthJobDtls_tb (PO_No,Ord_Details,Ord_OtherNo) values(?,?,?)"
+                For j As Integer = 0 To dgvOrdOth.Rows.Count - 1
+                    If dgvOrdOth.Rows(j).IsNewRow Then Continue For
+                    sqlselect.Parameters.Clear()
+                    sqlselect.Parameters.AddWithValue("?", strPurNo)
+                    sqlselect.Parameters.AddWithValue("?", dgvOrdOth.Item(0, j).Value & "")
+                    sqlselect.Parameters.AddWithValue("?", dgvOrdOth.Item(1, j).Value & "")
+                    sqlselect.ExecuteNonQuery()
+                Next
+                sqlselect.Parameters.Clear()
                 tnx.Commit()
             End If
             frmDone.ShowDialog(Me)

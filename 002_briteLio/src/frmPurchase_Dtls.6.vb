@@ -8,7 +8,7 @@ Partial Public Class frmPurchase_Dtls
 
     Friend strSelectedProd, strSelectedSubHead As String
 
-    Private Sub txtParti_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtParti_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtParti.LostFocus
 
         cmbSize.Items.Clear()
         cmbSize.SelectedIndex = -1
@@ -156,6 +156,8 @@ Partial Public Class frmPurchase_Dtls
                 dSuppRate = Val(GetValuefromID("Product_Price", "Product_Details_tb", " Prod_Id=" & Val(Trim(txtProdID.Text))))
             End If
             txtRate.Text = Format(dSuppRate, "0.00")
+            ' The list price is the base of the rate-fluctuation check (grid column 33).
+            basicCost.Text = Val(GetValuefromID("Product_Price", "Product_Details_tb", " Prod_Id=" & Val(Trim(txtProdID.Text))))
         Catch ex As Exception
 
         End Try
@@ -286,8 +288,9 @@ Partial Public Class frmPurchase_Dtls
             dRate = 0
             dRateWithFlu = 0
             dSuppVal = Val(GetValuefromID("Flu_Variable", "Supplier_Details_tb", "Supplier_ID=" & Val(Trim(lblcustID.Text))))
-            dRate = dgvPurOrd.Item(5, e.RowIndex).Value
-            dDiffVal = dgvPurOrd.Item(33, e.RowIndex).Value
+            If e.RowIndex < 0 Then Exit Sub
+            dRate = Val(dgvPurOrd.Item(5, e.RowIndex).Value & "")
+            dDiffVal = Val(dgvPurOrd.Item(33, e.RowIndex).Value & "")
             ' The allowed rate is the base in column 33 plus the supplier's percentage of it. For
             ' example, a base of 100 and Flu_Variable 5 allow 105. A rate of 108 in column 5 then
             ' shows 3 in lblFluc.
@@ -361,8 +364,16 @@ Partial Public Class frmPurchase_Dtls
     Private Sub AddNewDataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNewDataToolStripMenuItem.Click
         ' An empty grid has no current row to send.
         If dgvPurOrd.Rows.Count = 0 Then Exit Sub
-        ' Column 40 holds the line's serial number and column 0 the product code.
-        frmPOOtherDtls.strSrNo = dgvPurOrd.Item(40, dgvPurOrd.CurrentRow.Index).Value
+        ' Column 37 holds the line's other-details number (Ord_OtherNo) and column 0 the product.
+        ' A line without one gets the next free number, so its details stay its own.
+        If dgvPurOrd.Item(37, dgvPurOrd.CurrentRow.Index).Value & "" = "" Then
+            Dim iNo As Integer = 0
+            For i As Integer = 0 To dgvPurOrd.Rows.Count - 1
+                If Val(dgvPurOrd.Item(37, i).Value & "") > iNo Then iNo = Val(dgvPurOrd.Item(37, i).Value & "")
+            Next
+            dgvPurOrd.Item(37, dgvPurOrd.CurrentRow.Index).Value = (iNo + 1).ToString
+        End If
+        frmPOOtherDtls.strSrNo = dgvPurOrd.Item(37, dgvPurOrd.CurrentRow.Index).Value
         frmPOOtherDtls.txtProdCode.Text = dgvPurOrd.Item(0, dgvPurOrd.CurrentRow.Index).Value
         frmPOOtherDtls.ShowDialog(Me)
     End Sub
