@@ -12,6 +12,10 @@ Public Class rptRcpt
     Private IsFormBeingDragged As Boolean = False
     Private Sub rptReporting_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblRpt.Text = "Receipt Voucher - Print Preview"
+        For intBtn As Integer = 0 To flwCnt.Controls.Count - 1
+            AddHandler flwCnt.Controls(intBtn).MouseEnter, AddressOf btn_MouseEnter
+            AddHandler flwCnt.Controls(intBtn).MouseLeave, AddressOf btn_MouseLeave
+        Next
         SupReportView()
     End Sub
 
@@ -123,7 +127,7 @@ Public Class rptRcpt
         CrystalReportViewer2.ShowFirstPage()
         Return "Page " & CrystalReportViewer2.GetCurrentPageNumber.ToString & " of " & TotalPage.ToString
     End Function
-    Private Sub picClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub picClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Me.Close()
     End Sub
 
@@ -140,6 +144,37 @@ Public Class rptRcpt
         End If
     End Sub
 
+    Private Sub btn_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If sender.Name.ToString = "btnPrint" Then
+            flwCnt.Controls.Item(sender.Name.ToString).BackgroundImage = My.Resources.P_Print_O
+        ElseIf sender.Name.ToString = "btnExport" Then
+            flwCnt.Controls.Item(sender.Name.ToString).BackgroundImage = My.Resources.P_Export_O
+        ElseIf sender.Name.ToString = "btnFirst" Then
+            If sender.Enabled = True Then
+                flwCnt.Controls.Item(sender.Name.ToString).BackgroundImage = My.Resources.P_First_O
+            Else
+                flwCnt.Controls.Item(sender.Name.ToString).BackgroundImage = My.Resources.P_First_DL
+            End If
+        ElseIf sender.Name.ToString = "btnPrivious" Then
+            If sender.Enabled = True Then
+                flwCnt.Controls.Item(sender.Name.ToString).BackgroundImage = My.Resources.P_Previous_O
+            Else
+                flwCnt.Controls.Item(sender.Name.ToString).BackgroundImage = My.Resources.P_Previous_DL
+            End If
+        ElseIf sender.Name.ToString = "btnNxt" Then
+            If sender.Enabled = True Then
+                flwCnt.Controls.Item(sender.Name.ToString).BackgroundImage = My.Resources.P_Next_O
+            Else
+                flwCnt.Controls.Item(sender.Name.ToString).BackgroundImage = My.Resources.P_Next_DL
+            End If
+        ElseIf sender.Name.ToString = "btnLst" Then
+            If sender.Enabled = True Then
+                flwCnt.Controls.Item(sender.Name.ToString).BackgroundImage = My.Resources.P_Last_O
+            Else
+                flwCnt.Controls.Item(sender.Name.ToString).BackgroundImage = My.Resources.P_Last_DL
+            End If
+        End If
+    End Sub
     ''' <summary>
     ''' Buttons are found by name inside flwCnt, so renaming or moving a button out of that panel
     ''' breaks this lookup.

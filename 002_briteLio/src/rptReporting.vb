@@ -116,7 +116,7 @@ Public Class rptReporting
     Public Sub reportPOITemWise()
 
         Dim row As DataRow
-        Dim rpt = New cryPOItemReportAll
+        rpt = New cryPOItemReportAll
         Dim dt As New DataTable("ItemWiseInvoice")
         dt.Columns.Add("Label1", Type.GetType("System.String"))
         dt.Columns.Add("Label2", Type.GetType("System.String"))
@@ -192,7 +192,7 @@ Public Class rptReporting
     Public Sub reportInvITemWise()
 
         Dim row As DataRow
-        Dim rpt = New cryInvItemReportAll
+        rpt = New cryInvItemReportAll
         Dim dt As New DataTable("ItemWiseInvoice")
         dt.Columns.Add("Label1", Type.GetType("System.String"))
         dt.Columns.Add("Label2", Type.GetType("System.String"))
