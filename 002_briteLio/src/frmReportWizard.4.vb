@@ -1458,13 +1458,13 @@ Partial Public Class frmReportWizard
                         pp = pp + 1
                     Loop
 
-                    oXL.ActiveWorkbook.SaveCopyAs(strPath & "briteLio_GSTR1[" + (Format(DateTime.Now, "ddMMyyHHmm")) + "].xlsx")
+                    oXL.ActiveWorkbook.SaveCopyAs(strPath & "\briteLio_GSTR1[" + (Format(DateTime.Now, "ddMMyyHHmm")) + "].xlsx")
                     oXL.ActiveWorkbook.Saved = True
                     oXL.Quit()
                     releaseObject(oXL)
                     Dim oXL1 As Object
                     oXL1 = CreateObject("Excel.application")
-                    oXL1.Workbooks.Open((strPath & "briteLio_GSTR1[" & Format(DateTime.Now, "ddMMyyHHmm") & "].xlsx"))
+                    oXL1.Workbooks.Open((strPath & "\briteLio_GSTR1[" & Format(DateTime.Now, "ddMMyyHHmm") & "].xlsx"))
                     oXL1.Visible = True
 
                 Catch ex As Exception

@@ -18,7 +18,7 @@ Partial Public Class frmReportWizard
         End Try
     End Sub
 
-    Private Sub dgvData_Paint(sender As Object, e As PaintEventArgs)
+    Private Sub dgvData_Paint(sender As Object, e As PaintEventArgs) Handles dgvData.Paint
         Try
             ' An empty grid drops its columns and hides the print button.
             If dgvData.Rows.Count = 0 Then
@@ -33,7 +33,7 @@ Partial Public Class frmReportWizard
 
     End Sub
    
-    Private Sub picPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picPrint.Click
+    Private Sub picPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picPrint.Click, PrintToolStripMenuItem.Click
         picLoading.Visible = True
         picPrint.Visible = False
         Try
