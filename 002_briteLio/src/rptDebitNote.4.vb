@@ -15,6 +15,16 @@ Partial Public Class rptDebitNote
     End Sub
 
     ''' <summary>
+    ''' The "Item" view that Load and Print call when strPrintType is "Item". The debit note's one
+    ''' view, reportViewGSTDown, already builds each of its four layouts (the two GST formats
+    ''' included) from the debit note, so this view builds the report through it; the HSN-wise tax
+    ''' breakup parameters (paramBrf*) of the GST formats are left unset.
+    ''' </summary>
+    Friend Sub reportViewGST()
+        reportViewGSTDown()
+    End Sub
+
+    ''' <summary>
     ''' Button1 is the form's CancelButton, so Esc closes the form too.
     ''' </summary>
     Private Sub picClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picClose.Click, Button1.Click
