@@ -98,8 +98,6 @@ Partial Public Class frmReportWizard
 
     Private Sub cmbPeriod_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPeriod.SelectedIndexChanged
         Dim StartYear As Integer = 0
-        ' Any financial year not listed leaves StartYear at 0, and the fallback dates built from
-        ' it then fail to convert.
         If strInvYear = "2013/14" Then
             StartYear = 2013
         ElseIf strInvYear = "2014/15" Then
@@ -111,6 +109,8 @@ Partial Public Class frmReportWizard
         ElseIf strInvYear = "2017/18" Then
             StartYear = 2017
         End If
+        ' A later working year ("2024/25") starts in the year of its first four digits.
+        If StartYear = 0 Then StartYear = Val(Microsoft.VisualBasic.Left(strInvYear, 4))
         If cmbPeriod.Text = "Today" Then
             Try
                 ' Assigning a value outside the picker's MinDate/MaxDate throws. In that case the
