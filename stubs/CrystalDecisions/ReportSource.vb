@@ -1,0 +1,18 @@
+' Stand-in for Crystal Reports (CrystalDecisions.ReportSource), which these machines cannot have.
+' The interface that the Cached* report components implement, and its default cache time-out.
+
+Namespace Global.CrystalDecisions.ReportSource
+
+    Public Interface ICachedReport
+        Property IsCacheable() As Boolean
+        Property ShareDBLogonInfo() As Boolean
+        Property CacheTimeOut() As TimeSpan
+        Function CreateReport() As CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String
+    End Interface
+
+    Public Class CachedReportConstants
+        Public Shared ReadOnly DEFAULT_TIMEOUT As TimeSpan = TimeSpan.FromHours(6)
+    End Class
+
+End Namespace
