@@ -122,7 +122,7 @@ Namespace Global.CrystalDecisions.Windows.Forms
                 dlgSave.Filter = "Text (*.txt)|*.txt|All files (*.*)|*.*"
                 dlgSave.FileName = report.ReportName & ".txt"
                 If dlgSave.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
-                    System.IO.File.WriteAllText(dlgSave.FileName, report.RenderText(), System.Text.Encoding.UTF8)
+                    System.IO.File.WriteAllText(dlgSave.FileName, report.RenderText(), New System.Text.UTF8Encoding(False))
                 End If
             End Using
         End Sub

@@ -30,7 +30,7 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
             sb.AppendLine("Margins (twips): left " & margins.leftMargin & ", top " & margins.topMargin & ", right " & margins.rightMargin & ", bottom " & margins.bottomMargin)
             sb.AppendLine()
             sb.Append(text)
-            File.WriteAllText(strFile, sb.ToString(), Encoding.UTF8)
+            File.WriteAllText(strFile, sb.ToString(), New UTF8Encoding(False))
             Return strFile
         End Function
     End Class

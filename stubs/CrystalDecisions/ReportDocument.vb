@@ -97,7 +97,7 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
             If diskOptions Is Nothing OrElse diskOptions.DiskFileName = "" Then
                 Throw New InvalidOperationException("No export file is set for the report " & ReportName & ".")
             End If
-            System.IO.File.WriteAllText(diskOptions.DiskFileName, RenderText(), Encoding.UTF8)
+            System.IO.File.WriteAllText(diskOptions.DiskFileName, RenderText(), New UTF8Encoding(False))
         End Sub
 
         ''' <summary>The report has one page, so the page range is not used.</summary>

@@ -137,13 +137,13 @@ Namespace Global.Microsoft.Office.Interop.Excel
                 sb.AppendLine("[Sheet" & (intSheet + 1).ToString() & "]")
                 lstSheets(intSheet).WriteTo(sb)
             Next
-            File.WriteAllText(Filename, sb.ToString(), Encoding.UTF8)
+            File.WriteAllText(Filename, sb.ToString(), New UTF8Encoding(False))
         End Sub
 
         Private Sub ReadFile(ByVal fileName As String)
             Dim arrLines() As String
             Try
-                arrLines = File.ReadAllLines(fileName, Encoding.UTF8)
+                arrLines = File.ReadAllLines(fileName, New UTF8Encoding(False))
             Catch ex As Exception
                 Exit Sub
             End Try

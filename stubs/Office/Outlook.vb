@@ -91,7 +91,7 @@ Namespace Global.Microsoft.Office.Interop.Outlook
             sb.AppendLine()
             sb.AppendLine(strHTMLBody)
             Dim strFile As String = Path.Combine(strFolder, "draft-" & DateTime.Now.ToString("yyyyMMdd-HHmmss-fff") & ".txt")
-            File.WriteAllText(strFile, sb.ToString(), Encoding.UTF8)
+            File.WriteAllText(strFile, sb.ToString(), New UTF8Encoding(False))
         End Sub
     End Class
 
