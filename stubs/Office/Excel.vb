@@ -4,7 +4,7 @@
 ' Worksheet.Cells(r, c).Value. The cells are kept in memory. A workbook file is plain text: one
 ' block a sheet, each block started by a line "[Sheet<n>]", then one line a row with the cells
 ' separated by tabs. Open reads such a file (a template written the same way); a file in another
-' format opens as an empty workbook.
+' format opens as an empty workbook. The GSTR1 template plugins\tech\GST1.xlsx ships in this format.
 
 Imports System.IO
 Imports System.Runtime.InteropServices
