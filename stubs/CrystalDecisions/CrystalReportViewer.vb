@@ -53,10 +53,11 @@ Namespace Global.CrystalDecisions.Windows.Forms
         ''' <summary>The text the viewer shows.</summary>
         Public Overrides Property Text() As String
             Get
+                If txtReport Is Nothing Then Return ""
                 Return txtReport.Text
             End Get
             Set(ByVal value As String)
-                txtReport.Text = value
+                If txtReport IsNot Nothing Then txtReport.Text = value
             End Set
         End Property
 
