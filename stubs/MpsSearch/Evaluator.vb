@@ -9,14 +9,18 @@ Namespace Global.MpsSearch
 
     Public Class Evaluator
 
-        ''' <summary>The value of the expression; an expression that is not arithmetic throws.</summary>
+        ''' <summary>The value of the expression (a number as Double); an expression that is not arithmetic throws.</summary>
         Public Function Eval(ByVal expression As String) As Object
             If expression Is Nothing OrElse expression.Trim() = "" Then
                 Throw New ArgumentException("The formula is empty.", "expression")
             End If
             Using dt As New DataTable
                 dt.Locale = CultureInfo.InvariantCulture
-                Return dt.Compute(expression, "")
+                Dim objResult As Object = dt.Compute(expression, "")
+                If TypeOf objResult Is Decimal OrElse TypeOf objResult Is Integer OrElse TypeOf objResult Is Long Then
+                    Return Convert.ToDouble(objResult, CultureInfo.InvariantCulture)
+                End If
+                Return objResult
             End Using
         End Function
 
