@@ -5,7 +5,6 @@ Partial Public Class frmInvoiceDtls
 
     Private MouseDownX As Integer
     Private MouseDownY As Integer
-    Private IsFormBeingDragged As Boolean
     Friend strSelectedProd, strSelectedSubHead As String
 
     Friend WithEvents txtParti As System.Windows.Forms.ComboBox

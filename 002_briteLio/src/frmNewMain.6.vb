@@ -2,7 +2,6 @@ Imports briteLio.mdlConnect
 Partial Public Class frmNewMain
     Inherits System.Windows.Forms.Form
 
-    Public qry$
     Private searchPattern As String = ""
 
     Private Sub dgvLiveLst_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvLiveLst.Paint

@@ -18,19 +18,6 @@ Partial Public Class frmNewMain
 
     Public Delegate Sub LoadDataMain()
 
-    ''' <summary>
-    ''' The field order and 16-bit widths follow the Win32 SYSTEMTIME layout.
-    ''' </summary>
-    Private Structure SYSTEMTIME
-        Public wYear As Short
-        Public wMonth As Short
-        Public wDayOfWeek As Short
-        Public wDay As Short
-        Public wHour As Short
-        Public wMinute As Short
-        Public wSecond As Short
-        Public wMilliseconds As Short
-    End Structure
 
 
 #Region "MAIN TOP MENU CLICKS"

@@ -7,8 +7,6 @@ Imports System.Data.OleDb
 Partial Public Class rptCreditNote
     Inherits System.Windows.Forms.Form
 
-    Dim strCopy2 As String
-    Dim strCopy3 As String
 
     Private Sub rptInvoice_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -4,21 +4,6 @@ Imports WinJavaCompiler
 Partial Public Class rptInvoice
     Inherits System.Windows.Forms.Form
 
-    Dim strAdv1 As String
-    Dim strAdv2 As String
-    Dim strAdv3 As String
-    Dim strAdv4 As String
-    Dim strTopMarg As String
-    Dim strBtmMarg As String
-    Dim strRhtMarg As String
-    Dim strLftMarg As String
-    Dim strCopy2 As String
-    Dim strCopy3 As String
-    Dim strOrdPreFix As String
-    Dim strOrdPrint As String
-    Dim strOrdStripImgYN As String
-    Dim strOrdCopDef As String
-    Dim strFormat As String
 
     Private Sub rptInvoice_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim intCnt As Integer
