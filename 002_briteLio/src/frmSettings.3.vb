@@ -110,6 +110,11 @@ Partial Public Class frmSettings
         comboYearFill(cmbDbtyear)
         ' Only active, non-admin users are listed for rights assignment.
         comboFill(cmbUserNM, "User_Name", "User_List_tb", "User_Status='Active' and User_Type<>'Admin'")
+        ' The rights lists hold the names that the login maps onto the rights flags.
+        CheckedListBox1.Items.Clear()
+        CheckedListBox1.Items.AddRange(frmLogin.strFormRights)
+        CheckedListBox2.Items.Clear()
+        CheckedListBox2.Items.AddRange(frmLogin.strReportRights)
         yDate = Format(Date.Today, "dd/MM/yyyy")
         TodaysDay = Date.Now.DayOfWeek.ToString()
         strDate = Convert.ToString(Format(Date.Today, "dd"))
@@ -348,6 +353,7 @@ Partial Public Class frmSettings
             ' The stored file name is joined to the plugins\InventImage folder under the start-up
             ' directory, e.g. "logo.png" becomes StartupPath\plugins\InventImage\logo.png.
             picCompLogo.ImageLocation = Application.StartupPath & "\plugins\InventImage\" & ds.Tables("Compload").Rows(0).Item("Company_Images").ToString
+            strpath = ds.Tables("Compload").Rows(0).Item("Company_Images").ToString
             ds.Clear()
             adp.Dispose()
         Catch ex As Exception

@@ -389,7 +389,7 @@ Partial Public Class frmSettings
             If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()
             sqlselect.Connection = con
-            sqlselect.CommandText = "select * from GRN_No_Setting where GRN_Setting_Year='" & strYear & "' "
+            sqlselect.CommandText = "select * from Inv_No_Setting where Inv_Setting_Year='" & strYear & "' "
 
             adp.SelectCommand = sqlselect
             adp.Fill(ds, "Invoice_YR")
@@ -398,8 +398,8 @@ Partial Public Class frmSettings
             If intCnt <= ds.Tables("Invoice_YR").Rows.Count - 1 Then
                 ' Option Strict Off allows the cell value to be assigned to Text without an
                 ' explicit conversion.
-                txtIStart.Text = ds.Tables("Invoice_YR").Rows(intCnt).Item("GRN_StartId")
-                If ds.Tables("Invoice_YR").Rows(intCnt).Item("GRN_IDSett").ToString = "auto" Then
+                txtIStart.Text = ds.Tables("Invoice_YR").Rows(intCnt).Item("Inv_StartId")
+                If ds.Tables("Invoice_YR").Rows(intCnt).Item("Inv_IDSett").ToString = "auto" Then
                     rdIAuto.Checked = True
                 Else
                     rdIMan.Checked = True
@@ -414,7 +414,7 @@ Partial Public Class frmSettings
             adp.Dispose()
 
             ' The mode radios are locked once records exist for the chosen year.
-            If isNoPresent("GRN_No", "GRN_Details_tb", "InvYear='" & strYear & "'") = False Then
+            If isNoPresent("Inv_No", "Inv_Details_tb", "InvYear='" & strYear & "'") = False Then
                 lblFinInvNo.Text = "Insert"
                 rdIAuto.Enabled = True
                 rdIMan.Enabled = True

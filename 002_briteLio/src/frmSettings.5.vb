@@ -116,7 +116,7 @@ Partial Public Class frmSettings
             ' below are saved.
             If lblFinInvNo.Text = "Update" Then
             Else
-                If isNoPresent("Inv_StartId", "Invoice_No_Setting", "Inv_Setting_Year='" & strYear & "'") = True Then
+                If isNoPresent("Inv_StartId", "Inv_No_Setting", "Inv_Setting_Year='" & strYear & "'") = True Then
                     ' OleDb binds the ? markers by position and ignores the names, so the Update
                     ' order is StartId, IDSett, Prefix, Year while the Insert order is Year,
                     ' IDSett, StartId, Prefix.

@@ -233,6 +233,7 @@ Partial Public Class frmSettings
         End If
 
         Try
+            If con.State = ConnectionState.Closed Then con.Open()
             sqlback.Connection = con
             ' The log row is written before the backup runs. If anything fails, the empty catch
             ' shows nothing and frmDone is skipped.
@@ -242,12 +243,10 @@ Partial Public Class frmSettings
             sqlback.Parameters.AddWithValue("@BackupPath", strPath & "ZennotroBackUp\" & strMonth & "," & strDate & "," & strYear & ",ZennotroBackUP.bak")
             sqlback.ExecuteNonQuery()
             sqlback.Parameters.Clear()
-            ' This is a server-side BACKUP DATABASE statement, so the path is written by the
-            ' database server. Single quotes are doubled because the path sits inside a SQL string
-            ' literal. The file name is month,day,two-digit year; for example, 5 March 2014 gives
-            ' ZennotroBackUP03,05,14.bak.
-            sqlback.CommandText = "backup database zennotro_Inventory_db to disk= '" & Replace(strPath, "'", "''") & "ZennotroBackUP" & strBkMonth & "," & strBkDate & "," & strBkYear & ".bak'"
-            sqlback.ExecuteNonQuery()
+            ' The database file is copied into the chosen folder, as the main window's scheduled
+            ' backup does. The file name is month,day,two-digit year; for example, 5 March 2014
+            ' gives ZennotroBackUP03,05,14.bak.
+            IO.File.Copy(Application.StartupPath & "\plugins\jar\bin\com\techEInvent_db.mdb", IO.Path.Combine(strPath, "ZennotroBackUP" & strBkMonth & "," & strBkDate & "," & strBkYear & ".bak"), True)
             frmDone.ShowDialog(Me)
         Catch ex As Exception
 
@@ -302,6 +301,9 @@ Partial Public Class frmSettings
                 sqlDeduct.Transaction = tsBackup
                 sqlupdate.Transaction = tsBackup
 
+                ' The schedule is one row, which the timers read first: the old one is replaced.
+                sqlDeduct.CommandText = "delete from AutoBackUp_db"
+                sqlDeduct.ExecuteNonQuery()
                 sqlDeduct.CommandText = "insert into AutoBackUp_db (BackUp_Day,BackUp_Time,BackUp_Path) values " & _
                                         "(?,?,?)"
                 sqlDeduct.Parameters.AddWithValue("@BackUp_Day", cmbDays.Text)

@@ -49,7 +49,7 @@ Partial Public Class frmSettings
             End If
             con.Open()
             sqlselect.Connection = con
-            sqlselect.CommandText = "select * from Crd_No_Setting where Crd_Setting_Year='" & strYear & "' "
+            sqlselect.CommandText = "select * from CreditNote_No_Setting where Crd_Setting_Year='" & strYear & "' "
             adp.SelectCommand = sqlselect
             adp.Fill(ds, "Crd_Year_Sett")
             ' i is always 0, so this only tests whether at least one row came back. Only the first
@@ -75,7 +75,7 @@ Partial Public Class frmSettings
             adp.Dispose()
             ' Once a credit note exists for the year, the mode and start number are locked.
             ' "Update" in lblFinlCrdNo then makes CrdSave leave the numbering row untouched.
-            If Not (isNoPresent("Crd_No", "Crd_Details_tb", "InvYear='" & strYear & "'")) Then
+            If Not (isNoPresent("Crd_No", "CreditNote_Details_tb", "InvYear='" & strYear & "'")) Then
                 lblFinlCrdNo.Text = "Insert"
                 rdCrdAuto.Enabled = True
                 rdCrdMan.Enabled = True
@@ -226,14 +226,14 @@ Partial Public Class frmSettings
                     ' must match the column order in the SQL above.
                     cmd.Parameters.AddWithValue("?", Trim(Me.txtCrdStart.Text))
                     cmd.Parameters.AddWithValue("?", strCrdNoSettin)
-                    cmd.Parameters.AddWithValue("?", Trim(Me.txtIPrefix.Text))
+                    cmd.Parameters.AddWithValue("?", Trim(Me.txtCrdPrefix.Text))
                     cmd.Parameters.AddWithValue("?", strYear)
                 Else
                     cmd.CommandText = "Insert into CreditNote_No_Setting (Crd_Setting_Year,Crd_IDSett,Crd_StartId,Crd_Prefix ) values (?,?,?,?)"
                     cmd.Parameters.AddWithValue("?", strYear)
                     cmd.Parameters.AddWithValue("?", strCrdNoSettin)
                     cmd.Parameters.AddWithValue("?", Trim(Me.txtCrdStart.Text))
-                    cmd.Parameters.AddWithValue("?", Trim(Me.txtIPrefix.Text))
+                    cmd.Parameters.AddWithValue("?", Trim(Me.txtCrdPrefix.Text))
                 End If
                 cmd.ExecuteNonQuery()
                 ' cmd is reused for the next statement, so the parameters bound here must be
@@ -248,7 +248,7 @@ Partial Public Class frmSettings
                 strCrdPrnt = "blank"
             End If
             Dim strInvStrip As String = ""
-            If rdInvStrpYes.Checked = True Then
+            If rdCrdStrpYes.Checked = True Then
                 strInvStrip = "True"
             Else
                 strInvStrip = "False"

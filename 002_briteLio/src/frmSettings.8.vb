@@ -123,12 +123,12 @@ Partial Public Class frmSettings
                     ' AddWithValue calls must stay in the same order as the placeholders: start id
                     ' first, then prefix.
                     sqlCmd.Parameters.AddWithValue("@StartId", Trim(txtDbtStart.Text))
-                    sqlCmd.Parameters.AddWithValue("@Prefix", Trim(txtIPrefix.Text))
+                    sqlCmd.Parameters.AddWithValue("@Prefix", Trim(txtDbtPrefix.Text))
                 Else
                     sqlCmd.CommandText = "Insert into DebitNote_No_Setting (Dbt_Setting_Year,Dbt_IDSett,Dbt_StartId,Dbt_Prefix ) values ('" & strYear & "','" & strDbtNoSettin & _
                                               "',?,?)"
                     sqlCmd.Parameters.AddWithValue("@StartId", Trim(txtDbtStart.Text))
-                    sqlCmd.Parameters.AddWithValue("@Prefix", Trim(txtIPrefix.Text))
+                    sqlCmd.Parameters.AddWithValue("@Prefix", Trim(txtDbtPrefix.Text))
                 End If
                 sqlCmd.ExecuteNonQuery()
                 ' The same command object is reused for the next statement, so the old parameters
@@ -146,7 +146,7 @@ Partial Public Class frmSettings
 
             ' Flags are stored as the text True or False, not as a Boolean column value.
             Dim strsrpYN As String = ""
-            If rdInvStrpYes.Checked = True Then
+            If rdDbtStrpYes.Checked = True Then
                 strsrpYN = "True"
             Else
                 strsrpYN = "False"
@@ -274,7 +274,7 @@ Partial Public Class frmSettings
     Private Sub genSetSave()
         ' These flag names do not match their checkboxes. Follow each one to its column: chkEsc
         ' goes to EscapAllow, chkDel to DelAllow, chkForm to PrintFrmAllow, chkList to
-        ' PrintListAllow, chkPO to QtCopyDef and chkCust to DirectCust.
+        ' PrintListAllow, chkPO to POCopyDef and chkCust to DirectCust.
         Dim INVSvt As Boolean = False
         Dim PoSetING As Boolean = False
         Dim ChlSetI As Boolean = False
@@ -321,7 +321,7 @@ Partial Public Class frmSettings
             ' Concatenating a Boolean writes the text True or False, which is the text genSetLoad
             ' turns back into Checked.
             sqlselect.CommandText = "Update Comapany_General_Setting_tb set SaveAllow='" & INVSvt & "',EscapAllow='" & PoSetING & "',PrintFrmAllow='" & ISetIng & "',PrintListAllow='" & CustSet & "',InvoiceDef='" & strDefInvType & _
-                                    "',DelAllow='" & ChlSetI & "',InvCopyDef='" & InvSet & "',QtCopyDef='" & POset & "',ChlCopyDef='" & CHlSet & "',IsCopyDef='" & IssSet & "',DirectCust='" & TaxVal & "',DirectChllan='" & DchaPo & "'  where CompId=" & strCmpId
+                                    "',DelAllow='" & ChlSetI & "',InvCopyDef='" & InvSet & "',POCopyDef='" & POset & "',ChlCopyDef='" & CHlSet & "',IsCopyDef='" & IssSet & "',DirectCust='" & TaxVal & "',DirectChllan='" & DchaPo & "'  where CompId=" & strCmpId
             sqlselect.ExecuteNonQuery()
             ts.Commit()
             con.Close()
