@@ -295,7 +295,7 @@ Public Class frmDataMerger
 
             cmd.Connection = conEss
 
-            cmd.CommandText = "select c.Challan_No,c.Challan_Dt,c.Order_No,c.Ord_Dt,c.Challan_Tot_Amt,c.RepId,c.InvYear,c.Challan_Cust1,c.Challan_Cust2,c.Challan_Cust3,c.Challan_Cust4,c.Chl_Notes, co.Prod_iD,co.Prod_Rel_Id,co.Qty,co.Unit_Id ,co.Per ,co.Rate,co.Challan_Amt,co.Challan_Wdth,co.Challan_Height,co.Challan_Depth,co.Challan_Length,co.Challan_Cust1,co.Challan_Cust2 ,co.Challan_Cust3 ,co.Challan_Cust4,co.Challan_Cust5 from 1_Challan_tb c,1_Challan_Other_tb co where c.Challan_No=co.Challan_No"
+            cmd.CommandText = "select c.Customer_ID,c.Challan_No,c.Challan_Dt,c.Order_No,c.Ord_Dt,c.Challan_Tot_Amt,c.RepId,c.InvYear,c.Challan_Cust1,c.Challan_Cust2,c.Challan_Cust3,c.Challan_Cust4,c.Chl_Notes, co.Prod_iD,co.Prod_Rel_Id,co.Qty,co.Unit_Id ,co.Per ,co.Rate,co.Challan_Amt,co.Challan_Wdth,co.Challan_Height,co.Challan_Depth,co.Challan_Length,co.Challan_Cust1,co.Challan_Cust2 ,co.Challan_Cust3 ,co.Challan_Cust4,co.Challan_Cust5 from 1_Challan_tb c,1_Challan_Other_tb co where c.Challan_No=co.Challan_No"
             dtadp.SelectCommand = cmd
             dtadp.Fill(dsEssdetl, "chln")
 
@@ -834,6 +834,31 @@ ChckCustExst:
 
         End Try
 
+    End Sub
+
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click, btnCancel.Click, picClose.Click
+        Me.Close()
+    End Sub
+
+    Dim IsFormBeingDragged As Boolean = False
+    Dim MouseDownX As Integer
+    Dim MouseDownY As Integer
+    Private Sub pnlTop_MouseDown(sender As Object, e As MouseEventArgs) Handles pnlTop.MouseDown
+        If e.Button = MouseButtons.Left Then
+            IsFormBeingDragged = True
+            MouseDownX = e.X
+            MouseDownY = e.Y
+        End If
+    End Sub
+
+    Private Sub pnlTop_MouseMove(sender As Object, e As MouseEventArgs) Handles pnlTop.MouseMove
+        If IsFormBeingDragged Then
+            Me.Location = New Point(Me.Location.X + (e.X - MouseDownX), Me.Location.Y + (e.Y - MouseDownY))
+        End If
+    End Sub
+
+    Private Sub pnlTop_MouseUp(sender As Object, e As MouseEventArgs) Handles pnlTop.MouseUp
+        If e.Button = MouseButtons.Left Then IsFormBeingDragged = False
     End Sub
 
 End Class

@@ -1,0 +1,268 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmRegistration
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.Panel2 = New System.Windows.Forms.Panel()
+        Me.pnlTop = New System.Windows.Forms.Panel()
+        Me.picClose = New System.Windows.Forms.PictureBox()
+        Me.lblTitle = New System.Windows.Forms.Label()
+        Me.pnlBottom = New System.Windows.Forms.Panel()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.txtLicencee = New System.Windows.Forms.TextBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.txtProductKey = New System.Windows.Forms.TextBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.txtSerialKey = New System.Windows.Forms.TextBox()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.txtLicenceKey = New System.Windows.Forms.TextBox()
+        Me.btnRegister = New System.Windows.Forms.Button()
+        Me.btnCancel = New System.Windows.Forms.Button()
+        Me.Panel1.SuspendLayout()
+        Me.Panel2.SuspendLayout()
+        Me.pnlTop.SuspendLayout()
+        CType(Me.picClose, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Panel1
+        '
+        Me.Panel1.BackColor = System.Drawing.Color.DimGray
+        Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel1.Controls.Add(Me.Panel2)
+        Me.Panel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Panel1.Location = New System.Drawing.Point(0, 0)
+        Me.Panel1.Margin = New System.Windows.Forms.Padding(0)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(415, 360)
+        Me.Panel1.TabIndex = 1
+        '
+        'Panel2
+        '
+        Me.Panel2.BackColor = System.Drawing.Color.White
+        Me.Panel2.Controls.Add(Me.Label1)
+        Me.Panel2.Controls.Add(Me.txtLicencee)
+        Me.Panel2.Controls.Add(Me.Label2)
+        Me.Panel2.Controls.Add(Me.txtProductKey)
+        Me.Panel2.Controls.Add(Me.Label3)
+        Me.Panel2.Controls.Add(Me.txtSerialKey)
+        Me.Panel2.Controls.Add(Me.Label4)
+        Me.Panel2.Controls.Add(Me.txtLicenceKey)
+        Me.Panel2.Controls.Add(Me.btnRegister)
+        Me.Panel2.Controls.Add(Me.btnCancel)
+        Me.Panel2.Controls.Add(Me.pnlBottom)
+        Me.Panel2.Controls.Add(Me.pnlTop)
+        Me.Panel2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Panel2.Location = New System.Drawing.Point(0, 0)
+        Me.Panel2.Margin = New System.Windows.Forms.Padding(0)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(413, 358)
+        Me.Panel2.TabIndex = 0
+        '
+        'pnlTop
+        '
+        Me.pnlTop.BackgroundImage = My.Resources.Resources.Top415
+        Me.pnlTop.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.pnlTop.Controls.Add(Me.picClose)
+        Me.pnlTop.Controls.Add(Me.lblTitle)
+        Me.pnlTop.Cursor = System.Windows.Forms.Cursors.SizeAll
+        Me.pnlTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me.pnlTop.Location = New System.Drawing.Point(0, 0)
+        Me.pnlTop.Margin = New System.Windows.Forms.Padding(0)
+        Me.pnlTop.Name = "pnlTop"
+        Me.pnlTop.Size = New System.Drawing.Size(413, 55)
+        Me.pnlTop.TabIndex = 1182
+        '
+        'picClose
+        '
+        Me.picClose.BackColor = System.Drawing.Color.Transparent
+        Me.picClose.BackgroundImage = My.Resources.Resources.Close
+        Me.picClose.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.picClose.Location = New System.Drawing.Point(388, 0)
+        Me.picClose.Name = "picClose"
+        Me.picClose.Size = New System.Drawing.Size(23, 23)
+        Me.picClose.TabIndex = 1
+        Me.picClose.TabStop = False
+        '
+        'lblTitle
+        '
+        Me.lblTitle.AutoSize = True
+        Me.lblTitle.BackColor = System.Drawing.Color.Transparent
+        Me.lblTitle.Font = New System.Drawing.Font("Segoe UI", 14.25!)
+        Me.lblTitle.ForeColor = System.Drawing.Color.White
+        Me.lblTitle.Location = New System.Drawing.Point(12, 14)
+        Me.lblTitle.Name = "lblTitle"
+        Me.lblTitle.TabIndex = 2
+        Me.lblTitle.Text = "Register briteLio"
+        '
+        'pnlBottom
+        '
+        Me.pnlBottom.BackColor = System.Drawing.Color.White
+        Me.pnlBottom.BackgroundImage = My.Resources.Resources.bottom415
+        Me.pnlBottom.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.pnlBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.pnlBottom.Location = New System.Drawing.Point(0, 333)
+        Me.pnlBottom.Margin = New System.Windows.Forms.Padding(0)
+        Me.pnlBottom.Name = "pnlBottom"
+        Me.pnlBottom.Size = New System.Drawing.Size(413, 25)
+        Me.pnlBottom.TabIndex = 1231
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(CType(115, Byte), Integer), CType(CType(118, Byte), Integer))
+        Me.Label1.Location = New System.Drawing.Point(30, 80)
+        Me.Label1.Name = "Label1"
+        Me.Label1.TabIndex = 2
+        Me.Label1.Text = "Licensee :"
+        '
+        'txtLicencee
+        '
+        Me.txtLicencee.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.txtLicencee.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(CType(115, Byte), Integer), CType(CType(118, Byte), Integer))
+        Me.txtLicencee.Location = New System.Drawing.Point(150, 77)
+        Me.txtLicencee.Name = "txtLicencee"
+        Me.txtLicencee.Size = New System.Drawing.Size(230, 25)
+        Me.txtLicencee.TabIndex = 3
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(CType(115, Byte), Integer), CType(CType(118, Byte), Integer))
+        Me.Label2.Location = New System.Drawing.Point(30, 115)
+        Me.Label2.Name = "Label2"
+        Me.Label2.TabIndex = 4
+        Me.Label2.Text = "Product Key :"
+        '
+        'txtProductKey
+        '
+        Me.txtProductKey.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.txtProductKey.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(CType(115, Byte), Integer), CType(CType(118, Byte), Integer))
+        Me.txtProductKey.Location = New System.Drawing.Point(150, 112)
+        Me.txtProductKey.Name = "txtProductKey"
+        Me.txtProductKey.Size = New System.Drawing.Size(230, 25)
+        Me.txtProductKey.TabIndex = 5
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.Label3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(CType(115, Byte), Integer), CType(CType(118, Byte), Integer))
+        Me.Label3.Location = New System.Drawing.Point(30, 150)
+        Me.Label3.Name = "Label3"
+        Me.Label3.TabIndex = 6
+        Me.Label3.Text = "Serial Key :"
+        '
+        'txtSerialKey
+        '
+        Me.txtSerialKey.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.txtSerialKey.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(CType(115, Byte), Integer), CType(CType(118, Byte), Integer))
+        Me.txtSerialKey.Location = New System.Drawing.Point(150, 147)
+        Me.txtSerialKey.Name = "txtSerialKey"
+        Me.txtSerialKey.Size = New System.Drawing.Size(230, 25)
+        Me.txtSerialKey.TabIndex = 7
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.Label4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(CType(115, Byte), Integer), CType(CType(118, Byte), Integer))
+        Me.Label4.Location = New System.Drawing.Point(30, 185)
+        Me.Label4.Name = "Label4"
+        Me.Label4.TabIndex = 8
+        Me.Label4.Text = "Licence Key :"
+        '
+        'txtLicenceKey
+        '
+        Me.txtLicenceKey.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.txtLicenceKey.ForeColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(CType(115, Byte), Integer), CType(CType(118, Byte), Integer))
+        Me.txtLicenceKey.Location = New System.Drawing.Point(150, 182)
+        Me.txtLicenceKey.Name = "txtLicenceKey"
+        Me.txtLicenceKey.Size = New System.Drawing.Size(230, 25)
+        Me.txtLicenceKey.TabIndex = 9
+        '
+        'btnRegister
+        '
+        Me.btnRegister.BackColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(CType(115, Byte), Integer), CType(CType(118, Byte), Integer))
+        Me.btnRegister.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnRegister.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.btnRegister.ForeColor = System.Drawing.Color.White
+        Me.btnRegister.Location = New System.Drawing.Point(118, 260)
+        Me.btnRegister.Name = "btnRegister"
+        Me.btnRegister.Size = New System.Drawing.Size(80, 30)
+        Me.btnRegister.TabIndex = 10
+        Me.btnRegister.Text = "Register"
+        Me.btnRegister.UseVisualStyleBackColor = False
+        '
+        'btnCancel
+        '
+        Me.btnCancel.BackColor = System.Drawing.Color.FromArgb(CType(CType(114, Byte), Integer), CType(CType(115, Byte), Integer), CType(CType(118, Byte), Integer))
+        Me.btnCancel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.btnCancel.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.btnCancel.ForeColor = System.Drawing.Color.White
+        Me.btnCancel.Location = New System.Drawing.Point(211, 260)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(80, 30)
+        Me.btnCancel.TabIndex = 11
+        Me.btnCancel.Text = "Cancel"
+        Me.btnCancel.UseVisualStyleBackColor = False
+        '
+        'frmRegistration
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.CancelButton = Me.btnCancel
+        Me.ClientSize = New System.Drawing.Size(415, 360)
+        Me.Controls.Add(Me.Panel1)
+        Me.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.KeyPreview = True
+        Me.Name = "frmRegistration"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Register briteLio"
+        Me.Panel1.ResumeLayout(False)
+        Me.Panel2.ResumeLayout(False)
+        Me.Panel2.PerformLayout()
+        Me.pnlTop.ResumeLayout(False)
+        Me.pnlTop.PerformLayout()
+        CType(Me.picClose, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents pnlTop As System.Windows.Forms.Panel
+    Friend WithEvents picClose As System.Windows.Forms.PictureBox
+    Friend WithEvents lblTitle As System.Windows.Forms.Label
+    Friend WithEvents pnlBottom As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtLicencee As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtProductKey As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtSerialKey As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtLicenceKey As System.Windows.Forms.TextBox
+    Friend WithEvents btnRegister As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+End Class
