@@ -400,7 +400,7 @@ Partial Public Class frmContractorDtls
         End If
     End Sub
 
-    Private Sub txtEmail_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtEmail_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEmail.Leave
 
         Dim strEmail As String = txtEmail.Text
 
@@ -423,4 +423,92 @@ Partial Public Class frmContractorDtls
         End If
     End Sub
 
+    ''' <summary>
+    ''' Adds the contractor or worker when strID is empty, otherwise updates row strID. The name
+    ''' must be filled and unique. The form closes after saving.
+    ''' </summary>
+    Private Sub Save()
+        Dim sqlCmd As New OleDb.OleDbCommand
+        Dim iMstrID, iMstrID2 As Integer
+        frmMessgage.strMsgType = "Info"
+        frmMessgage.strMsgButton = "Diff"
+        frmMessgage.btnClose.Visible = False
+        frmMessgage.btnOk.Visible = True
+        frmMessgage.btnOk.Text = "Ok"
+        If isBlank(txtName.Text) Then
+            frmMessgage.lblMessage.Text = "Please Enter " & lblCmpNm.Text
+            frmMessgage.ShowDialog(Me)
+            txtName.Select()
+            Exit Sub
+        End If
+        If isNoPresent("Vendor_Id", "VendorType_Dtls", "Vendor_Name='" & StrQuoteReplace(Trim(txtName.Text)) & "' and Vendor_Id<>" & Val(strID)) Then
+            frmMessgage.lblMessage.Text = lblCmpNm.Text & " Already Exist"
+            frmMessgage.ShowDialog(Me)
+            txtName.Select()
+            Exit Sub
+        End If
+        iMstrID = getMasterCityID(cmbCity1.Text, cmbState1.Text, cmbCountry1.Text)
+        iMstrID2 = getMasterCityID(cmbCity2.Text, cmbState2.Text, cmbCountry2.Text)
+        Try
+            If Not con.State = ConnectionState.Closed Then : con.Close() : End If
+            con.Open()
+            sqlCmd.Connection = con
+            If strID = "" Then
+                sqlCmd.CommandText = "insert into VendorType_Dtls(Vendor_Name,Vendor_Code,Vendor_Type,Vendor_AddressB1,Vendor_AddressB2,Vendor_AddressB3,Vendor_AddressS1," & _
+                    "Vendor_AddressS2,Vendor_AddressS3,Vendor_Tele1,Vendor_Tele2,Vendor_Tele3,Vendor_Tele4,Vendor_Mob1,Vendor_Mob2,Vendor_Email1,Vendor_Email2," & _
+                    "Vendor_Website,Vendor_VATNo,Vendor_CSTNo,Vendor_ECCNo,Vendor_STNo,Pincode,Pincode2,Vendor_PanNo,Vendor_LBTNo,Kind_Attention,Vendor_ExEnable," & _
+                    "Master_ID,Master_ID2,CreatedBy,CreationDate) values(?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?," & strCurrDate & ")"
+            Else
+                sqlCmd.CommandText = "update VendorType_Dtls set Vendor_Name=?,Vendor_Code=?,Vendor_Type=?,Vendor_AddressB1=?,Vendor_AddressB2=?,Vendor_AddressB3=?," & _
+                    "Vendor_AddressS1=?,Vendor_AddressS2=?,Vendor_AddressS3=?,Vendor_Tele1=?,Vendor_Tele2=?,Vendor_Tele3=?,Vendor_Tele4=?,Vendor_Mob1=?,Vendor_Mob2=?," & _
+                    "Vendor_Email1=?,Vendor_Email2=?,Vendor_Website=?,Vendor_VATNo=?,Vendor_CSTNo=?,Vendor_ECCNo=?,Vendor_STNo=?,Pincode=?,Pincode2=?,Vendor_PanNo=?," & _
+                    "Vendor_LBTNo=?,Kind_Attention=?,Vendor_ExEnable=?,Master_ID=?,Master_ID2=? where Vendor_Id=?"
+            End If
+            ' The ? marks are bound by position, in the column order above.
+            With sqlCmd.Parameters
+                .AddWithValue("@Vendor_Name", Trim(txtName.Text))
+                .AddWithValue("@Vendor_Code", cmbCode.Text)
+                .AddWithValue("@Vendor_Type", cmbType.Text)
+                .AddWithValue("@AddressB1", txtAddr11.Text)
+                .AddWithValue("@AddressB2", txtAddr12.Text)
+                .AddWithValue("@AddressB3", txtAddr13.Text)
+                .AddWithValue("@AddressS1", txtAddr21.Text)
+                .AddWithValue("@AddressS2", txtAddr22.Text)
+                .AddWithValue("@AddressS3", txtAddr23.Text)
+                .AddWithValue("@Tele1", txtTeleNo1.Text)
+                .AddWithValue("@Tele2", txtTeleNo2.Text)
+                .AddWithValue("@Tele3", txtTeleNo3.Text)
+                .AddWithValue("@Tele4", txtTeleNo4.Text)
+                .AddWithValue("@Mob1", txtMobNo.Text)
+                .AddWithValue("@Mob2", txtMobNo2.Text)
+                .AddWithValue("@Email1", txtEmail.Text)
+                .AddWithValue("@Email2", txtEmail2.Text)
+                .AddWithValue("@Website", txtWebsite.Text)
+                .AddWithValue("@VATNo", txtVATNo.Text)
+                .AddWithValue("@CSTNo", txtCSTNo.Text)
+                .AddWithValue("@ECCNo", txtECCNo.Text)
+                .AddWithValue("@STNo", txtSTNo.Text)
+                .AddWithValue("@Pincode", txtPincode.Text)
+                .AddWithValue("@Pincode2", txtPincode2.Text)
+                .AddWithValue("@PanNo", txtPan.Text)
+                .AddWithValue("@LBTNo", txtLbt.Text)
+                .AddWithValue("@Kind_Attention", txtKindAtt.Text)
+                .AddWithValue("@ExEnable", IIf(chkExcise.Checked, "Y", "N"))
+                .AddWithValue("@Master_ID", iMstrID)
+                .AddWithValue("@Master_ID2", iMstrID2)
+                If strID = "" Then
+                    .AddWithValue("@CreatedBy", Val(strLoginID))
+                Else
+                    .AddWithValue("@Vendor_Id", Val(strID))
+                End If
+            End With
+            sqlCmd.ExecuteNonQuery()
+            con.Close()
+            frmDone.ShowDialog(Me)
+            Me.Close()
+        Catch ex As Exception
+            con.Close()
+            writeinLog("Error in Saving Contractor Data - " & ex.Message)
+        End Try
+    End Sub
 End Class

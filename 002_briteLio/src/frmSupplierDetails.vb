@@ -204,6 +204,8 @@ Partial Public Class frmSupplierDetails
         ' before Load.
         clear()
         Refershdata()
+        ' A name typed in a document that has no supplier yet comes in through strCustNM.
+        If strID = "" And strCustNM <> "" Then txtName.Text = strCustNM
 
         Try
             Dim i, j As Integer
@@ -322,7 +324,7 @@ Partial Public Class frmSupplierDetails
             End Try
         End If
     End Sub
-    Private Sub txtEmail_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtEmail_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEmail.Leave
         Dim eml As String = txtEmail.Text
         If eml = "" Then
             frmMessgage.strMsgType = "Info"
@@ -358,5 +360,110 @@ Partial Public Class frmSupplierDetails
             txtGST.Text = ""
             txtGST.Enabled = True
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Adds the supplier when strID is empty, otherwise updates row strID. The name must be filled
+    ''' and unique, because the documents look suppliers up by name. The form closes after saving.
+    ''' </summary>
+    Private Sub Save()
+        Dim sqlCmd As New OleDbCommand
+        Dim iMstrID, iMstrID2 As Integer
+        frmMessgage.strMsgType = "Info"
+        frmMessgage.strMsgButton = "Diff"
+        frmMessgage.btnClose.Visible = False
+        frmMessgage.btnOk.Visible = True
+        frmMessgage.btnOk.Text = "Ok"
+        If isBlank(txtName.Text) Then
+            frmMessgage.lblMessage.Text = "Please Enter Supplier Name"
+            frmMessgage.ShowDialog(Me)
+            TabControl1.SelectedTab = TabControl1.TabPages(0)
+            txtName.Select()
+            Exit Sub
+        End If
+        If isNoPresent("Supplier_Id", "Supplier_Details_tb", "Supplier_Name='" & StrQuoteReplace(Trim(txtName.Text)) & "' and Supplier_Id<>" & Val(strID)) Then
+            frmMessgage.lblMessage.Text = "Supplier Name Already Exist"
+            frmMessgage.ShowDialog(Me)
+            TabControl1.SelectedTab = TabControl1.TabPages(0)
+            txtName.Select()
+            Exit Sub
+        End If
+        iMstrID = getMasterCityID(cmbCity1.Text, cmbState1.Text, cmbCountry1.Text)
+        iMstrID2 = getMasterCityID(cmbCity2.Text, cmbState2.Text, cmbCountry2.Text)
+        Try
+            If con.State <> ConnectionState.Closed Then con.Close()
+            con.Open()
+            sqlCmd.Connection = con
+            If strID = "" Then
+                sqlCmd.CommandText = "insert into Supplier_Details_tb(Supplier_Name,Kind_Attention,Supplier_AddressB1,Supplier_AddressB2,Supplier_AddressB3,Supplier_AddressS1," & _
+                    "Supplier_AddressS2,Supplier_AddressS3,Master_ID,Master_ID2,Supplier_Tele1,Supplier_Tele2,Supplier_Tele3,Supplier_Tele4,Supplier_Mob1,Supplier_Mob2," & _
+                    "Supplier_Email1,Supplier_Email2,Pincode,Pincode2,Supplier_Website,Supplier_PAN_No,Supplier_GST_NO,Supplier_GSTApplicable,CreatedBy,CreationDate)" & _
+                    " values(?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?," & strCurrDate & ")"
+            Else
+                sqlCmd.CommandText = "update Supplier_Details_tb set Supplier_Name=?,Kind_Attention=?,Supplier_AddressB1=?,Supplier_AddressB2=?,Supplier_AddressB3=?," & _
+                    "Supplier_AddressS1=?,Supplier_AddressS2=?,Supplier_AddressS3=?,Master_ID=?,Master_ID2=?,Supplier_Tele1=?,Supplier_Tele2=?,Supplier_Tele3=?," & _
+                    "Supplier_Tele4=?,Supplier_Mob1=?,Supplier_Mob2=?,Supplier_Email1=?,Supplier_Email2=?,Pincode=?,Pincode2=?,Supplier_Website=?,Supplier_PAN_No=?," & _
+                    "Supplier_GST_NO=?,Supplier_GSTApplicable=? where Supplier_Id=?"
+            End If
+            ' OleDb binds the ? marks by position, so the values follow the column order above.
+            With sqlCmd.Parameters
+                .AddWithValue("@Name", Trim(txtName.Text))
+                .AddWithValue("@Kind_Attention", txtKindAtt.Text)
+                .AddWithValue("@AddressB1", txtAddr11.Text)
+                .AddWithValue("@AddressB2", txtAddr12.Text)
+                .AddWithValue("@AddressB3", txtAddr13.Text)
+                .AddWithValue("@AddressS1", txtAddr21.Text)
+                .AddWithValue("@AddressS2", txtAddr22.Text)
+                .AddWithValue("@AddressS3", txtAddr23.Text)
+                .AddWithValue("@Master_ID", iMstrID)
+                .AddWithValue("@Master_ID2", iMstrID2)
+                .AddWithValue("@Tele1", txtTeleNo1.Text)
+                .AddWithValue("@Tele2", txtTeleNo2.Text)
+                .AddWithValue("@Tele3", txtTeleNo3.Text)
+                .AddWithValue("@Tele4", txtTeleNo4.Text)
+                .AddWithValue("@Mob1", txtMobNo.Text)
+                .AddWithValue("@Mob2", txtMobNo2.Text)
+                .AddWithValue("@Email1", txtEmail.Text)
+                .AddWithValue("@Email2", txtEmail2.Text)
+                .AddWithValue("@Pincode", txtPincode.Text)
+                .AddWithValue("@Pincode2", txtPincode2.Text)
+                .AddWithValue("@Website", txtWebsite.Text)
+                .AddWithValue("@PAN_No", txtPan.Text)
+                .AddWithValue("@GST_NO", txtGST.Text)
+                .AddWithValue("@GSTApplicable", chkGST.Checked.ToString)
+                If strID = "" Then
+                    .AddWithValue("@CreatedBy", Val(strLoginID))
+                Else
+                    .AddWithValue("@Supplier_Id", Val(strID))
+                End If
+            End With
+            sqlCmd.ExecuteNonQuery()
+            con.Close()
+            frmDone.ShowDialog(Me)
+            refreshCaller()
+            Me.Close()
+        Catch ex As Exception
+            con.Close()
+            writeinLog("Error in Saving Supplier Data - " & ex.Message())
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The purchase order, GRN and debit note forms fill their supplier name list once; the saved
+    ''' name is put in the list of the form that opened this. Setting the text raises the caller's
+    ''' supplier lookup.
+    ''' </summary>
+    Private Sub refreshCaller()
+        Dim cmbSup As ComboBox = Nothing
+        If TypeOf Me.Owner Is frmPurchase_Dtls Then
+            cmbSup = DirectCast(Me.Owner, frmPurchase_Dtls).cmbCustNM
+        ElseIf TypeOf Me.Owner Is frmGRNDetails Then
+            cmbSup = DirectCast(Me.Owner, frmGRNDetails).cmbCustNM
+        ElseIf TypeOf Me.Owner Is frmDebitNote Then
+            cmbSup = DirectCast(Me.Owner, frmDebitNote).cmbCustNM
+        End If
+        If cmbSup Is Nothing Then Exit Sub
+        comboFill(cmbSup, "Supplier_Name", "Supplier_Details_tb", "")
+        cmbSup.Text = Trim(txtName.Text)
     End Sub
 End Class
