@@ -422,7 +422,7 @@ Partial Public Class frmAddNewUser
 #End Region
 
 #Region "Button Save & Close"
-    Private Sub picSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picSave.Click, SaveToolStripMenuItem.Click
+    Private Sub picSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picSave.Click, SaveToolStripMenuItem.Click, SaveCloseToolStripMenuItem.Click
         savedata()
     End Sub
     Private Sub btnChPass_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnChPass.Click
@@ -458,4 +458,96 @@ Partial Public Class frmAddNewUser
     End Sub
 #End Region
 
+#Region "Save"
+    ''' <summary>
+    ''' Saves the login (User_List_tb) and the personal details (Personal_tb, one row per UserID),
+    ''' in the column order that Load reads them back. A new user needs a unique login name and the
+    ''' password typed twice; editing keeps the password, which frmChangePassWord changes.
+    ''' </summary>
+    Private Sub savedata()
+        Dim cmdSave As New OleDbCommand
+        Dim tnx As OleDbTransaction = Nothing
+        Dim strMsg As String = ""
+        If isBlank(txtLoginNM.Text) Then
+            strMsg = "Please Enter User Name"
+        ElseIf strEdit <> "Edit" And isBlank(txtPassWD.Text) Then
+            strMsg = "Please Enter Password"
+        ElseIf strEdit <> "Edit" And txtPassWD.Text <> txtRePW.Text Then
+            strMsg = "Password and Retype Password do not match"
+        ElseIf cmbLoginStat.Text = "" Or cmbLoginTyp.Text = "" Then
+            strMsg = "Please Select User Status and User Type"
+        ElseIf isNoPresent("UserID", "User_List_tb", "User_Name='" & StrQuoteReplace(Trim(txtLoginNM.Text)) & "' and UserID<>" & Val(IIf(strEdit = "Edit", strUID, "0"))) Then
+            strMsg = "User Name already taken"
+        End If
+        If strMsg <> "" Then
+            frmMessgage.strMsgType = "Info"
+            frmMessgage.strMsgButton = "Diff"
+            frmMessgage.btnClose.Visible = False
+            frmMessgage.btnOk.Visible = True
+            frmMessgage.btnOk.Text = "Ok"
+            frmMessgage.lblMessage.Text = strMsg
+            frmMessgage.ShowDialog(Me)
+            TabControl1.SelectedTab = TabControl1.TabPages(0)
+            txtLoginNM.Select()
+            Exit Sub
+        End If
+        Try
+            If con.State <> ConnectionState.Closed Then con.Close()
+            con.Open()
+            tnx = con.BeginTransaction
+            cmdSave.Connection = con
+            cmdSave.Transaction = tnx
+            If strEdit = "Edit" Then
+                cmdSave.CommandText = "update User_List_tb set User_Name=?,User_Status=?,User_Type=?,UpdatedBy=?,UpdationDate=" & strCurrDate & " where UserID=?"
+                cmdSave.Parameters.AddWithValue("@User_Name", Trim(txtLoginNM.Text))
+                cmdSave.Parameters.AddWithValue("@User_Status", cmbLoginStat.Text)
+                cmdSave.Parameters.AddWithValue("@User_Type", cmbLoginTyp.Text)
+                cmdSave.Parameters.AddWithValue("@UpdatedBy", Val(strLoginID))
+                cmdSave.Parameters.AddWithValue("@UserID", Val(strUID))
+                cmdSave.ExecuteNonQuery()
+            Else
+                cmdSave.CommandText = "insert into User_List_tb(User_Name,User_Password,User_Status,User_Type,CreatedBy,CreationDate) values(?,?,?,?,?," & strCurrDate & ")"
+                cmdSave.Parameters.AddWithValue("@User_Name", Trim(txtLoginNM.Text))
+                cmdSave.Parameters.AddWithValue("@User_Password", txtPassWD.Text)
+                cmdSave.Parameters.AddWithValue("@User_Status", cmbLoginStat.Text)
+                cmdSave.Parameters.AddWithValue("@User_Type", cmbLoginTyp.Text)
+                cmdSave.Parameters.AddWithValue("@CreatedBy", Val(strLoginID))
+                cmdSave.ExecuteNonQuery()
+                cmdSave.CommandText = "select max(UserID) from User_List_tb where User_Name=?"
+                cmdSave.Parameters.Clear()
+                cmdSave.Parameters.AddWithValue("@User_Name", Trim(txtLoginNM.Text))
+                strUID = cmdSave.ExecuteScalar().ToString
+            End If
+            ' The personal row is written anew, so an edit of a user without one also gets it.
+            cmdSave.CommandText = "delete from Personal_tb where UserID=?"
+            cmdSave.Parameters.Clear()
+            cmdSave.Parameters.AddWithValue("@UserID", Val(strUID))
+            cmdSave.ExecuteNonQuery()
+            cmdSave.CommandText = "insert into Personal_tb(UserID,Person_FirstName,Person_MiddleName,Person_LastName,Person_DOB,Person_Address,Person_City," & _
+                "Person_Telephone,Person_Mobile,Person_Gender,Person_Pincode,Email_ID) values(?,?,?,?,?,?,?,?,?,?,?,?)"
+            cmdSave.Parameters.Clear()
+            cmdSave.Parameters.AddWithValue("@UserID", Val(strUID))
+            cmdSave.Parameters.AddWithValue("@FirstName", txtFirstNM.Text)
+            cmdSave.Parameters.AddWithValue("@MiddleName", txtMiddlNM.Text)
+            cmdSave.Parameters.AddWithValue("@LastName", txtLastNM.Text)
+            cmdSave.Parameters.AddWithValue("@DOB", dtpDOB.Value.Date)
+            cmdSave.Parameters.AddWithValue("@Address", txtAdd1.Text)
+            cmdSave.Parameters.AddWithValue("@City", cmbCity.Text)
+            cmdSave.Parameters.AddWithValue("@Telephone", txtTele.Text)
+            cmdSave.Parameters.AddWithValue("@Mobile", txtMob.Text)
+            cmdSave.Parameters.AddWithValue("@Gender", cmbGender.Text)
+            cmdSave.Parameters.AddWithValue("@Pincode", txtPinCode.Text)
+            cmdSave.Parameters.AddWithValue("@Email_ID", txtEmail.Text)
+            cmdSave.ExecuteNonQuery()
+            tnx.Commit()
+            con.Close()
+            frmDone.ShowDialog(Me)
+            Me.Close()
+        Catch ex As Exception
+            If tnx IsNot Nothing Then tnx.Rollback()
+            con.Close()
+            writeinLog("Error in Saving User - " & ex.Message)
+        End Try
+    End Sub
+#End Region
 End Class
