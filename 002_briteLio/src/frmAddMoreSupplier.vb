@@ -46,7 +46,7 @@ Public Class frmAddMoreSupplier
     End Sub
 #End Region
 
-    Private Sub picClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClos.Click
+    Private Sub picClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClos.Click, picClose.Click
         If strAllwEsc = "True" Then Exit Sub
         Me.Close()
     End Sub
@@ -62,17 +62,25 @@ Public Class frmAddMoreSupplier
     End Sub
     Private Sub frmAddMoreSupplier_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CmbAutoCompleteMode(Me.cmbSupp)
-        comboFill(Me.cmbSupp, "Supplier_Name", "Supplier_Dtls", "")
+        comboFill(Me.cmbSupp, "Supplier_Name", "Supplier_Details_tb", "")
+        ' The list starts as the suppliers the calling product already has.
+        dgvSupp.Rows.Clear()
+        iCurRow = 13494
+        If TypeOf Me.Owner Is frmProductDetails Then
+            For Each dgvRow As DataGridViewRow In DirectCast(Me.Owner, frmProductDetails).dgvSupRate.Rows
+                Me.dgvSupp.Rows.Add(dgvRow.Cells(0).Value, dgvRow.Cells(1).Value, strUniqueId)
+            Next
+        End If
     End Sub
 
     Private Sub cmbProdNM_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSupp.SelectedIndexChanged
         ' The supplier name is put inside the SQL text, so it is trimmed and passed through
         ' StrQuoteReplace first.
-        Me.lblSupId.Text = GetValuefromID("Supplier_Id", "Supplier_Dtls", "Supplier_Name='" & StrQuoteReplace(Trim(cmbSupp.Text)) & "'")
+        Me.lblSupId.Text = GetValuefromID("Supplier_Id", "Supplier_Details_tb", "Supplier_Name='" & StrQuoteReplace(Trim(cmbSupp.Text)) & "'")
 
     End Sub
 
-    Private Sub btnAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnAdd.Click
+    Private Sub btnAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnAdd.Click, AddToolStripMenuItem.Click
         If isBlank(cmbSupp.Text) = True Then
             Exit Sub
         End If
@@ -104,5 +112,23 @@ Public Class frmAddMoreSupplier
 
         End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' Hands the list back to the product form that opened this dialog, which keeps the rates of
+    ''' suppliers it already had.
+    ''' </summary>
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click, SaveToolStripMenuItem.Click
+        If TypeOf Me.Owner Is frmProductDetails Then
+            DirectCast(Me.Owner, frmProductDetails).setSuppliers(dgvSupp)
+        End If
+        Me.Close()
+    End Sub
+
+    Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
+        If dgvSupp.CurrentRow Is Nothing Then Exit Sub
+        dgvSupp.Rows.Remove(dgvSupp.CurrentRow)
+        iCurRow = 13494
+        cmbSupp.Text = ""
     End Sub
 End Class

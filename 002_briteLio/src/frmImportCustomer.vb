@@ -203,7 +203,7 @@ Public Class frmImportCustomer
                         StrQuoteReplace(dgvDetails.Item(18, kounterLoop).Value.ToString) & "','" & StrQuoteReplace(dgvDetails.Item(19, kounterLoop).Value.ToString) & "','" & _
                         StrQuoteReplace(dgvDetails.Item(20, kounterLoop).Value.ToString) & "','" & StrQuoteReplace(dgvDetails.Item(21, kounterLoop).Value.ToString) & "','" & _
                         StrQuoteReplace(dgvDetails.Item(22, kounterLoop).Value.ToString) & "','','" & _
-                        StrQuoteReplace(dgvDetails.Item(23, kounterLoop).Value.ToString) & "','" & Val(dgvDetails.Item(24, kounterLoop).Value.ToString) & "','False'," & strLoginID & " , " & strCurrDate & ")"
+                        StrQuoteReplace(dgvDetails.Item(23, kounterLoop).Value.ToString) & "','" & StrQuoteReplace(dgvDetails.Item(24, kounterLoop).Value.ToString) & "','False'," & strLoginID & " , " & strCurrDate & ")"
                     Else 'Supplier
                         ' Any type other than "Customer" or "Unit" lands here, using the same
                         ' column layout.
@@ -221,7 +221,7 @@ Public Class frmImportCustomer
                        StrQuoteReplace(dgvDetails.Item(18, kounterLoop).Value.ToString) & "','" & StrQuoteReplace(dgvDetails.Item(19, kounterLoop).Value.ToString) & "','" & _
                        StrQuoteReplace(dgvDetails.Item(20, kounterLoop).Value.ToString) & "','" & StrQuoteReplace(dgvDetails.Item(21, kounterLoop).Value.ToString) & "','" & _
                        StrQuoteReplace(dgvDetails.Item(22, kounterLoop).Value.ToString) & "','','" & _
-                       StrQuoteReplace(dgvDetails.Item(23, kounterLoop).Value.ToString) & "','" & Val(dgvDetails.Item(24, kounterLoop).Value.ToString) & "','False'," & strLoginID & " , " & strCurrDate & ")"
+                       StrQuoteReplace(dgvDetails.Item(23, kounterLoop).Value.ToString) & "','" & StrQuoteReplace(dgvDetails.Item(24, kounterLoop).Value.ToString) & "','False'," & strLoginID & " , " & strCurrDate & ")"
                     End If
                     ' Each row is its own insert. If a row throws, the catch ends the loop and the
                     ' rows already inserted stay.
@@ -252,5 +252,9 @@ Public Class frmImportCustomer
                 .ShowDialog(Me)
             End With
         End Try
+    End Sub
+
+    Private Sub picClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picClose.Click, btnClose.Click, btnCancel.Click
+        Me.Close()
     End Sub
 End Class
