@@ -342,7 +342,7 @@ Partial Public Class frmNewMain
                     CmDtls.Parameters.Clear()
                     ' Parameters are positional, so the year value must be added before the user
                     ' id.
-                    CmDtls.CommandText = "Update Working_dates set wrk_dts=? where UserId=?"
+                    CmDtls.CommandText = "Update Working_dates set wrk_dts=? where User_Id=?"
                     CmDtls.Parameters.AddWithValue("?", strEndYr)
                     CmDtls.Parameters.AddWithValue("?", strLoginID)
                     CmDtls.ExecuteNonQuery()

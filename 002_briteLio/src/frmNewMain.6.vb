@@ -510,7 +510,7 @@ Partial Public Class frmNewMain
             frmSupplierList.ShowDialog(Me)
         End If
     End Sub
-    Private Sub AddNewContrToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddNewContrToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNewContrToolStripMenuItem2.Click
         If bVend = True Or bVendEdit = True Then
             frmContractorDtls.lblSup.Text = "Add New Contractor"
             frmContractorDtls.strMode = ""
@@ -521,7 +521,7 @@ Partial Public Class frmNewMain
         End If
     End Sub
 
-    Private Sub ContractorListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ContractorListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContractorListToolStripMenuItem.Click
         If bVendEdit = True Or bVend = True Or bVendDel = True Or bVendList = True Then
             frmContractorList.lblTitle.Text = "Contractor List"
             frmContractorList.ShowDialog(Me)
@@ -549,7 +549,7 @@ Partial Public Class frmNewMain
         getReportOpen("Supplier Ph. Book")
     End Sub
 
-    Private Sub ContractorPhBookToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ContractorPhBookToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContractorPhBookToolStripMenuItem.Click
         getReportOpen("Contractor Ph. Book")
     End Sub
 
@@ -557,7 +557,7 @@ Partial Public Class frmNewMain
         frmSMTP.ShowDialog(Me)
     End Sub
 
-    Private Sub AddNewToolStripMenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddNewToolStripMenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNewToolStripMenuItem8.Click
         If bWorker = True Or bWorkerEdit = True Then
             frmContractorDtls.lblSup.Text = "Add New Worker"
             frmContractorDtls.strMode = ""

@@ -24,7 +24,7 @@ Partial Public Class frmNewMain
 
     'Worker Click
 
-    Private Sub WorkerListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub WorkerListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WorkerListToolStripMenuItem.Click
 
         ' Any one of the four vendor flags is enough to open the list.
         If bVendEdit = True Or bVend = True Or bVendDel = True Or bVendList = True Then
@@ -626,5 +626,9 @@ Partial Public Class frmNewMain
 
     Private Sub ImportCustomerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportCustomerToolStripMenuItem.Click
         frmImportCustomer.ShowDialog(Me)
+    End Sub
+
+    Private Sub btnRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegister.Click
+        frmRegistration.ShowDialog(Me)
     End Sub
 End Class

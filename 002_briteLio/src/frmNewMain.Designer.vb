@@ -18,6 +18,13 @@ Partial Class frmNewMain
         Me.AddNewCustToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CustomerLilstToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SupplierToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ContractorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.AddNewContrToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ContractorListToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.WorkerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.AddNewToolStripMenuItem8 = New System.Windows.Forms.ToolStripMenuItem
+        Me.WorkerListToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ContractorPhBookToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.AddNewSupToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SupplierListToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ProductDetailsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -218,7 +225,7 @@ Partial Class frmNewMain
         '
         'PartyToolStripMenuItem
         '
-        Me.PartyToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CustomerToolStripMenuItem, Me.SupplierToolStripMenuItem})
+        Me.PartyToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CustomerToolStripMenuItem, Me.SupplierToolStripMenuItem, Me.ContractorToolStripMenuItem, Me.WorkerToolStripMenuItem})
         Me.PartyToolStripMenuItem.Name = "PartyToolStripMenuItem"
         Me.PartyToolStripMenuItem.Size = New System.Drawing.Size(81, 20)
         Me.PartyToolStripMenuItem.Text = "Paty Master"
@@ -264,6 +271,44 @@ Partial Class frmNewMain
         Me.SupplierListToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Shift Or System.Windows.Forms.Keys.F8), System.Windows.Forms.Keys)
         Me.SupplierListToolStripMenuItem.Size = New System.Drawing.Size(189, 22)
         Me.SupplierListToolStripMenuItem.Text = "Supplier List"
+        '
+        'ContractorToolStripMenuItem
+        '
+        Me.ContractorToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddNewContrToolStripMenuItem2, Me.ContractorListToolStripMenuItem})
+        Me.ContractorToolStripMenuItem.Name = "ContractorToolStripMenuItem"
+        Me.ContractorToolStripMenuItem.Size = New System.Drawing.Size(126, 22)
+        Me.ContractorToolStripMenuItem.Text = "Contractor"
+        '
+        'AddNewContrToolStripMenuItem2
+        '
+        Me.AddNewContrToolStripMenuItem2.Name = "AddNewContrToolStripMenuItem2"
+        Me.AddNewContrToolStripMenuItem2.Size = New System.Drawing.Size(189, 22)
+        Me.AddNewContrToolStripMenuItem2.Text = "Add New"
+        '
+        'ContractorListToolStripMenuItem
+        '
+        Me.ContractorListToolStripMenuItem.Name = "ContractorListToolStripMenuItem"
+        Me.ContractorListToolStripMenuItem.Size = New System.Drawing.Size(189, 22)
+        Me.ContractorListToolStripMenuItem.Text = "Contractor List"
+        '
+        'WorkerToolStripMenuItem
+        '
+        Me.WorkerToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddNewToolStripMenuItem8, Me.WorkerListToolStripMenuItem})
+        Me.WorkerToolStripMenuItem.Name = "WorkerToolStripMenuItem"
+        Me.WorkerToolStripMenuItem.Size = New System.Drawing.Size(126, 22)
+        Me.WorkerToolStripMenuItem.Text = "Worker"
+        '
+        'AddNewToolStripMenuItem8
+        '
+        Me.AddNewToolStripMenuItem8.Name = "AddNewToolStripMenuItem8"
+        Me.AddNewToolStripMenuItem8.Size = New System.Drawing.Size(189, 22)
+        Me.AddNewToolStripMenuItem8.Text = "Add New"
+        '
+        'WorkerListToolStripMenuItem
+        '
+        Me.WorkerListToolStripMenuItem.Name = "WorkerListToolStripMenuItem"
+        Me.WorkerListToolStripMenuItem.Size = New System.Drawing.Size(189, 22)
+        Me.WorkerListToolStripMenuItem.Text = "Worker List"
         '
         'ProductDetailsToolStripMenuItem
         '
@@ -510,7 +555,7 @@ Partial Class frmNewMain
         '
         'ReportsToolStripMenuItem
         '
-        Me.ReportsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CustomerPhBookToolStripMenuItem, Me.SupplierPhBookToolStripMenuItem, Me.tlSepert1, Me.StockReportToolStripMenuItem, Me.LowLevelStockReportToolStripMenuItem, Me.tlSepert2, Me.PurchaseReportToolStripMenuItem, Me.PurchaseItemWiseReportToolStripMenuItem, Me.GRNReportToolStripMenuItem, Me.tlSepert3, Me.SalesReportToolStripMenuItem, Me.SalesItemWiseReportToolStripMenuItem, Me.tlSepert4, Me.SupplierPaymentToolStripMenuItem, Me.CustomerPaymentToolStripMenuItem, Me.tlSepert5, Me.MaterialPendingReportToolStripMenuItem, Me.ProductRankingReportToolStripMenuItem, Me.tlSepert6, Me.CustomerLedgerReportToolStripMenuItem, Me.SupplierLedgerReportToolStripMenuItem, Me.tlSepert7, Me.LiabilityReportToolStripMenuItem, Me.OutStandingReportToolStripMenuItem, Me.tlSepert8, Me.GSTR1ReportToolStripMenuItem})
+        Me.ReportsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CustomerPhBookToolStripMenuItem, Me.SupplierPhBookToolStripMenuItem, Me.ContractorPhBookToolStripMenuItem, Me.tlSepert1, Me.StockReportToolStripMenuItem, Me.LowLevelStockReportToolStripMenuItem, Me.tlSepert2, Me.PurchaseReportToolStripMenuItem, Me.PurchaseItemWiseReportToolStripMenuItem, Me.GRNReportToolStripMenuItem, Me.tlSepert3, Me.SalesReportToolStripMenuItem, Me.SalesItemWiseReportToolStripMenuItem, Me.tlSepert4, Me.SupplierPaymentToolStripMenuItem, Me.CustomerPaymentToolStripMenuItem, Me.tlSepert5, Me.MaterialPendingReportToolStripMenuItem, Me.ProductRankingReportToolStripMenuItem, Me.tlSepert6, Me.CustomerLedgerReportToolStripMenuItem, Me.SupplierLedgerReportToolStripMenuItem, Me.tlSepert7, Me.LiabilityReportToolStripMenuItem, Me.OutStandingReportToolStripMenuItem, Me.tlSepert8, Me.GSTR1ReportToolStripMenuItem})
         Me.ReportsToolStripMenuItem.Name = "ReportsToolStripMenuItem"
         Me.ReportsToolStripMenuItem.Size = New System.Drawing.Size(59, 20)
         Me.ReportsToolStripMenuItem.Text = "Reports"
@@ -520,6 +565,12 @@ Partial Class frmNewMain
         Me.CustomerPhBookToolStripMenuItem.Name = "CustomerPhBookToolStripMenuItem"
         Me.CustomerPhBookToolStripMenuItem.Size = New System.Drawing.Size(215, 22)
         Me.CustomerPhBookToolStripMenuItem.Text = "Customer Ph. Book"
+        '
+        'ContractorPhBookToolStripMenuItem
+        '
+        Me.ContractorPhBookToolStripMenuItem.Name = "ContractorPhBookToolStripMenuItem"
+        Me.ContractorPhBookToolStripMenuItem.Size = New System.Drawing.Size(215, 22)
+        Me.ContractorPhBookToolStripMenuItem.Text = "Contractor Ph. Book"
         '
         'SupplierPhBookToolStripMenuItem
         '
@@ -1605,4 +1656,11 @@ Partial Class frmNewMain
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents ContractorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddNewContrToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContractorListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WorkerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddNewToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WorkerListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContractorPhBookToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class
