@@ -1,5 +1,4 @@
 Imports System.Data.OleDb
-Imports WinJavaCompiler
 ''' <summary>
 ''' Licence entry, opened for a new licence or, with strPreRenew "Renew"/"PreRenew", for a renewal.
 ''' The key is checked the way frmNewMain.LicenceDtls checks a stored one, through
@@ -76,7 +75,7 @@ Public Class frmRegistration
     ''' </summary>
     Private Function isKeyValid() As Boolean
         Try
-            Dim JKey As New JKeyCompWin
+            Dim JKey As New WinJavaCompiler.JKeyCompWin
             Dim dtBuy As Date = Date.Today
             Dim strLicencee As String = Trim(txtLicencee.Text).Substring(0, 15)
             Dim strSerial As String = Trim(txtSerialKey.Text)
