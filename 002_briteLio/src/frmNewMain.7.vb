@@ -18,26 +18,13 @@ Partial Public Class frmNewMain
 
     Public Delegate Sub LoadDataMain()
 
-    ''' <summary>
-    ''' The field order and 16-bit widths follow the Win32 SYSTEMTIME layout.
-    ''' </summary>
-    Private Structure SYSTEMTIME
-        Public wYear As Short
-        Public wMonth As Short
-        Public wDayOfWeek As Short
-        Public wDay As Short
-        Public wHour As Short
-        Public wMinute As Short
-        Public wSecond As Short
-        Public wMilliseconds As Short
-    End Structure
 
 
 #Region "MAIN TOP MENU CLICKS"
 
     'Worker Click
 
-    Private Sub WorkerListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub WorkerListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WorkerListToolStripMenuItem.Click
 
         ' Any one of the four vendor flags is enough to open the list.
         If bVendEdit = True Or bVend = True Or bVendDel = True Or bVendList = True Then
@@ -639,5 +626,9 @@ Partial Public Class frmNewMain
 
     Private Sub ImportCustomerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportCustomerToolStripMenuItem.Click
         frmImportCustomer.ShowDialog(Me)
+    End Sub
+
+    Private Sub btnRegister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegister.Click
+        frmRegistration.ShowDialog(Me)
     End Sub
 End Class
