@@ -51,6 +51,10 @@ Public Class frmVoucherCancelList
         txtSearch.Select()
         search()
         If strPrintLst = "False" Then PrintToolStripMenuItem1.Enabled = False Else PrintToolStripMenuItem1.Enabled = True
+        ' Adding needs the voucher right of the type, cancelling its delete right.
+        Dim bCancel As Boolean = IIf(strType = "Sup", bSupVouDel, bCustVouDel)
+        picCancel.Visible = bCancel
+        DeleteToolStripMenuItem.Enabled = bCancel
         If strModeDtls = "TExp" Then
             picPrint.Visible = False
             picCancel.Visible = False

@@ -45,6 +45,12 @@ Public Class frmVoucherDetails
             lblParty.Text = "Customer Name :"
             lblDoc.Text = "Invoice No. :"
         End If
+        ' A voucher is saved only with the user's voucher right for the type.
+        Dim bRight As Boolean = IIf(strType = "Sup", bSupVou, bCustVou)
+        btnSave.Enabled = bRight
+        btnSavePri.Enabled = bRight
+        SaveToolStripMenuItem.Enabled = bRight
+        SavePrintToolStripMenuItem.Enabled = bRight
         AddHandler txtAmt.KeyPress, AddressOf Validation.txtValidationNum_KeyPress
         AddHandler txtTDS.KeyPress, AddressOf Validation.txtValidationNum_KeyPress
         cmbPayType.Items.Clear()

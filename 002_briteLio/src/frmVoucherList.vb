@@ -42,6 +42,13 @@ Public Class frmVoucherList
         txtSearch.Select()
         search()
         If strPrintLst = "False" Then PrintToolStripMenuItem1.Enabled = False Else PrintToolStripMenuItem1.Enabled = True
+        ' Adding needs the voucher right of the type, cancelling its delete right.
+        Dim bAdd As Boolean = IIf(strType = "Sup", bSupVou, bCustVou)
+        picAdd.Visible = bAdd
+        AddToolStripMenuItem.Enabled = bAdd
+        Dim bCancel As Boolean = IIf(strType = "Sup", bSupVouDel, bCustVouDel)
+        picCancel.Visible = bCancel
+        DeleteToolStripMenuItem.Enabled = bCancel
         If strModeDtls = "TExp" Then
             picPrint.Visible = False
             picCancel.Visible = False
