@@ -114,7 +114,7 @@ Partial Public Class frmNewMain
             strInvSignDtls = ds.Tables("Comp_dtls").Rows(0)("Inv_SignDtls").ToString
             strInvStripImgYN = ds.Tables("Comp_dtls").Rows(0)("Inv_Cmp_StrpYN").ToString
             strInvPrint = ds.Tables("Comp_dtls").Rows(0)("Inv_StationaryType").ToString
-            strInvPreFix = GetValuefromID("Inv_Prefix", "Invoice_No_Setting", "Inv_Setting_Year='" & strInvYear & "'")
+            strInvPreFix = GetValuefromID("Inv_Prefix", "Inv_No_Setting", "Inv_Setting_Year='" & strInvYear & "'")
             strInvPreYN = ds.Tables("Comp_dtls").Rows(0)("Inv_YrPreFix").ToString
             strInvCopyText1 = ds.Tables("Comp_dtls").Rows(0)("InvCopy1").ToString
             strInvCopyText2 = ds.Tables("Comp_dtls").Rows(0)("InvCopy2").ToString
@@ -151,7 +151,7 @@ Partial Public Class frmNewMain
             strCrdSignDtls = ds.Tables("Comp_dtls").Rows(0)("Crd_SignDtls").ToString
             strCrdStripImgYN = ds.Tables("Comp_dtls").Rows(0)("Crd_Cmp_StrpYN").ToString
             strCrdPrint = ds.Tables("Comp_dtls").Rows(0)("Crd_StationaryType").ToString
-            strCrdPreFix = GetValuefromID("Crd_Prefix", "CreditNote_Setting", "Crd_Setting_Year='" & strInvYear & "'")
+            strCrdPreFix = GetValuefromID("Crd_Prefix", "CreditNote_No_Setting", "Crd_Setting_Year='" & strInvYear & "'")
             strCrdPreYN = ds.Tables("Comp_dtls").Rows(0)("Crd_YrPreFix").ToString
             strCrdCopyText1 = ds.Tables("Comp_dtls").Rows(0)("CrdCopy1").ToString
             strCrdCopyText2 = ds.Tables("Comp_dtls").Rows(0)("CrdCopy2").ToString
@@ -164,9 +164,7 @@ Partial Public Class frmNewMain
             strDbtSignDtls = ds.Tables("Comp_dtls").Rows(0)("Dbt_SignDtls").ToString
             strDbtStripImgYN = ds.Tables("Comp_dtls").Rows(0)("Dbt_Cmp_StrpYN").ToString
             strDbtPrint = ds.Tables("Comp_dtls").Rows(0)("Dbt_StationaryType").ToString
-            ' Debit note prefixes are read from the same CreditNote_Setting table as credit notes,
-            ' keyed by their own year column.
-            strDbtPreFix = GetValuefromID("Dbt_Prefix", "CreditNote_Setting", "Dbt_Setting_Year='" & strInvYear & "'")
+            strDbtPreFix = GetValuefromID("Dbt_Prefix", "DebitNote_No_Setting", "Dbt_Setting_Year='" & strInvYear & "'")
             strDbtPreYN = ds.Tables("Comp_dtls").Rows(0)("Dbt_YrPreFix").ToString
             strDbtCopyText1 = ds.Tables("Comp_dtls").Rows(0)("DbtCopy1").ToString
             strDbtCopyText2 = ds.Tables("Comp_dtls").Rows(0)("DbtCopy2").ToString
