@@ -11,7 +11,7 @@ Partial Public Class frmCreditNote
     Friend WithEvents txtAdvance As System.Windows.Forms.TextBox
     Friend WithEvents txtBalance As System.Windows.Forms.TextBox
 
-    Private Sub txtParti_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtParti_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtParti.LostFocus
         cmbSize.Items.Clear()
         cmbSize.SelectedIndex = -1
         Dim strSize As String = ""

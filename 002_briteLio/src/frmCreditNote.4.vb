@@ -139,7 +139,7 @@ Partial Public Class frmCreditNote
 
     End Sub
 
-    Private Sub rdBilling_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rdBilling_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdBilling.CheckedChanged
         custDetails()
     End Sub
 
@@ -147,7 +147,7 @@ Partial Public Class frmCreditNote
     ''' Loads customer, dates and order number for the typed invoice number, then fills the
     ''' item-code and product-name lists for it. Errors here are shown to the user, not swallowed.
     ''' </summary>
-    Private Sub cmbInvNo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbInvNo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbInvNo.LostFocus
         If Trim(cmbInvNo.Text) <> "" Then
             Try
                 Dim AdapterPODsp2 As New OleDbDataAdapter
@@ -196,7 +196,7 @@ Partial Public Class frmCreditNote
     ''' Fills quantity, rate, product name and size for the item code typed against the current
     ''' invoice.
     ''' </summary>
-    Private Sub txtProdCode_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtProdCode_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtProdCode.LostFocus
 
         If txtProdCode.Text = "" Then
             Exit Sub

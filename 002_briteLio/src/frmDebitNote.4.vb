@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 Partial Public Class frmDebitNote
     Inherits System.Windows.Forms.Form
 
-    Private Sub txtParti_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtParti_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtParti.LostFocus
 
 
         cmbSize.Items.Clear()

@@ -154,7 +154,7 @@ Partial Public Class frmDebitNote
         End If
 
     End Sub
-    Private Sub rdBilling_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rdBilling_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdBilling.CheckedChanged
         custDetails()
     End Sub
 
@@ -162,7 +162,7 @@ Partial Public Class frmDebitNote
     ''' A blank or whitespace bill number does nothing. Otherwise this reads the goods-receipt
     ''' supplier and bill date, then limits the product list.
     ''' </summary>
-    Private Sub cmbInvNo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbInvNo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbBillNo.LostFocus
         If Trim(cmbBillNo.Text) <> "" Then
             Try
                 Dim dbAdap As New OleDbDataAdapter
