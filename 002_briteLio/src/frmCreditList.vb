@@ -229,6 +229,8 @@ Public Class frmCreditList
     End Sub
    
     Private Sub picAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picAdd.Click, AddToolStripMenuItem.Click
+        frmCreditNote.strFrom = "CrdList"
+        frmCreditNote.strType = strType
         frmCreditNote.strCrdNo = ""
         frmCreditNote.ShowDialog(Me)
     End Sub
@@ -248,6 +250,8 @@ Public Class frmCreditList
             ' "Please Select" message in the Catch.
             frmCreditNote.strCrdNo = dgvInv.Item(0, dgvInv.CurrentRow.Index).Value
             frmCreditNote.cmbInvNo.Enabled = False
+            frmCreditNote.strFrom = "CrdList"
+            frmCreditNote.strType = strType
 
             frmCreditNote.ShowDialog(Me)
         Catch ex As Exception
@@ -403,7 +407,19 @@ Public Class frmCreditList
         search()
     End Sub
 
+    ''' <summary>
+    ''' Opens the chosen credit note's print preview and makes its e-mail draft there, as the print
+    ''' form's Email button does.
+    ''' </summary>
     Private Sub EmailToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmailToolStripMenuItem.Click
+        If dgvInv.Rows.Count = 0 Then Exit Sub
+        Dim rpt As rptCreditNote = rptCreditNote
+        AddHandler rpt.Shown, AddressOf rptEmail_Shown
+        picPrint_Click(sender, e)
+        RemoveHandler rpt.Shown, AddressOf rptEmail_Shown
+    End Sub
 
+    Private Sub rptEmail_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+        DirectCast(sender, rptCreditNote).btnEmail.PerformClick()
     End Sub
 End Class

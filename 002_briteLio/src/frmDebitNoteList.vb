@@ -1,0 +1,362 @@
+Imports System.Data.OleDb
+
+Public Class frmDebitNoteList
+
+    Dim con As New OleDbConnection(constr)
+    Dim sqlSelect As New OleDbCommand
+    Public qry As String = ""
+    Dim IsFormBeingDragged As Boolean = False
+    Dim MouseDownX, MouseDownY As Integer
+    Friend strType As String = ""
+
+    Private Sub pnlTop_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlTop.MouseDown, Label1.MouseDown
+        If e.Button <> Windows.Forms.MouseButtons.Left Then
+            Exit Sub
+        End If
+        IsFormBeingDragged = True
+        MouseDownX = e.X
+        MouseDownY = e.Y
+    End Sub
+    Private Sub pnlTop_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlTop.MouseMove, Label1.MouseMove
+        If IsFormBeingDragged Then
+            Dim temp As Point = New Point
+            temp.X = Me.Location.X + (e.X - MouseDownX)
+            temp.Y = Me.Location.Y + (e.Y - MouseDownY)
+            Me.Location = temp
+            temp = Nothing
+        End If
+    End Sub
+    Private Sub pnlTop_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnlTop.MouseUp, Label1.MouseUp
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            IsFormBeingDragged = False
+        End If
+    End Sub
+
+    Sub fill()
+        Dim oSDA As New OleDbDataAdapter
+        Dim oDS As New DataSet
+        Dim strPrefix As String = ""
+        Dim i As Integer = 0
+        dgvInv.Rows.Clear()
+        Try
+            If con.State = ConnectionState.Open Then con.Close()
+            con.Open()
+            sqlSelect.Connection = con
+            sqlSelect.CommandText = qry
+            oSDA.SelectCommand = sqlSelect
+            oSDA.Fill(oDS, "Dbt_Dtls")
+            ' The stored Dbt_No is "year-number"; without the year prefix only the number is shown.
+            Dim InvYrPreIDSet As String = GetValuefromID("Dbt_YrPreFix", "Company_Details_tb", "CompId=" + strCmpId)
+            While Not i > oDS.Tables("Dbt_Dtls").Rows.Count - 1
+                If InvYrPreIDSet <> "True" Then
+                    Dim InvNo() As String = oDS.Tables("Dbt_Dtls").Rows(i).Item("Dbt_No").ToString().Split("-"c)
+                    strPrefix = InvNo(1)
+                Else
+                    strPrefix = oDS.Tables("Dbt_Dtls").Rows(i).Item("Dbt_No").ToString()
+                End If
+                ' Column 0 keeps the stored Dbt_No for edit, delete and print.
+                dgvInv.Rows.Add(oDS.Tables("Dbt_Dtls").Rows(i).Item("Dbt_No"), _
+                                strPrefix, _
+                                oDS.Tables("Dbt_Dtls").Rows(i).Item("Bill_No").ToString(), _
+                                Format(oDS.Tables("Dbt_Dtls").Rows(i).Item("Dbt_Date"), "dd/MM/yyyy"), _
+                                oDS.Tables("Dbt_Dtls").Rows(i).Item("Supplier_Name"), _
+                                oDS.Tables("Dbt_Dtls").Rows(i).Item("Grd_Amt"), _
+                                oDS.Tables("Dbt_Dtls").Rows(i).Item("RepId"), _
+                                oDS.Tables("Dbt_Dtls").Rows(i).Item("s.Supplier_ID").ToString(), _
+                                oDS.Tables("Dbt_Dtls").Rows(i).Item("Dbt_Id").ToString())
+                i = i + 1
+            End While
+            oDS.Tables("Dbt_Dtls").Rows.Clear()
+            oDS.Dispose()
+            oSDA.Dispose()
+            con.Close()
+        Catch ex As Exception
+
+        End Try
+    End Sub
+    Private Sub frmDebitNoteList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If strAllwEsc = "True" Then
+            If frmMessgage.strClickbtn = "Ok" Then
+                Me.Dispose()
+            Else
+                e.Cancel = True
+            End If
+        Else
+            Me.Dispose()
+        End If
+    End Sub
+    Private Sub frmDebitNoteList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        picLoading.Visible = False
+        TotalCount()
+        txtSearch.Text = ""
+        txtSearch.Select()
+
+        search()
+
+        If strPrintLst = "False" Then PrintToolStripMenuItem1.Enabled = False Else PrintToolStripMenuItem1.Enabled = True
+
+        If bDbt = True Then
+            AddToolStripMenuItem.Enabled = True
+            picAdd.Visible = True
+        Else
+            AddToolStripMenuItem.Enabled = False
+            picAdd.Visible = False
+        End If
+        If bDbtEdit = True Then
+            EditToolStripMenuItem.Enabled = True
+            picEdit.Visible = True
+        Else
+            EditToolStripMenuItem.Enabled = False
+            picEdit.Visible = False
+        End If
+        If bDbtDel = True Then
+            picDelete.Visible = True
+            If strDelAllw = "True" Then
+                DeleteToolStripMenuItem.Enabled = True
+            Else
+                DeleteToolStripMenuItem.Enabled = False
+            End If
+        Else
+            picDelete.Visible = False
+            DeleteToolStripMenuItem.Enabled = False
+        End If
+        If strModeDtls = "TExp" Then
+            picPrint.Visible = False
+            picEdit.Visible = False
+            picDelete.Visible = False
+            EditToolStripMenuItem.Enabled = False
+            PrintToolStripMenuItem1.Enabled = False
+            DeleteToolStripMenuItem.Enabled = False
+        End If
+    End Sub
+    Friend Sub TotalCount()
+        Dim sqlSelect As New OleDbCommand
+        Dim oSDA As New OleDbDataAdapter
+        Dim oDS As New DataSet
+        Dim total As Integer = 0
+        Dim flag500 As Boolean = False
+        Dim rs As Integer = 0
+        Try
+            cmbPages.Items.Clear()
+            If con.State = ConnectionState.Open Then con.Close()
+            con.Open()
+            sqlSelect.Connection = con
+            sqlSelect.CommandText = "select Dbt_Id from DebitNote_Details_tb "
+            oSDA.SelectCommand = sqlSelect
+            oSDA.Fill(oDS, "Raw_count")
+            ' Page sizes: 50 a step below 500 debit notes, 100 a step from 500 up.
+            If Val(oDS.Tables("Raw_count").Rows.Count) > 50 Then
+                total = CInt(Val(oDS.Tables("Raw_count").Rows.Count))
+                If total >= 500 Then
+                    flag500 = True
+                    Do
+                        rs += 1
+                        total = total - 500
+                    Loop Until total <= 0
+                Else
+                    Do
+                        rs += 1
+                        total = total - 50
+                    Loop Until total <= 0
+                End If
+                For i = 1 To rs
+                    If flag500 = True Then
+                        cmbPages.Items.Add(i * 100)
+                    Else
+                        cmbPages.Items.Add(i * 50)
+                    End If
+                Next
+            Else
+                cmbPages.Items.Add(50)
+            End If
+            oDS.Tables("Raw_count").Rows.Clear()
+            oDS.Dispose()
+            oSDA.Dispose()
+            con.Close()
+            cmbPages.SelectedIndex = 0
+        Catch ex As Exception
+
+        End Try
+    End Sub
+    ''' <summary>
+    ''' With search text, matches the debit note number of the working year exactly or a supplier
+    ''' name starting with the text; without text, lists the working year's debit notes.
+    ''' </summary>
+    Friend Sub search()
+        If Not Validation.isBlank(Trim(txtSearch.Text)) Then
+            qry = "select top " & Val(cmbPages.Text) & " * from Supplier_Details_tb s,DebitNote_Details_tb d where d.Supplier_ID=s.Supplier_ID and ((d.Dbt_No='" & Replace(strInvYear, "'", "''") & "-" & Replace(Trim(txtSearch.Text), "'", "''") & "' ) or (d.Dbt_No='" & Replace(Trim(txtSearch.Text), "'", "''") & "' ) or (Supplier_Name like '" & Replace(Trim(txtSearch.Text), "'", "''") & "%' )) Order by Dbt_Id desc "
+        Else
+            qry = "select top " & Val(cmbPages.Text) & " * from Supplier_Details_tb s,DebitNote_Details_tb d where d.Supplier_ID=s.Supplier_ID and InvYear='" & Replace(strInvYear, "'", "''") & "' Order by Dbt_Id desc"
+        End If
+        fill()
+    End Sub
+
+    Private Sub picAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picAdd.Click, AddToolStripMenuItem.Click
+        If bDbt = False Then Exit Sub
+        If isNoPresent("Dbt_StartId", "DebitNote_No_Setting", " Dbt_Setting_Year='" & Replace(strInvYear, "'", "''") & "' ") = False Then
+            frmMessgage.strMsgType = "Info"
+            frmMessgage.strMsgButton = "Diff"
+            frmMessgage.btnClose.Visible = False
+            frmMessgage.btnOk.Visible = True
+            frmMessgage.btnOk.Text = "Ok"
+            frmMessgage.lblMessage.Text = "Please Enter Starting Debit Note No."
+            frmMessgage.ShowDialog(Me)
+            Exit Sub
+        End If
+        frmDebitNote.strFrom = "DbtList"
+        frmDebitNote.strType = strType
+        frmDebitNote.strDbtNo = ""
+        frmDebitNote.ShowDialog(Me)
+        search()
+    End Sub
+
+    Private Sub txtSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSearch.KeyPress
+        If Asc(e.KeyChar) = 13 Then
+            search()
+        End If
+    End Sub
+
+    Private Sub picEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picEdit.Click, EditToolStripMenuItem.Click
+        Try
+            frmMessgage.strMsgType = "Info"
+            frmDebitNote.strDbtNo = dgvInv.Item(0, dgvInv.CurrentRow.Index).Value
+            frmDebitNote.strFrom = "DbtList"
+            frmDebitNote.strType = strType
+            frmDebitNote.cmbBillNo.Enabled = False
+            frmDebitNote.ShowDialog(Me)
+            search()
+        Catch ex As Exception
+            frmMessgage.strMsgButton = "Diff"
+            frmMessgage.btnClose.Visible = False
+            frmMessgage.btnOk.Visible = True
+            frmMessgage.btnOk.Text = "Ok"
+            frmMessgage.lblMessage.Text = "Please Select Debit Note Details"
+            frmMessgage.ShowDialog(Me)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The debit note's lines and header go in one transaction.
+    ''' </summary>
+    Private Sub picDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picDelete.Click, DeleteToolStripMenuItem.Click
+        Dim db As OleDbTransaction = Nothing
+        Dim sqlSelect As New OleDbCommand
+        Try
+            If dgvInv.Rows.Count = 0 Or dgvInv.CurrentRow Is Nothing Then Exit Sub
+            Dim strDbtNo As String = dgvInv.Item(0, dgvInv.CurrentRow.Index).Value.ToString()
+            frmMessgage.strMsgButton = "Diff"
+            frmMessgage.btnClose.Visible = False
+            frmMessgage.btnOk.Visible = True
+            frmMessgage.btnOk.Text = "Ok"
+            frmMessgage.btnClose.Visible = True
+            frmMessgage.btnOk.Text = "Yes"
+            frmMessgage.btnClose.Text = "No"
+            frmMessgage.strMsgType = "Info"
+            frmMessgage.lblMessage.Text = "Are you sure want to Delete?"
+            frmMessgage.ShowDialog(Me)
+            If frmMessgage.strClickbtn <> "Ok" Then Exit Sub
+
+            If con.State = ConnectionState.Open Then con.Close()
+            con.Open()
+            sqlSelect.Connection = con
+            db = con.BeginTransaction()
+            sqlSelect.Transaction = db
+            sqlSelect.Parameters.Clear()
+            sqlSelect.Parameters.AddWithValue("?", strDbtNo)
+            sqlSelect.CommandText = "delete from DebitNote_Oth_Details where Dbt_No=?"
+            sqlSelect.ExecuteNonQuery()
+            sqlSelect.CommandText = "delete from DebitNote_Details_tb where Dbt_No=?"
+            sqlSelect.ExecuteNonQuery()
+            db.Commit()
+            con.Close()
+            frmDone.ShowDialog(Me)
+            txtSearch.Text = ""
+            search()
+            frmNewMain.search()
+        Catch ex As Exception
+            If db IsNot Nothing Then db.Rollback()
+        End Try
+    End Sub
+
+    Private Sub btnShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShow.Click
+        search()
+    End Sub
+    Private Sub picClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picClose.Click, Button1.Click
+        If strAllwEsc = "True" Then
+            frmMessgage.strMsgType = "Info"
+            frmMessgage.strMsgButton = "Diff"
+            frmMessgage.btnClose.Visible = True
+            frmMessgage.btnOk.Visible = True
+            frmMessgage.btnOk.Text = "Ok"
+            frmMessgage.btnClose.Text = "Cancel"
+            frmMessgage.lblMessage.Text = "Are You Sure You Want to Exit?"
+            frmMessgage.ShowDialog(Me)
+            If frmMessgage.strClickbtn = "Ok" Then Me.Close()
+        Else
+            Me.Close()
+        End If
+    End Sub
+
+    Private Sub picAdd_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picAdd.MouseEnter
+        picAdd.BackgroundImage = My.Resources.Add_O
+    End Sub
+    Private Sub picAdd_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picAdd.MouseLeave
+        picAdd.BackgroundImage = My.Resources.Add_N
+    End Sub
+    Private Sub picEdit_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picEdit.MouseEnter
+        picEdit.BackgroundImage = My.Resources.Edit_New_O
+    End Sub
+    Private Sub picEdit_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picEdit.MouseLeave
+        picEdit.BackgroundImage = My.Resources.Edit_New
+    End Sub
+    Private Sub picDelete_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picDelete.MouseEnter
+        picDelete.BackgroundImage = My.Resources.Delete_O
+    End Sub
+    Private Sub picDelete_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picDelete.MouseLeave
+        picDelete.BackgroundImage = My.Resources.Delete_N
+    End Sub
+    ''' <summary>
+    ''' Opens the debit note print preview; rptDebitNote hides picLoading when it is done.
+    ''' </summary>
+    Private Sub picPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picPrint.Click
+        Try
+            If dgvInv.Rows.Count > 0 Then
+                picLoading.Visible = True
+                rptDebitNote.strPrintDefault = True
+                rptDebitNote.strPrintFrom = "DbtList"
+                rptDebitNote.strDbtNo = dgvInv.Item(0, dgvInv.CurrentRow.Index).Value
+                rptDebitNote.strReptID = dgvInv.Item(6, dgvInv.CurrentRow.Index).Value.ToString()
+                rptDebitNote.strPrintType = strCmpInvType
+                rptDebitNote.strExport = ""
+                rptDebitNote.strNameOfRpt = ""
+                rptDebitNote.ShowDialog(Me)
+                picLoading.Visible = False
+            End If
+        Catch ex As Exception
+
+        End Try
+    End Sub
+    Private Sub PrintToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem1.Click
+        If strPrintLst = "True" Then
+            picPrint_Click(sender, e)
+        End If
+    End Sub
+    Private Sub picPrint_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picPrint.MouseEnter
+        picPrint.BackgroundImage = My.Resources.Print_O
+    End Sub
+    Private Sub picPrint_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picPrint.MouseLeave
+        picPrint.BackgroundImage = My.Resources.Print_N
+    End Sub
+
+    Private Sub dgvInv_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles dgvInv.Paint
+        If dgvInv.RowCount = 0 Then
+            lblMsg.Visible = True
+        Else
+            lblMsg.Visible = False
+        End If
+    End Sub
+
+    Private Sub cmbPages_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPages.SelectedIndexChanged
+        search()
+    End Sub
+End Class
