@@ -1197,6 +1197,69 @@ INSERT INTO Inv_AlignCumFormulaSetting_tb (Inv_Set_Id,RepId,Inv_TextNm,Inv_Colum
 INSERT INTO Inv_AlignCumFormulaSetting_tb (Inv_Set_Id,RepId,Inv_TextNm,Inv_ColumnNm,Inv_CustomizedText,Inv_TextWidth,Inv_lblWidth,Inv_CharWidth,Inv_HiddenFormula,Inv_Visible,Inv_lblVisible,Inv_DataType,Inv_Compulsary) VALUES (32,4,'txtCustm3','Custom 3 :','',140,100,50,'No Formula','False','False','','No');
 INSERT INTO Inv_AlignCumFormulaSetting_tb (Inv_Set_Id,RepId,Inv_TextNm,Inv_ColumnNm,Inv_CustomizedText,Inv_TextWidth,Inv_lblWidth,Inv_CharWidth,Inv_HiddenFormula,Inv_Visible,Inv_lblVisible,Inv_DataType,Inv_Compulsary) VALUES (33,4,'txtCustm4','Custom 4 :','',140,100,50,'No Formula','False','False','','No');
 
+-- reports: one print template a Crystal_Name that the print forms accept (Report_Details; RepID 1, 2, 4, 5
+-- and 6 are the ones Company_Details_tb names for PO, challan, invoice, credit and debit note), and the
+-- line formulas of each template (Report_Concat_Details_tb: Label1 the product, Label3 the quantity).
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (1, 'crystlPurGSTDown', 'single', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (2, 'cryChallanSingleLLBIAmt', 'single', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (4, 'crystlInvoiceGSTDown', 'single', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (5, 'crystlCRDInvoiceGSTDown', 'single', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (6, 'crystlDBInvoiceGSTDown', 'single', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (7, 'crystlPurGSTHardware', 'single', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (8, 'crystlPurGSTformat_Tally', 'single', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (9, 'crystlPurGSTFormat', 'single', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (10, 'cryChallanDualLLBI', 'dual', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (11, 'cryChallanDualLLBIAmt', 'dual', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (12, 'cryChallanSingleLLBI', 'single', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (13, 'crystlInvGSTHardware', 'single', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (14, 'crystlIGSTformat_Tally', 'single', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (15, 'crystlGSTformat', 'single', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (16, 'crystlCRDInvGSTHardware', 'single', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (17, 'crystlCRDIGSTformat_Tally', 'single', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (18, 'crystCRDlGSTformat', 'single', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (19, 'crystlDBInvGSTHardware', 'single', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (20, 'crystlDBIGSTformat_Tally', 'single', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Details (RepID, Crystal_Name, Align_Format, LeftMargin, RightMargin, TopMargin, BottomMargin, img1, img2, img3, img4, Cmp_StripImg) VALUES (21, 'crystDBlGSTformat', 'single', 0.25, 0.25, 0.25, 0.25, '', '', '', '', '');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (1, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (1, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (2, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (2, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (4, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (4, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (5, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (5, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (6, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (6, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (7, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (7, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (8, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (8, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (9, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (9, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (10, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (10, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (11, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (11, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (12, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (12, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (13, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (13, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (14, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (14, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (15, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (15, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (16, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (16, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (17, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (17, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (18, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (18, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (19, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (19, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (20, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (20, 'Label3', 'No', 'Label|3=Qty|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (21, 'Label1', 'No', 'Label|1=Product_Name|');
+INSERT INTO Report_Concat_Details_tb (RepID, Align_FieldObjNm, ApplyFormat, Align_Formula) VALUES (21, 'Label3', 'No', 'Label|3=Qty|');
 -- notes: layout rows of the credit and debit note entry screens (fields, captions, widths, formulas) for the default report ids (credit 5, debit 6), with the layout columns those screens read
 -- notes: the credit and debit note headers keep their report id, the lines the columns the entry screens save and reload
 ALTER TABLE Crd_AlignCumFormulaSetting_tb ADD COLUMN Crd_Set_Id INTEGER;
