@@ -833,7 +833,8 @@ Partial Public Class frmCreditNote
             frmMessgage.ShowDialog(Me)
             Exit Sub
         End If
-        STROthFormula()
+        ' The totals are worked out as the grid's Paint does, also when the grid has not been painted yet.
+        dgvInvoicePrevious_Paint(dgvPurOrd, Nothing)
 
         Dim tran As OleDbTransaction = Nothing
         Dim strSaveNo As String = IIf(strCrdNo = "", lblPoNo.Text, strCrdNo)

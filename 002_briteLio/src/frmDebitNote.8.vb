@@ -811,7 +811,8 @@ Partial Public Class frmDebitNote
             frmMessgage.ShowDialog(Me)
             Exit Sub
         End If
-        STROthFormula()
+        ' The totals are worked out as the grid's Paint does, also when the grid has not been painted yet.
+        dgvInvoicePrevious_Paint(dgvPurOrd, Nothing)
 
         Dim tran As OleDbTransaction = Nothing
         Dim strSaveNo As String = IIf(strDbtNo = "", lblPoNo.Text, strDbtNo)
