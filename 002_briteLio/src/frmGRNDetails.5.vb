@@ -22,7 +22,7 @@ Partial Public Class frmGRNDetails
 
     'to avoid list of Size of all products...
     'only size of products which are procured using selected Particular will be displayed
-    Private Sub txtParti_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtParti_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtParti.LostFocus
 
         cmbSize.Items.Clear()
         cmbSize.SelectedIndex = -1
@@ -66,7 +66,7 @@ Ret:
         cmbSize.AutoCompleteSource = AutoCompleteSource.ListItems
     End Sub
 
-    Private Sub cmbSize_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbSize_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSize.LostFocus
         Try
             Dim rate As Double
 
@@ -381,7 +381,7 @@ Ret:
         End Try
     End Sub
 
-    Private Sub AddNewDataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddNewDataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNewDataToolStripMenuItem.Click
         If strBarCodeSetting = "NR" Then Exit Sub
 
         If strBarCodeSetting = "DP" Then
@@ -400,7 +400,7 @@ Ret:
     End Sub
 
 
-    Private Sub dgvOrdOth_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs)
+    Private Sub dgvOrdOth_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgvOrdOth.CellFormatting
 
     End Sub
 

@@ -18,7 +18,7 @@ Partial Public Class frmGRNDetails
     ''' strRevPo is non-empty, and any exception ends the load silently with only the fields filled
     ''' so far.
     ''' </summary>
-    Private Sub txtRevPO_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtRevPO_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRevPO.SelectedIndexChanged
         'this index changed is to fill the data from the PO details to the diff data controls
 
         Dim Da As OleDbDataAdapter
@@ -193,7 +193,7 @@ Partial Public Class frmGRNDetails
     ''' <summary>
     ''' Refills the product list from the order typed in txtPO whenever the box loses focus.
     ''' </summary>
-    Private Sub txtPO_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPO_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPO.LostFocus
 
         'here if the grn is a not alone grn 
 
