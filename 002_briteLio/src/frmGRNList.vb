@@ -382,13 +382,21 @@ Public Class frmGRNList
     End Sub
 
     Private Sub chkSelctAll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSelctAll.CheckedChanged
+        ' Ticks or clears the print column (9) of every row.
+        For intRow As Integer = 0 To dgvSup.Rows.Count - 1
+            dgvSup.Item(9, intRow).Value = chkSelctAll.Checked
+        Next
+    End Sub
+
+    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click, PrintToolStripMenuItem1.Click
+        If strPrintLst <> "False" Then picPrint_Click(sender, e)
     End Sub
 
     Private Sub picPrint_Click(sender As System.Object, e As System.EventArgs) Handles picPrint.Click
         Dim chkCell As Boolean = False
         Dim intRow As Integer
         For intRow = 0 To dgvSup.Rows.Count - 1
-            If dgvSup.Item(31, intRow).Value = True Then
+            If dgvSup.Item(9, intRow).Value = True Then
                 chkCell = True
             End If
         Next
@@ -398,11 +406,11 @@ Public Class frmGRNList
     End Sub
 
     Private Sub dgvSup_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvSup.CellContentClick
-        If e.ColumnIndex = 31 Then
-            If dgvSup.Item(31, e.RowIndex).Value = False Then
-                dgvSup.Item(31, e.RowIndex).Value = True
+        If e.ColumnIndex = 9 Then
+            If dgvSup.Item(9, e.RowIndex).Value = False Then
+                dgvSup.Item(9, e.RowIndex).Value = True
             Else
-                dgvSup.Item(31, e.RowIndex).Value = False
+                dgvSup.Item(9, e.RowIndex).Value = False
             End If
         End If
     End Sub
