@@ -1476,7 +1476,9 @@ Partial Public Class frmReportWizard
 
         End Try
 
-        Me.dgvData.Invoke(New LoadGrid(AddressOf dataAdded))
+        ' Through the form: Mono runs an Invoke on a control without a window (the hidden grid) on
+        ' the calling thread instead of the form's.
+        Me.Invoke(New LoadGrid(AddressOf dataAdded))
 
     End Sub
 

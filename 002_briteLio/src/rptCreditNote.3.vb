@@ -625,7 +625,7 @@ Partial Public Class rptCreditNote
                     If strCrdPreYN = "False" Then
                         Dim split51 As String()
                         split51 = strNo.Split("-")
-                        strNo = strInvPreFix & " " & split51(1)
+                        strNo = strCrdPreFix & " " & split51(1)
                         Array.Clear(split51, 0, split51.Length)
                     End If
                     rpt.SetParameterValue("paramInvNo", strNo)
@@ -635,10 +635,10 @@ Partial Public Class rptCreditNote
                     Else
 
 
-                        If strChlPreYN = "False" Then
+                        If strInvPreYN = "False" Then
                             Dim split51 As String()
                             split51 = strChlDT1.Split("-")
-                            strChlDT1 = strChlPreFix & " " & split51(1)
+                            strChlDT1 = strInvPreFix & " " & split51(1)
                             Array.Clear(split51, 0, split51.Length)
                         End If
 

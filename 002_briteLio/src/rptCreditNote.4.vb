@@ -736,7 +736,7 @@ Partial Public Class rptCreditNote
                     If strCrdPreYN = "False" Then
                         Dim strCrdNos() As String = Nothing
                         strCrdNos = strInvNo.Split("-")
-                        strInvNo = strInvPreFix & " " & strCrdNos(1)
+                        strInvNo = strCrdPreFix & " " & strCrdNos(1)
                         Array.Clear(strCrdNos, 0, strCrdNos.Length)
                     End If
                     rpt.SetParameterValue("paramInvNo", strInvNo)
@@ -746,12 +746,12 @@ Partial Public Class rptCreditNote
                     strChlNo = oDs.Tables("Credit_Dtls").Rows(0)("Inv_No").ToString
                     If strChlNo = "" Then
                     Else
-                        ' Same rule for the linked invoice number, using strChlPreFix; an empty
+                        ' Same rule for the linked invoice number, using strInvPreFix; an empty
                         ' Inv_No is left empty.
                         If strInvPreYN = "False" Then
                             Dim strChlNos() As String = Nothing
                             strChlNos = strChlNo.Split("-")
-                            strChlNo = strChlPreFix & " " & strChlNos(1)
+                            strChlNo = strInvPreFix & " " & strChlNos(1)
                             Array.Clear(strChlNos, 0, strChlNos.Length)
                         End If
 
