@@ -91,7 +91,7 @@ Public Class frmTemplate
         End If
         btnSelect.Enabled = True
         rpt = Nothing
-        Select Case dgvTemplate.Item(1, dgvTemplate.CurrentRow.Index).Value.ToString
+        Select Case dgvTemplate.Item(1, dgvTemplate.CurrentRow.Index).Value & ""
             Case "crystlPurGSTHardware"
                 rpt = New crystlPurGSTHardware
             Case "crystlPurGSTformat_Tally"
