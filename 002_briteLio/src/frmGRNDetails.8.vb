@@ -477,6 +477,7 @@ Partial Public Class frmGRNDetails
             Exit Sub
         End Try
         frmDone.ShowDialog(Me)
+        If print = "Print" Then frmGRNList.printGRN(New List(Of String) From {strGRNNo}, False)
 
         If strFrom = "GRNList" Then
             frmGRNList.txtSearch.Text = ""

@@ -395,14 +395,81 @@ Public Class frmGRNList
     Private Sub picPrint_Click(sender As System.Object, e As System.EventArgs) Handles picPrint.Click
         Dim chkCell As Boolean = False
         Dim intRow As Integer
+        Dim lstGRNNo As New List(Of String)
         For intRow = 0 To dgvSup.Rows.Count - 1
             If dgvSup.Item(9, intRow).Value = True Then
                 chkCell = True
+                lstGRNNo.Add(dgvSup.Item(1, intRow).Value & "")
             End If
         Next
-        If chkCell = True Then
-
+        ' With no row ticked (the tick column is hidden), the current row prints, as in the other lists.
+        If chkCell = False AndAlso dgvSup.CurrentRow IsNot Nothing Then
+            chkCell = True
+            lstGRNNo.Add(dgvSup.Item(1, dgvSup.CurrentRow.Index).Value & "")
         End If
+        If chkCell = True Then
+            printGRN(lstGRNNo, True)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Prints GRNs on the program's GRN layout (cryGRN) through the GRN report of the report
+    ''' viewer, which reads its lines from the report wizard's grid: one line per received
+    ''' product, with the bill, the supplier, the ordered and received quantities, the unit and
+    ''' the rate. With bPreview the viewer opens (print, export, e-mail); else it prints at once.
+    ''' </summary>
+    Friend Sub printGRN(ByVal lstGRNNo As List(Of String), ByVal bPreview As Boolean)
+        Dim dgvData As DataGridView = frmReportWizard.dgvData
+        Dim cmd As New OleDbCommand
+        Dim adp As New OleDbDataAdapter
+        Dim ds As New DataSet
+        Dim lstSupp As New List(Of String)
+        Dim dtFrom As Date = Date.MaxValue
+        Dim dtTo As Date = Date.MinValue
+        dgvData.DataSource = Nothing
+        dgvData.Columns.Clear()
+        For Each strCol As String In New String() {"Bill No", "Bill Date", "Supplier", "Product", "Size", "Ord Qty", "Rec Qty", "Unit", "Rate"}
+            dgvData.Columns.Add(strCol, strCol)
+        Next
+        Try
+            If con.State = ConnectionState.Open Then con.Close()
+            con.Open()
+            cmd.Connection = con
+            cmd.CommandText = "select g.Bill_No, g.Bill_Date, g.GRN_Date, s.Supplier_Name, p.Product_Name, p.Product_size1, " & _
+                "(select sum(Qty) from PO_Oth_Details where PO_No=g.PO_No and Prod_Id=o.Prod_Id) as PO_Qty, o.Qty, " & _
+                "(select Unit_Name from Unit_Dtls where Unit_Id=o.Unit_Id) as Unit_Name, o.Rate " & _
+                "from GRN_Details_tb g, GRN_Oth_Details o, Supplier_Details_tb s, Product_Details_tb p " & _
+                "where o.GRN_No=g.GRN_No and s.Supplier_ID=g.Supplier_ID and p.Prod_Id=o.Prod_Id and g.GRN_No=? order by o.GRN_Oth_ID"
+            adp.SelectCommand = cmd
+            For Each strGRNNo As String In lstGRNNo
+                cmd.Parameters.Clear()
+                cmd.Parameters.AddWithValue("?", strGRNNo)
+                adp.Fill(ds, "GRN")
+            Next
+            con.Close()
+            For Each r As DataRow In ds.Tables("GRN").Rows
+                dgvData.Rows.Add(r("Bill_No") & "", Format(r("Bill_Date"), "dd/MM/yyyy"), r("Supplier_Name") & "", r("Product_Name") & "", r("Product_size1") & "", r("PO_Qty") & "", r("Qty") & "", r("Unit_Name") & "", r("Rate") & "")
+                If Not lstSupp.Contains(r("Supplier_Name") & "") Then lstSupp.Add(r("Supplier_Name") & "")
+                If r("GRN_Date") < dtFrom Then dtFrom = r("GRN_Date")
+                If r("GRN_Date") > dtTo Then dtTo = r("GRN_Date")
+            Next
+        Catch ex As Exception
+            con.Close()
+            MsgBox("Error in print :  " & ex.Message.ToString)
+            Exit Sub
+        End Try
+        If dgvData.Rows.Count = 0 Then Exit Sub
+        frmReportWizard.cmbCrit1.Text = String.Join(", ", lstSupp)
+        frmReportWizard.dtpStart.Value = dtFrom
+        frmReportWizard.dtpEnd.Value = dtTo
+        rptReporting.Text = "GRN - Print Preview"
+        rptReporting.reportGRN()
+        If bPreview Then
+            rptReporting.ShowDialog(Me)
+        Else
+            rptReporting.CrystalReportViewer1.PrintReport()
+        End If
+        dgvData.Columns.Clear()
     End Sub
 
     Private Sub dgvSup_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvSup.CellContentClick

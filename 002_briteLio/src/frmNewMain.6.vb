@@ -421,13 +421,13 @@ Partial Public Class frmNewMain
             con.Open()
             cmd.Connection = con
             cmd2.Connection = con
-            cmd.CommandText = "select GRN_Id,Round_Off,Total_Amt from GRN_Details_tb Order By GRN_Id"
+            cmd.CommandText = "select GRNID,Round_Off,Total_Amt from GRN_Details_tb Order By GRNID"
             adp.SelectCommand = cmd
             adp.Fill(ds, "GRN_Details_tb")
             Do While cnt <= ds.Tables("GRN_Details_tb").Rows.Count - 1
                 ' Each GRN total is rounded to a whole amount, and the round-off is computed from
                 ' the total as read, before rounding.
-                cmd2.CommandText = "Update GRN_Details_tb set Total_Amt=" & Round(Val(ds.Tables("GRN_Details_tb").Rows(cnt)("Total_Amt").ToString()), 0) & ", Round_Off=" & calcROundOffTax(Val(ds.Tables("GRN_Details_tb").Rows(cnt).Item("Total_Amt").ToString())) & " where GRN_Id=" & ds.Tables("GRN_Details_tb").Rows(cnt)("GRN_Id").ToString()
+                cmd2.CommandText = "Update GRN_Details_tb set Total_Amt=" & Round(Val(ds.Tables("GRN_Details_tb").Rows(cnt)("Total_Amt").ToString()), 0) & ", Round_Off=" & calcROundOffTax(Val(ds.Tables("GRN_Details_tb").Rows(cnt).Item("Total_Amt").ToString())) & " where GRNID=" & ds.Tables("GRN_Details_tb").Rows(cnt)("GRNID").ToString()
                 cmd2.ExecuteNonQuery()
                 cnt = cnt + 1
             Loop
