@@ -905,7 +905,7 @@ Partial Public Class frmCreditNote
                 rptCreditNote.strPrintType = strCmpInvType
                 rptCreditNote.strExport = ""
                 rptCreditNote.strNameOfRpt = ""
-                rptCreditNote.ShowDialog(Me)
+                rptCreditNote.btnPrint_Click(Nothing, Nothing)
                 picLoading.Visible = False
             Catch ex As Exception
             End Try

@@ -883,7 +883,7 @@ Partial Public Class frmDebitNote
                 rptDebitNote.strPrintType = strCmpInvType
                 rptDebitNote.strExport = ""
                 rptDebitNote.strNameOfRpt = ""
-                rptDebitNote.ShowDialog(Me)
+                rptDebitNote.btnPrint_Click(Nothing, Nothing)
                 picLoading.Visible = False
             Catch ex As Exception
             End Try
