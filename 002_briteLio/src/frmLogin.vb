@@ -32,6 +32,8 @@ Public Class frmLogin
 #End Region
 
     Private Sub frmLogin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The login form loads once a run: the main window's trial check counts this start.
+        strTrialExpValue = "FrstTm"
         comboFill(cmbUserNM, "User_Name", "User_List_tb", "User_Status='Active'")
         chkRemember.Checked = (My.Settings.strDelChkRem = "True")
         If chkRemember.Checked = False Then
