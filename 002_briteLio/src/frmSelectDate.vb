@@ -40,7 +40,8 @@ Public Class frmSelectDate
             ElseIf CmbFinan.Text = "2019 to 2020" Then
                 strInvYear = "2019/20"
 
-
+            ElseIf CmbFinan.Text Like "#### to ####" Then
+                strInvYear = Strings.Left(CmbFinan.Text, 4) & "/" & Strings.Right(CmbFinan.Text, 2)
             End If
             Me.Close()
         Catch ex As Exception
@@ -49,8 +50,8 @@ Public Class frmSelectDate
     End Sub
 
     ''' <summary>
-    ''' Save accepts only text that exactly matches one of the items added below. A new year must be
-    ''' added here and in every text-to-year mapping together.
+    ''' Save accepts only text that exactly matches one of the items added below; a year after
+    ''' 2019/20 is read from its text.
     ''' </summary>
     Private Sub frmSelectDate_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
@@ -66,6 +67,10 @@ Public Class frmSelectDate
         CmbFinan.Items.Add("2016 to 2017")
         CmbFinan.Items.Add("2017 to 2018")
         CmbFinan.Items.Add("2018 to 2019")
+        ' The list runs on to the current financial year.
+        For iYr As Integer = 2019 To Date.Today.AddMonths(-3).Year
+            CmbFinan.Items.Add(iYr & " to " & (iYr + 1))
+        Next
 
         Dim sqlCmd As New OleDbCommand
         Dim da As New OleDbDataAdapter
@@ -108,7 +113,8 @@ Public Class frmSelectDate
                 ElseIf (ds.Tables("Working_dates").Rows(0).Item(0)) = "2019/20" Then
                     CmbFinan.Text = "2019 to 2020"
 
-
+                ElseIf ds.Tables("Working_dates").Rows(0).Item(0).ToString Like "####/##" Then
+                    CmbFinan.Text = Strings.Left(ds.Tables("Working_dates").Rows(0).Item(0), 4) & " to " & (Val(Strings.Left(ds.Tables("Working_dates").Rows(0).Item(0), 4)) + 1)
                 End If
 
                 ' Any flag other than "Enabled", including a different case, ticks chkEnable.
@@ -177,7 +183,8 @@ Public Class frmSelectDate
 
         ElseIf CmbFinan.Text = "2019 to 2020" Then
             strInvYear = "2019/20"
-
+        ElseIf CmbFinan.Text Like "#### to ####" Then
+            strInvYear = Strings.Left(CmbFinan.Text, 4) & "/" & Strings.Right(CmbFinan.Text, 2)
         End If
         ' The main window label changes even if validation below rejects the text.
         frmNewMain.lblWorkYr.Text = "Working On : " & CmbFinan.Text
@@ -214,6 +221,9 @@ Public Class frmSelectDate
                     End If
                     con.Open()
                     sqlCmd.Connection = con
+                    ' The box is never shown: a year saved here is one the user chose, kept as
+                    ' 'Enabled' so that the main window's check does not put the calendar's year back.
+                    chkEnable.Checked = False
                     ' Enabled means a row was loaded at start-up, so update it. Otherwise insert a
                     ' new one.
                     If chkEnable.Enabled = True Then

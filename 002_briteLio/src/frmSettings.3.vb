@@ -16,6 +16,10 @@ Partial Public Class frmSettings
         cmb.Items.Add("2018 to 2019")
         cmb.Items.Add("2019 to 2020")
         cmb.Items.Add("2020 to 2021")
+        ' The list runs on to the working year, so each tab saves and loads for it.
+        For iYr As Integer = 2021 To CInt(Val(Strings.Left(strInvYear, 4)))
+            cmb.Items.Add(iYr & " to " & (iYr + 1))
+        Next
     End Sub
     '''''''''''''''''''''''''''''''End Of Combo Fill Code'''''''''''''''''''''''''''''''
     '~~~~~~~~~~~~~~~~~~~~~Form Move Code start~~~~~~~~~~~~~~~~~~~~~~~~~
@@ -220,8 +224,7 @@ Partial Public Class frmSettings
             strUid = ""
         End Try
         ' Converts the "yyyy/yy" year into the combo's "yyyy to yyyy" form, e.g. "2015/16" becomes
-        ' "2015 to 2016". Only 2012/13 through 2017/18 are mapped; any other value leaves
-        ' strSelectValue as it was.
+        ' "2015 to 2016"; a later year is turned the same way.
         If strInvYear = "2012/13" Then
             strSelectValue = "2012 to 2013"
         ElseIf strInvYear = "2013/14" Then
@@ -234,6 +237,8 @@ Partial Public Class frmSettings
             strSelectValue = "2016 to 2017"
         ElseIf strInvYear = "2017/18" Then
             strSelectValue = "2017 to 2018"
+        ElseIf strInvYear Like "####/##" Then
+            strSelectValue = Strings.Left(strInvYear, 4) & " to " & (Val(Strings.Left(strInvYear, 4)) + 1)
         End If
 
         cmbPOyear.Text = strSelectValue

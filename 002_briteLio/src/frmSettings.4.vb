@@ -94,7 +94,7 @@ Partial Public Class frmSettings
             sqlinsert.Transaction = ts
             strYear = ""
             ' Maps the combo text to the stored year key, e.g. "2014 to 2015" becomes "2014/15".
-            ' Text that matches none of these leaves strYear empty.
+            ' A later year of the list is read by getSettingYear.
             If cmbChlyear.Text = "2012 to 2013" Then
 
                 strYear = "2012/13"
@@ -129,6 +129,8 @@ Partial Public Class frmSettings
 
                 strYear = "2021/22"
 
+            Else
+                strYear = getSettingYear(cmbChlyear.Text)
             End If
             ' In "Update" mode the number setting row is left as it is, and only the print
             ' settings below are saved.
@@ -356,9 +358,7 @@ Partial Public Class frmSettings
         Try
             Dim intCnt As Integer = 0
             strYear = ""
-            ' Only the years up to 2019/20 are mapped here. Any later year leaves strYear empty,
-            ' so the query finds no row and the form falls back to auto with an empty start
-            ' number.
+            ' A year with no settings row falls back to auto with an empty start number.
             If cmbIyear.Text = "2012 to 2013" Then
 
                 strYear = "2012/13"
@@ -385,6 +385,8 @@ Partial Public Class frmSettings
 
                 strYear = "2019/20"
 
+            Else
+                strYear = getSettingYear(cmbIyear.Text)
             End If
             If con.State <> ConnectionState.Closed Then con.Close()
             con.Open()

@@ -91,7 +91,7 @@ Partial Public Class frmSettings
             strYear = ""
 
             ' Maps the combo text to the stored year key, e.g. "2016 to 2017" becomes "2016/17".
-            ' Text not listed here leaves strYear empty.
+            ' A later year of the list is read by getSettingYear.
             If cmbIyear.Text = "2012 to 2013" Then
                 strYear = "2012/13"
             ElseIf cmbIyear.Text = "2013 to 2014" Then
@@ -110,6 +110,8 @@ Partial Public Class frmSettings
                 strYear = "2019/20"
             ElseIf cmbIyear.Text = "2020 to 2021" Then
                 strYear = "2020/21"
+            Else
+                strYear = getSettingYear(cmbIyear.Text)
             End If
 
             ' In "Update" mode the numbering row is not written at all; only the print options
@@ -371,8 +373,8 @@ Partial Public Class frmSettings
     End Sub
 
     ''' <summary>
-    ''' Reloads the numbering for the newly chosen GRN year. Only 2012 to 2013 through 2019 to 2020
-    ''' are mapped; any other text queries with an empty year.
+    ''' Reloads the numbering for the newly chosen GRN year. Text that is no year of the list
+    ''' queries with an empty year.
     ''' </summary>
     Private Sub cmbISYear_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbISYear.SelectedIndexChanged
         Try
@@ -394,6 +396,8 @@ Partial Public Class frmSettings
                 strYear = "2018/19"
             ElseIf cmbISYear.Text = "2019 to 2020" Then
                 strYear = "2019/20"
+            Else
+                strYear = getSettingYear(cmbISYear.Text)
             End If
             If con.State <> ConnectionState.Closed Then
                 con.Close()

@@ -96,8 +96,7 @@ Partial Public Class frmSettings
             sqlDeduct.Connection = con
             sqlDeduct.Transaction = ts
             strYear = ""
-            ' Only these eight display texts map to a stored year key. Any other text leaves
-            ' strYear empty, and the numbering row is then keyed on "".
+            ' Maps the display text to its stored year key; later years through getSettingYear.
             If cmbISYear.Text = "2012 to 2013" Then
                 strYear = "2012/13"
             ElseIf cmbISYear.Text = "2013 to 2014" Then
@@ -114,6 +113,8 @@ Partial Public Class frmSettings
                 strYear = "2018/19"
             ElseIf cmbISYear.Text = "2019 to 2020" Then
                 strYear = "2019/20"
+            Else
+                strYear = getSettingYear(cmbISYear.Text)
             End If
             If lblIS.Text = "Update" Then
 

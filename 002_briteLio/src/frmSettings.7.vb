@@ -24,7 +24,7 @@ Partial Public Class frmSettings
             Dim i As Integer = 0
             strYear = ""
             ' Maps the combo text to the stored year key, e.g. "2014 to 2015" becomes "2014/15".
-            ' Text not listed here leaves strYear empty, so the query matches that empty key.
+            ' A later year of the list is read by getSettingYear.
             If (cmbCrdyear.Text = "2012 to 2013") Then
                 strYear = "2012/13"
             ElseIf (cmbCrdyear.Text = "2013 to 2014") Then
@@ -41,6 +41,8 @@ Partial Public Class frmSettings
                 strYear = "2018/19"
             ElseIf (Me.cmbCrdyear.Text = "2019 to 2020") Then
                 strYear = "2019/20"
+            Else
+                strYear = getSettingYear(cmbCrdyear.Text)
             End If
 
             ' Open throws if the connection is already open, so it is closed first.
@@ -185,7 +187,7 @@ Partial Public Class frmSettings
             cmd.Transaction = ts
             strYear = ""
 
-            ' Text that matches none of these leaves strYear empty.
+            ' A later year of the list is read by getSettingYear.
             If cmbCrdyear.Text = "2012 to 2013" Then
                 strYear = "2012/13"
 
@@ -213,6 +215,8 @@ Partial Public Class frmSettings
             ElseIf Me.cmbCrdyear.Text = "2020 to 2021" Then
                 strYear = "2020/21"
 
+            Else
+                strYear = getSettingYear(cmbCrdyear.Text)
             End If
             ' When notes already exist for the year, the numbering row is not written. Only the
             ' company details below are saved.
@@ -473,7 +477,7 @@ Partial Public Class frmSettings
 
             Dim i As Integer = 0
             strYear = ""
-            ' Same mapping as for credit notes. Unlisted text leaves strYear empty.
+            ' Same mapping as for credit notes.
             If (cmbDbtyear.Text = "2012 to 2013") Then
                 strYear = "2012/13"
             ElseIf (cmbDbtyear.Text = "2013 to 2014") Then
@@ -490,6 +494,8 @@ Partial Public Class frmSettings
                 strYear = "2018/19"
             ElseIf (Me.cmbDbtyear.Text = "2019 to 2020") Then
                 strYear = "2019/20"
+            Else
+                strYear = getSettingYear(cmbDbtyear.Text)
             End If
 
             If con.State <> ConnectionState.Closed Then

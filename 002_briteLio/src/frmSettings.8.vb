@@ -88,7 +88,7 @@ Partial Public Class frmSettings
             sqlCmd.Transaction = ts
             strYear = ""
             ' Turns the combo text into the year key stored in Dbt_Setting_Year. For example,
-            ' "2015 to 2016" becomes "2015/16". Any text outside these nine leaves strYear empty.
+            ' "2015 to 2016" becomes "2015/16". Later years go through getSettingYear.
             If cmbDbtyear.Text = "2012 to 2013" Then
                 strYear = "2012/13"
             ElseIf cmbDbtyear.Text = "2013 to 2014" Then
@@ -107,6 +107,8 @@ Partial Public Class frmSettings
                 strYear = "2019/20"
             ElseIf cmbDbtyear.Text = "2020 to 2021" Then
                 strYear = "2020/21"
+            Else
+                strYear = getSettingYear(cmbDbtyear.Text)
             End If
 
             ' When the label reads Update, the numbering row is not written and only the company
