@@ -966,7 +966,7 @@ Partial Public Class frmInvoiceDtls
                 rptInvoice.strPrintType = strCmpInvType
                 rptInvoice.strExport = ""
                 rptInvoice.strNameOfRpt = ""
-                rptInvoice.ShowDialog(Me)
+                rptInvoice.btnPrint_Click(Nothing, Nothing)
                 picLoading.Visible = False
             Catch ex As Exception
             End Try
