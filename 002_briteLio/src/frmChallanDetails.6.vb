@@ -167,7 +167,7 @@ Partial Public Class frmChallanDetails
             End If
 
             If strChlNo = "" Then
-                If isNoPresent("Chl_No", "Challan_Details_tb", "Chl_No='" & StrQuoteReplace(Trim(txtCHNo.Text)) & "'") = True Then
+                If isNoPresent("Chl_No", "Challan_Details_tb", "Chl_No='" & StrQuoteReplace(Trim(lblPoNo.Text)) & "'") = True Then
                     If pnlCust.Height = 28 Then
                         Call lblCustTitle_MouseClick(Me, Nothing)
                     End If

@@ -329,10 +329,10 @@ Partial Public Class frmInvoiceDtls
 
             ' With no decimal point in the total, strNo has only one element, so this throws and
             ' the catch sets the round-off to 0.
-            iRndOff = CInt(strNo(1))
+            iRndOff = CInt(Microsoft.VisualBasic.Left(strNo(1) & "0", 2))
 
-            ' Fraction digits are read as a whole number: a total of 1234.56 gives 56, which is
-            ' over 50, so dVal is 100 - 56 = 44 and txtRndof shows "0.44".
+            ' The fraction is read in paise: a total of 1234.56 gives 56, which is over 50, so dVal
+            ' is 100 - 56 = 44 and txtRndof shows "0.44"; 1234.6 gives 60 and 1234.05 gives "0.05".
             If iRndOff > 50 Then
                 dVal = 100 - iRndOff
             Else
@@ -343,7 +343,7 @@ Partial Public Class frmInvoiceDtls
             dVal = 0
         End Try
 
-        txtRndof.Text = "0." & dVal
+        txtRndof.Text = "0." & Format(dVal, "00")
 
         txtInvGrdTot.Text = mdlRoundOff.Round(dGrandTot, 0)
         ' Balance is the rounded grand total less the advance. An empty advance box reads as 0
