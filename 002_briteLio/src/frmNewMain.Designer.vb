@@ -807,7 +807,6 @@ Partial Class frmNewMain
         Me.EmailSetupToolStripMenuItem.Name = "EmailSetupToolStripMenuItem"
         Me.EmailSetupToolStripMenuItem.Size = New System.Drawing.Size(233, 22)
         Me.EmailSetupToolStripMenuItem.Text = "Email Setup"
-        Me.EmailSetupToolStripMenuItem.Visible = False
         '
         'SettingToolStripMenuItem1
         '
@@ -850,7 +849,6 @@ Partial Class frmNewMain
         Me.CheckForUpdateToolStripMenuItem.Name = "CheckForUpdateToolStripMenuItem"
         Me.CheckForUpdateToolStripMenuItem.Size = New System.Drawing.Size(233, 22)
         Me.CheckForUpdateToolStripMenuItem.Text = "Check for Update"
-        Me.CheckForUpdateToolStripMenuItem.Visible = False
         '
         'LogOffToolStripMenuItem
         '
