@@ -295,7 +295,7 @@ Partial Public Class frmCreditNote
 
             s = strstring.Split(ch)
 
-            Dim StartDec As Integer = s(1)
+            Dim StartDec As Integer = Microsoft.VisualBasic.Left(s(1) & "0", 2)
             If StartDec > 50 Then
                 GrandTot = 100 - StartDec
             Else
@@ -305,7 +305,7 @@ Partial Public Class frmCreditNote
             GrandTot = 0
         End Try
 
-        txtRndof.Text = "0." & GrandTot
+        txtRndof.Text = "0." & Format(GrandTot, "00")
         txtInvGrdTot.Text = Round(dGrandTot, 0)
         ' The balance is taken from the already rounded txtInvGrdTot, so the line above must run
         ' first. Empty or non-numeric text in txtAdvance counts as 0 through Val.

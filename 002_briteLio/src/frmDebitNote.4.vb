@@ -348,7 +348,7 @@ Partial Public Class frmDebitNote
             Dim strGrn As String = System.Convert.ToString(dgrdTotal)
 
             Dim strs() As String = strGrn.Split(".")
-            iG = strs(1)
+            iG = Microsoft.VisualBasic.Left(strs(1) & "0", 2)
             If iG > 50 Then
 
                 iRndOff = 100 - iG
@@ -358,7 +358,7 @@ Partial Public Class frmDebitNote
         Catch ex As Exception
             iRndOff = 0
         End Try
-        txtRndof.Text = "0." & iRndOff.ToString
+        txtRndof.Text = "0." & Format(iRndOff, "00")
         txtInvGrdTot.Text = Round(dGrandTot, 0)
         ' The balance is the rounded total minus the advance. For example, 1235 - 200 gives 1035,
         ' and a blank advance counts as 0 through Val.

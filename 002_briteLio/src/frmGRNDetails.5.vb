@@ -333,7 +333,7 @@ Ret:
             [cDbl] = dGrandTot
             stCDbl = Convert.ToString([cDbl])
             semiString = stCDbl.Split(".")
-            tempINT = CInt(semiString(1))
+            tempINT = CInt(Microsoft.VisualBasic.Left(semiString(1) & "0", 2))
             If tempINT > 50 Then
                 rpOff = 100 - tempINT
             Else
@@ -345,7 +345,7 @@ Ret:
             rpOff = 0
         End Try
 
-        txtRndof.Text = "0." & rpOff
+        txtRndof.Text = "0." & Format(rpOff, "00")
         txtPurGrdTot.Text = Round(dGrandTot, 0)
     End Sub
 

@@ -315,15 +315,15 @@ Partial Public Class frmPurchase_Dtls
             strTot = dGrandTot
             strP1 = Convert.ToString(strTot)
             strPV = strP1.Split(".")
-            ipnts = CInt(strPV(1))
-            ' The fractional digits are read as an integer. For example, 1234.75 gives 75, which
+            ipnts = CInt(Microsoft.VisualBasic.Left(strPV(1) & "0", 2))
+            ' The fraction is read in paise. For example, 1234.75 gives 75, which
             ' is over 50, so the round-off is 25 and the total shows 1235. A value with no decimal
             ' point has no second part, so the exception sets the round-off to 0.
             If ipnts > 50 Then lpnts = 100 - ipnts Else lpnts = ipnts
         Catch ex As Exception
             lpnts = 0
         End Try
-        txtRndof.Text = "0." & lpnts
+        txtRndof.Text = "0." & Format(lpnts, "00")
         txtPurGrdTot.Text = Round(dGrandTot, 0)
     End Sub
 
