@@ -23,24 +23,27 @@ Public Class Ui
     Public ReadOnly Messages As New List(Of String)
     ''' <summary>Modal dialogs shown, by class name, in order.</summary>
     Public ReadOnly Dialogs As New List(Of String)
-    Private ReadOnly answers As New Dictionary(Of String, Queue(Of Action(Of Form)))
+    Private ReadOnly answers As New Dictionary(Of Type, Queue(Of Action(Of Form)))
     Private ReadOnly handled As New HashSet(Of Form)
-    Private WithEvents timer As New Timer With {.Interval = 40}
+    ''' <summary>The first failure inside an answer: an assertion there fails the test too.</summary>
+    Private failure As Exception
 
     ''' <summary>Runs a test on its own STA thread with a fresh database; its failure is the test's.</summary>
     Public Shared Sub Run(body As Action(Of Ui))
-        Dim failure As Exception = Nothing
+        Dim err As Exception = Nothing
         Dim t As New Thread(Sub()
                                 Dim ui As New Ui
+                                Dim timer As Timer = Nothing
                                 Try
                                     Dim mdb As String = Path.Combine(Folder, "plugins", "jar", "bin", "com", "techEInvent_db.mdb")
                                     If File.Exists(mdb) Then File.Delete(mdb)
-                                    ui.timer.Start()
+                                    timer = ui.NewTimer()
                                     body(ui)
+                                    If ui.failure IsNot Nothing Then Throw ui.failure
                                 Catch ex As Exception
-                                    failure = ex
+                                    err = If(ui.failure, ex)
                                 Finally
-                                    ui.timer.Stop()
+                                    If timer IsNot Nothing Then timer.Stop()
                                     For Each f In Application.OpenForms.Cast(Of Form).ToList()
                                         Try
                                             f.Dispose()
@@ -51,17 +54,17 @@ Public Class Ui
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
-        If Not t.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("the test did not finish: a dialog left open? " & String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name)))
-        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+        If Not t.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("the test did not finish; open: " & String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name)))
+        If err IsNot Nothing Then Throw New Exception(err.Message, err)
     End Sub
 
-    ''' <summary>The next time a dialog of this class is shown modally, the action answers it (instead of the default answer).</summary>
-    Public Sub Answer(formName As String, action As Action(Of Form))
-        If Not answers.ContainsKey(formName) Then answers(formName) = New Queue(Of Action(Of Form))
-        answers(formName).Enqueue(action)
+    ''' <summary>The next time a dialog of this class shows modally, the action answers it instead of the default answer.</summary>
+    Public Sub Answer(Of T As Form)(action As Action(Of T))
+        If Not answers.ContainsKey(GetType(T)) Then answers(GetType(T)) = New Queue(Of Action(Of Form))
+        answers(GetType(T)).Enqueue(Sub(f) action(DirectCast(f, T)))
     End Sub
 
-    ''' <summary>Logs in as the user would: name, password, Login; the main window opens.</summary>
+    ''' <summary>Logs in as the user does: name, password, Login; the main window opens.</summary>
     Public Function Login(Optional user As String = "admin", Optional password As String = "admin") As frmNewMain
         Dim f = My.MyProject.Forms.frmLogin
         f.Show()
@@ -81,42 +84,51 @@ Public Class Ui
         Next
     End Sub
 
-    ''' <summary>The open form of this class (shown modelessly or modally), Nothing if none.</summary>
-    Public Function Open(Of T As Form)() As T
-        Return Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible)
+    ''' <summary>
+    ''' A timer that answers the modal dialogs. A tick does not run again while its own answer
+    ''' runs, so each answer gets a timer of its own for the dialogs that it opens in turn.
+    ''' </summary>
+    Private Function NewTimer() As Timer
+        Dim t As New Timer With {.Interval = 40}
+        AddHandler t.Tick, AddressOf Tick
+        t.Start()
+        Return t
     End Function
 
-    ''' <summary>Clicks a menu item, the way the user picks it.</summary>
-    Public Sub Click(item As ToolStripItem)
-        item.PerformClick()
-        Pump()
-    End Sub
-
     ''' <summary>Answers each modal dialog once, when it shows: the queued answer, else the default one.</summary>
-    Private Sub timer_Tick(sender As Object, e As EventArgs) Handles timer.Tick
-        handled.RemoveWhere(Function(f) f.IsDisposed OrElse Not f.Visible)
+    Private Sub Tick(sender As Object, e As EventArgs)
+        handled.RemoveWhere(Function(x) x.IsDisposed OrElse Not x.Visible)
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Visible OrElse Not f.Modal OrElse handled.Contains(f) Then Continue For
             handled.Add(f)
             Dialogs.Add(f.GetType().Name)
             Dim lbl = f.Controls.Find("lblMessage", True).FirstOrDefault()
             If lbl IsNot Nothing Then Messages.Add(lbl.Text)
-            Dim q As Queue(Of Action(Of Form)) = Nothing
-            If answers.TryGetValue(f.GetType().Name, q) AndAlso q.Count > 0 Then
-                q.Dequeue()(f)
-            ElseIf TypeOf f Is frmMessgage Then
-                DirectCast(f, frmMessgage).btnOk.PerformClick()
-            ElseIf TypeOf f Is frmDone Then
-                DirectCast(f, frmDone).btnOk.PerformClick()
-            ElseIf TypeOf f Is frmCopyPrint Then
-                DirectCast(f, frmCopyPrint).btnPrint.PerformClick()
-            Else
-                f.Close()
-            End If
+            Dim inner = NewTimer()
+            Try
+                Dim q As Queue(Of Action(Of Form)) = Nothing
+                If answers.TryGetValue(f.GetType(), q) AndAlso q.Count > 0 Then
+                    q.Dequeue()(f)
+                ElseIf TypeOf f Is frmMessgage Then
+                    DirectCast(f, frmMessgage).btnOk.PerformClick()
+                ElseIf TypeOf f Is frmDone Then
+                    DirectCast(f, frmDone).btnOk.PerformClick()
+                ElseIf TypeOf f Is frmCopyPrint Then
+                    DirectCast(f, frmCopyPrint).btnPrint.PerformClick()
+                Else
+                    f.Close()
+                End If
+            Catch ex As Exception
+                If failure Is Nothing Then failure = ex
+                If Not f.IsDisposed Then f.Close()
+            Finally
+                inner.Stop()
+                inner.Dispose()
+            End Try
         Next
     End Sub
 
-    ''' <summary>One value of the database the program uses (Nothing when no row).</summary>
+    ''' <summary>One value of the program's database (Nothing when no row).</summary>
     Public Shared Function Value(sql As String, ParamArray values As Object()) As Object
         Dim t = Table(sql, values)
         If t.Rows.Count = 0 Then Return Nothing

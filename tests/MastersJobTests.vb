@@ -1,0 +1,178 @@
+Imports System.Windows.Forms
+Imports briteLio
+
+''' <summary>Masters (jobs M1–M8): customers, suppliers, contractors, products, units, taxes, users, import.</summary>
+Public Class MastersJobTests
+
+    <Fact>
+    Public Sub M1_CustomerIsAddedFoundEditedAndDeleted()
+        Ui.Run(Sub(ui)
+                   Dim main = ui.Login()
+                   ui.Answer(Of frmCustomerDetails)(Sub(f)
+                                                        f.txtName.Text = "Acme Stores"
+                                                        f.txtMobNo.Text = "9800000001"
+                                                        f.picSave.PerformClick()
+                                                    End Sub)
+                   ui.Click(main.AddNewCustToolStripMenuItem)
+                   Assert.Equal("9800000001", Ui.Value("select Customer_Mob1 from Customer_Details_tb where Customer_Name='Acme Stores'"))
+                   Ui.Exec("insert into Customer_Details_tb (Customer_Name) values ('Zeta Mart')")
+
+                   ui.Answer(Of frmCust_List)(Sub(l)
+                                                  l.txtSearch.Text = "acm"
+                                                  l.btnShow.PerformClick()
+                                                  Assert.Equal(1, l.dgvSup.Rows.Count)
+                                                  Assert.Equal("Acme Stores", l.dgvSup.Rows(0).Cells(1).Value)
+                                                  ui.Answer(Of frmCustomerDetails)(Sub(f)
+                                                                                       Assert.Equal("Acme Stores", f.txtName.Text)
+                                                                                       f.txtMobNo.Text = "9800000002"
+                                                                                       f.picSave.PerformClick()
+                                                                                   End Sub)
+                                                  l.picEdit.PerformClick()
+                                                  l.picDelete.PerformClick()
+                                                  l.Close()
+                                              End Sub)
+                   ui.Click(main.CustomerLilstToolStripMenuItem)
+                   Assert.Contains("frmCustomerDetails", ui.Dialogs)
+                   Assert.Contains("Are you sure want to Delete?", ui.Messages)
+                   Assert.Null(Ui.Value("select Customer_Id from Customer_Details_tb where Customer_Name='Acme Stores'"))
+                   Assert.NotNull(Ui.Value("select Customer_Id from Customer_Details_tb where Customer_Name='Zeta Mart'"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub M1_ACustomerNameIsTakenOnceAndACustomerInUseIsKept()
+        Ui.Run(Sub(ui)
+                   Ui.Exec("insert into Customer_Details_tb (Customer_Name) values ('Acme Stores')")
+                   Ui.Exec("insert into Inv_Details_tb (Inv_No, Customer_ID) values ('2026/27-1', 1)")
+                   Dim main = ui.Login()
+                   ui.Answer(Of frmCustomerDetails)(Sub(f)
+                                                        f.txtName.Text = "acme stores"
+                                                        f.picSave.PerformClick()
+                                                        f.Close()
+                                                    End Sub)
+                   ui.Click(main.AddNewCustToolStripMenuItem)
+                   Assert.Contains("Customer Name Already Exist", ui.Messages)
+                   ui.Answer(Of frmCust_List)(Sub(l)
+                                                  l.picDelete.PerformClick()
+                                                  l.Close()
+                                              End Sub)
+                   ui.Click(main.CustomerLilstToolStripMenuItem)
+                   Assert.Contains("This Entry Already is in Used" & vbNewLine & "Can't Delete this Entry", ui.Messages)
+                   Assert.Equal(1, CInt(Ui.Value("select count(*) from Customer_Details_tb")))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub M2_SupplierIsAddedAndListed()
+        Ui.Run(Sub(ui)
+                   Dim main = ui.Login()
+                   ui.Answer(Of frmSupplierDetails)(Sub(f)
+                                                        f.txtName.Text = "Steel Co"
+                                                        f.txtEmail.Text = "steel@example.com"
+                                                        f.picSave.PerformClick()
+                                                    End Sub)
+                   ui.Click(main.AddNewSupToolStripMenuItem)
+                   Assert.Equal("steel@example.com", Ui.Value("select Supplier_Email1 from Supplier_Details_tb where Supplier_Name='Steel Co'"))
+                   ui.Answer(Of frmSupplierList)(Sub(l)
+                                                     Assert.Equal("Steel Co", l.dgvSup.Rows(0).Cells(1).Value)
+                                                     l.picDelete.PerformClick()
+                                                     l.Close()
+                                                 End Sub)
+                   ui.Click(main.SupplierListToolStripMenuItem)
+                   Assert.Equal(0, CInt(Ui.Value("select count(*) from Supplier_Details_tb")))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub M3_WorkerIsAddedFromItsMenuAndListed()
+        Ui.Run(Sub(ui)
+                   Dim main = ui.Login()
+                   ui.Answer(Of frmContractorDtls)(Sub(f)
+                                                       f.txtName.Text = "Ravi"
+                                                       f.picSave.PerformClick()
+                                                   End Sub)
+                   ui.Click(main.AddNewToolStripMenuItem8)
+                   Assert.Equal("Worker", Ui.Value("select Vendor_Type from VendorType_Dtls where Vendor_Name='Ravi'"))
+                   ui.Answer(Of frmContractorList)(Sub(l)
+                                                       Assert.Equal("Ravi", l.dgvSup.Rows(0).Cells(1).Value)
+                                                       l.Close()
+                                                   End Sub)
+                   ui.Click(main.WorkerListToolStripMenuItem)
+                   Assert.Contains("frmContractorList", ui.Dialogs)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub M5_UnitIsAddedAndDeleted()
+        Ui.Run(Sub(ui)
+                   Dim main = ui.Login()
+                   ui.Answer(Of frmUnitList)(Sub(l)
+                                                 l.txtUnitNM.Text = "Box"
+                                                 l.txtUnitDesc.Text = "box of ten"
+                                                 l.picSave.PerformClick()
+                                                 Assert.Equal("Box", l.dgvSup.Rows(0).Cells(1).Value)
+                                                 l.txtUnitNM.Text = "box"
+                                                 l.picSave.PerformClick()
+                                                 l.txtUnitNM.Text = ""
+                                                 l.picDelete.PerformClick()
+                                                 l.Close()
+                                             End Sub)
+                   ui.Click(main.UnitDetailsToolStripMenuItem)
+                   Assert.Contains("Unit Name Already Exist", ui.Messages)
+                   Assert.Equal(0, CInt(Ui.Value("select count(*) from Unit_Dtls")))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub M6_TaxIsAddedAndListed()
+        Ui.Run(Sub(ui)
+                   Dim main = ui.Login()
+                   ui.Answer(Of frmTax_Dtls)(Sub(f)
+                                                 f.txtTaxNM.Text = "CESS"
+                                                 f.txtTaxValue.Text = "1.5"
+                                                 f.picSave.PerformClick()
+                                             End Sub)
+                   ui.Click(main.TaxDetailsToolStripMenuItem)
+                   Assert.Equal(1.5, CDbl(Ui.Value("select Tax_Value from Tax_Details_tb where Tax_Name='CESS'")))
+                   ui.Answer(Of frmTaxList)(Sub(l)
+                                                Assert.Equal(4, l.dgvSup.Rows.Count)
+                                                l.Close()
+                                            End Sub)
+                   ui.Click(main.TaxListToolStripMenuItem)
+                   Assert.Contains("frmTaxList", ui.Dialogs)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub M7_NewUserLogsInAndChangesHisPassword()
+        Ui.Run(Sub(ui)
+                   Dim main = ui.Login()
+                   ui.Answer(Of frmAddNewUser)(Sub(f)
+                                                   f.txtLoginNM.Text = "clerk"
+                                                   f.txtPassWD.Text = "one"
+                                                   f.txtRePW.Text = "one"
+                                                   f.cmbLoginStat.Text = "Active"
+                                                   f.cmbLoginTyp.Text = "User"
+                                                   f.txtFirstNM.Text = "Asha"
+                                                   f.picSave.PerformClick()
+                                               End Sub)
+                   ui.Click(main.NewUserToolStripMenuItem)
+                   Assert.Equal("Asha", Ui.Value("select p.Person_FirstName from Personal_tb p, User_List_tb u where p.UserID=u.UserID and u.User_Name='clerk'"))
+
+                   ui.Click(main.LogOffToolStripMenuItem)
+                   main = ui.Login("clerk", "one")
+                   Assert.Equal("User", mdlConnect.strLogType)
+                   ui.Answer(Of frmChangePassWord)(Sub(f)
+                                                       f.txtOldPW.Text = "wrong"
+                                                       f.txtPassWD.Text = "two"
+                                                       f.txtRePW.Text = "two"
+                                                       f.picSave.PerformClick()
+                                                       f.txtOldPW.Text = "one"
+                                                       f.picSave.PerformClick()
+                                                   End Sub)
+                   ui.Click(main.ChangePasswordToolStripMenuItem)
+                   Assert.Contains("Old Password is not correct", ui.Messages)
+                   Assert.Equal("two", Ui.Value("select User_Password from User_List_tb where User_Name='clerk'"))
+               End Sub)
+    End Sub
+End Class
