@@ -11,7 +11,7 @@ Public Class MastersJobTests
                    ui.Answer(Of frmCustomerDetails)(Sub(f)
                                                         f.txtName.Text = "Acme Stores"
                                                         f.txtMobNo.Text = "9800000001"
-                                                        f.picSave.PerformClick()
+                                                        Ui.Press(f.picSave)
                                                     End Sub)
                    ui.Click(main.AddNewCustToolStripMenuItem)
                    Assert.Equal("9800000001", Ui.Value("select Customer_Mob1 from Customer_Details_tb where Customer_Name='Acme Stores'"))
@@ -19,16 +19,16 @@ Public Class MastersJobTests
 
                    ui.Answer(Of frmCust_List)(Sub(l)
                                                   l.txtSearch.Text = "acm"
-                                                  l.btnShow.PerformClick()
+                                                  Ui.Press(l.btnShow)
                                                   Assert.Equal(1, l.dgvSup.Rows.Count)
                                                   Assert.Equal("Acme Stores", l.dgvSup.Rows(0).Cells(1).Value)
                                                   ui.Answer(Of frmCustomerDetails)(Sub(f)
                                                                                        Assert.Equal("Acme Stores", f.txtName.Text)
                                                                                        f.txtMobNo.Text = "9800000002"
-                                                                                       f.picSave.PerformClick()
+                                                                                       Ui.Press(f.picSave)
                                                                                    End Sub)
-                                                  l.picEdit.PerformClick()
-                                                  l.picDelete.PerformClick()
+                                                  Ui.Press(l.picEdit)
+                                                  Ui.Press(l.picDelete)
                                                   l.Close()
                                               End Sub)
                    ui.Click(main.CustomerLilstToolStripMenuItem)
@@ -47,13 +47,13 @@ Public Class MastersJobTests
                    Dim main = ui.Login()
                    ui.Answer(Of frmCustomerDetails)(Sub(f)
                                                         f.txtName.Text = "acme stores"
-                                                        f.picSave.PerformClick()
+                                                        Ui.Press(f.picSave)
                                                         f.Close()
                                                     End Sub)
                    ui.Click(main.AddNewCustToolStripMenuItem)
                    Assert.Contains("Customer Name Already Exist", ui.Messages)
                    ui.Answer(Of frmCust_List)(Sub(l)
-                                                  l.picDelete.PerformClick()
+                                                  Ui.Press(l.picDelete)
                                                   l.Close()
                                               End Sub)
                    ui.Click(main.CustomerLilstToolStripMenuItem)
@@ -69,13 +69,13 @@ Public Class MastersJobTests
                    ui.Answer(Of frmSupplierDetails)(Sub(f)
                                                         f.txtName.Text = "Steel Co"
                                                         f.txtEmail.Text = "steel@example.com"
-                                                        f.picSave.PerformClick()
+                                                        Ui.Press(f.picSave)
                                                     End Sub)
                    ui.Click(main.AddNewSupToolStripMenuItem)
                    Assert.Equal("steel@example.com", Ui.Value("select Supplier_Email1 from Supplier_Details_tb where Supplier_Name='Steel Co'"))
                    ui.Answer(Of frmSupplierList)(Sub(l)
                                                      Assert.Equal("Steel Co", l.dgvSup.Rows(0).Cells(1).Value)
-                                                     l.picDelete.PerformClick()
+                                                     Ui.Press(l.picDelete)
                                                      l.Close()
                                                  End Sub)
                    ui.Click(main.SupplierListToolStripMenuItem)
@@ -89,7 +89,7 @@ Public Class MastersJobTests
                    Dim main = ui.Login()
                    ui.Answer(Of frmContractorDtls)(Sub(f)
                                                        f.txtName.Text = "Ravi"
-                                                       f.picSave.PerformClick()
+                                                       Ui.Press(f.picSave)
                                                    End Sub)
                    ui.Click(main.AddNewToolStripMenuItem8)
                    Assert.Equal("Worker", Ui.Value("select Vendor_Type from VendorType_Dtls where Vendor_Name='Ravi'"))
@@ -109,12 +109,12 @@ Public Class MastersJobTests
                    ui.Answer(Of frmUnitList)(Sub(l)
                                                  l.txtUnitNM.Text = "Box"
                                                  l.txtUnitDesc.Text = "box of ten"
-                                                 l.picSave.PerformClick()
+                                                 Ui.Press(l.picSave)
                                                  Assert.Equal("Box", l.dgvSup.Rows(0).Cells(1).Value)
                                                  l.txtUnitNM.Text = "box"
-                                                 l.picSave.PerformClick()
+                                                 Ui.Press(l.picSave)
                                                  l.txtUnitNM.Text = ""
-                                                 l.picDelete.PerformClick()
+                                                 Ui.Press(l.picDelete)
                                                  l.Close()
                                              End Sub)
                    ui.Click(main.UnitDetailsToolStripMenuItem)
@@ -130,7 +130,7 @@ Public Class MastersJobTests
                    ui.Answer(Of frmTax_Dtls)(Sub(f)
                                                  f.txtTaxNM.Text = "CESS"
                                                  f.txtTaxValue.Text = "1.5"
-                                                 f.picSave.PerformClick()
+                                                 Ui.Press(f.picSave)
                                              End Sub)
                    ui.Click(main.TaxDetailsToolStripMenuItem)
                    Assert.Equal(1.5, CDbl(Ui.Value("select Tax_Value from Tax_Details_tb where Tax_Name='CESS'")))
@@ -154,7 +154,7 @@ Public Class MastersJobTests
                                                    f.cmbLoginStat.Text = "Active"
                                                    f.cmbLoginTyp.Text = "User"
                                                    f.txtFirstNM.Text = "Asha"
-                                                   f.picSave.PerformClick()
+                                                   Ui.Press(f.picSave)
                                                End Sub)
                    ui.Click(main.NewUserToolStripMenuItem)
                    Assert.Equal("Asha", Ui.Value("select p.Person_FirstName from Personal_tb p, User_List_tb u where p.UserID=u.UserID and u.User_Name='clerk'"))
@@ -166,9 +166,9 @@ Public Class MastersJobTests
                                                        f.txtOldPW.Text = "wrong"
                                                        f.txtPassWD.Text = "two"
                                                        f.txtRePW.Text = "two"
-                                                       f.picSave.PerformClick()
+                                                       Ui.Press(f.picSave)
                                                        f.txtOldPW.Text = "one"
-                                                       f.picSave.PerformClick()
+                                                       Ui.Press(f.picSave)
                                                    End Sub)
                    ui.Click(main.ChangePasswordToolStripMenuItem)
                    Assert.Contains("Old Password is not correct", ui.Messages)

@@ -7,7 +7,7 @@ Public Class StartJobTests
     <Fact>
     Public Sub S1_LoginOpensTheMainWindowAndAWrongPasswordShowsTheError()
         Ui.Run(Sub(ui)
-                   Dim login = My.MyProject.Forms.frmLogin
+                   Dim login = Ui.Forms.frmLogin
                    login.Show()
                    ui.Pump()
                    Assert.Contains("admin", login.cmbUserNM.Items.Cast(Of Object).Select(Function(o) o.ToString()))
@@ -60,14 +60,14 @@ Public Class StartJobTests
                    Dim main = ui.Login()
                    Assert.Equal(2, main.dgvLiveLst.Rows.Count)
                    main.txtSearch.Text = "bol"
-                   main.btnShow.PerformClick()
+                   Ui.Press(main.btnShow)
                    Assert.Equal(1, main.dgvLiveLst.Rows.Count)
                    Dim row = main.dgvLiveLst.Rows(0)
                    Assert.Equal("Bolt", row.Cells(1).Value)
                    Assert.Equal(3, CInt(row.Cells(7).Value))
                    Assert.Equal(Drawing.Color.FromArgb(255, 0, 0).ToArgb(), row.DefaultCellStyle.ForeColor.ToArgb())
                    main.txtSearch.Text = "nut"
-                   main.btnShow.PerformClick()
+                   Ui.Press(main.btnShow)
                    Assert.NotEqual(Drawing.Color.FromArgb(255, 0, 0).ToArgb(), main.dgvLiveLst.Rows(0).DefaultCellStyle.ForeColor.ToArgb())
                End Sub)
     End Sub
@@ -77,7 +77,7 @@ Public Class StartJobTests
         Ui.Run(Sub(ui)
                    Dim main = ui.Login()
                    Dim deadline = Date.Now.AddSeconds(10)
-                   Do While main.lblTrialDaysLeft.Text = "" AndAlso Date.Now < deadline
+                   Do While main.lblTrialDaysLeft.Text <> "29 Times Left" AndAlso Date.Now < deadline
                        ui.Pump()
                    Loop
                    Assert.Equal("29 Times Left", main.lblTrialDaysLeft.Text)
@@ -94,7 +94,7 @@ Public Class StartJobTests
                    Ui.Exec("update TotalCntNumber_tb set TotalPendTime=29")
                    Dim main = ui.Login()
                    Dim deadline = Date.Now.AddSeconds(10)
-                   Do While main.lblTrialDaysLeft.Text = "" AndAlso Date.Now < deadline
+                   Do While main.lblTrialDaysLeft.Text <> "Trail Period Expired" AndAlso Date.Now < deadline
                        ui.Pump()
                    Loop
                    Assert.Equal("Trail Period Expired", main.lblTrialDaysLeft.Text)

@@ -1,4 +1,5 @@
-Imports System.Threading
+Imports Thread = System.Threading.Thread
+Imports ApartmentState = System.Threading.ApartmentState
 Imports System.Windows.Forms
 Imports briteLio
 
@@ -27,23 +28,22 @@ Public Class Ui
     Private ReadOnly handled As New HashSet(Of Form)
     ''' <summary>The first failure inside an answer: an assertion there fails the test too.</summary>
     Private failure As Exception
+    Private done As Boolean
 
     ''' <summary>Runs a test on its own STA thread with a fresh database; its failure is the test's.</summary>
     Public Shared Sub Run(body As Action(Of Ui))
         Dim err As Exception = Nothing
+        Dim ui As New Ui
         Dim t As New Thread(Sub()
-                                Dim ui As New Ui
-                                Dim timer As Timer = Nothing
                                 Try
                                     Dim mdb As String = Path.Combine(Folder, "plugins", "jar", "bin", "com", "techEInvent_db.mdb")
                                     If File.Exists(mdb) Then File.Delete(mdb)
-                                    timer = ui.NewTimer()
                                     body(ui)
                                     If ui.failure IsNot Nothing Then Throw ui.failure
                                 Catch ex As Exception
                                     err = If(ui.failure, ex)
                                 Finally
-                                    If timer IsNot Nothing Then timer.Stop()
+                                    ui.done = True
                                     For Each f In Application.OpenForms.Cast(Of Form).ToList()
                                         Try
                                             f.Dispose()
@@ -54,8 +54,76 @@ Public Class Ui
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
-        If Not t.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("the test did not finish; open: " & String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name)))
+        Dim watcher As New Thread(AddressOf ui.Watch) With {.IsBackground = True}
+        watcher.Start()
+        Dim finished = t.Join(TimeSpan.FromMinutes(2))
+        ui.done = True
+        If Not finished Then Throw New TimeoutException("the test did not finish; dialogs: " & String.Join(", ", ui.Dialogs) & "; messages: " & String.Join(" / ", ui.Messages))
         If err IsNot Nothing Then Throw New Exception(err.Message, err)
+    End Sub
+
+    ''' <summary>
+    ''' Looks for modal dialogs from its own thread and hands each one, once, to the test's thread
+    ''' (BeginInvoke), where the dialog's loop runs the answer; a dialog that an answer opens in
+    ''' turn is answered the same way.
+    ''' </summary>
+    Private Sub Watch()
+        Do Until done
+            Thread.Sleep(50)
+            Try
+                For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                    If done OrElse Not f.Visible OrElse Not f.Modal OrElse Not f.IsHandleCreated Then Continue For
+                    SyncLock handled
+                        If handled.Contains(f) Then Continue For
+                        handled.Add(f)
+                    End SyncLock
+                    Dim d = f
+                    f.BeginInvoke(New MethodInvoker(Sub() Reply(d)))
+                Next
+            Catch
+                ' The list of forms changed while it was read: read it again.
+            End Try
+        Loop
+    End Sub
+
+    ''' <summary>Answers one dialog on the test's thread: the queued answer, else the default one.</summary>
+    Private Sub Reply(f As Form)
+        If f.IsDisposed OrElse Not f.Visible Then
+            SyncLock handled
+                handled.Remove(f)
+            End SyncLock
+            Return
+        End If
+        ' The same default instance is often shown again at once: once hidden, it is a new dialog.
+        Dim hidden As EventHandler = Nothing
+        hidden = Sub()
+                     If f.Visible Then Return
+                     RemoveHandler f.VisibleChanged, hidden
+                     SyncLock handled
+                         handled.Remove(f)
+                     End SyncLock
+                 End Sub
+        AddHandler f.VisibleChanged, hidden
+        Dialogs.Add(f.GetType().Name)
+        Dim lbl = f.Controls.Find("lblMessage", True).FirstOrDefault()
+        If lbl IsNot Nothing Then Messages.Add(lbl.Text)
+        Try
+            Dim q As Queue(Of Action(Of Form)) = Nothing
+            If answers.TryGetValue(f.GetType(), q) AndAlso q.Count > 0 Then
+                q.Dequeue()(f)
+            ElseIf TypeOf f Is frmMessgage Then
+                DirectCast(f, frmMessgage).btnOk.PerformClick()
+            ElseIf TypeOf f Is frmDone Then
+                DirectCast(f, frmDone).btnOk.PerformClick()
+            ElseIf TypeOf f Is frmCopyPrint Then
+                DirectCast(f, frmCopyPrint).btnPrint.PerformClick()
+            Else
+                f.Close()
+            End If
+        Catch ex As Exception
+            If failure Is Nothing Then failure = ex
+            If Not f.IsDisposed Then f.Close()
+        End Try
     End Sub
 
     ''' <summary>The next time a dialog of this class shows modally, the action answers it instead of the default answer.</summary>
@@ -66,65 +134,47 @@ Public Class Ui
 
     ''' <summary>Logs in as the user does: name, password, Login; the main window opens.</summary>
     Public Function Login(Optional user As String = "admin", Optional password As String = "admin") As frmNewMain
-        Dim f = My.MyProject.Forms.frmLogin
+        Dim f = Forms.frmLogin
         f.Show()
         Pump()
         f.cmbUserNM.Text = user
         f.txtPW.Text = password
         f.btnLogin.PerformClick()
         Pump()
-        Return My.MyProject.Forms.frmNewMain
+        Return Forms.frmNewMain
     End Function
+
+    ''' <summary>The program's default form instances (those of this test's thread).</summary>
+    Friend Shared ReadOnly Property Forms As Global.briteLio.My.MyProject.MyForms
+        Get
+            Return Global.briteLio.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>The open form of this class, Nothing if none.</summary>
+    Public Function Open(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible)
+    End Function
+
+    ''' <summary>Clicks a menu item, the way the user picks it.</summary>
+    Public Sub Click(item As ToolStripItem)
+        item.PerformClick()
+        Pump()
+    End Sub
+
+    ''' <summary>Clicks a control as the mouse does (also the picture buttons, which have no PerformClick).</summary>
+    Public Shared Sub Press(c As Control)
+        ' A click on a button takes the focus first, so the field left runs its Leave/LostFocus checks.
+        c.Select()
+        Application.DoEvents()
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
 
     ''' <summary>Lets the queued window messages run (Shown, Paint, Invoke from other threads).</summary>
     Public Sub Pump(Optional times As Integer = 5)
         For i = 1 To times
             Application.DoEvents()
             Thread.Sleep(10)
-        Next
-    End Sub
-
-    ''' <summary>
-    ''' A timer that answers the modal dialogs. A tick does not run again while its own answer
-    ''' runs, so each answer gets a timer of its own for the dialogs that it opens in turn.
-    ''' </summary>
-    Private Function NewTimer() As Timer
-        Dim t As New Timer With {.Interval = 40}
-        AddHandler t.Tick, AddressOf Tick
-        t.Start()
-        Return t
-    End Function
-
-    ''' <summary>Answers each modal dialog once, when it shows: the queued answer, else the default one.</summary>
-    Private Sub Tick(sender As Object, e As EventArgs)
-        handled.RemoveWhere(Function(x) x.IsDisposed OrElse Not x.Visible)
-        For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            If Not f.Visible OrElse Not f.Modal OrElse handled.Contains(f) Then Continue For
-            handled.Add(f)
-            Dialogs.Add(f.GetType().Name)
-            Dim lbl = f.Controls.Find("lblMessage", True).FirstOrDefault()
-            If lbl IsNot Nothing Then Messages.Add(lbl.Text)
-            Dim inner = NewTimer()
-            Try
-                Dim q As Queue(Of Action(Of Form)) = Nothing
-                If answers.TryGetValue(f.GetType(), q) AndAlso q.Count > 0 Then
-                    q.Dequeue()(f)
-                ElseIf TypeOf f Is frmMessgage Then
-                    DirectCast(f, frmMessgage).btnOk.PerformClick()
-                ElseIf TypeOf f Is frmDone Then
-                    DirectCast(f, frmDone).btnOk.PerformClick()
-                ElseIf TypeOf f Is frmCopyPrint Then
-                    DirectCast(f, frmCopyPrint).btnPrint.PerformClick()
-                Else
-                    f.Close()
-                End If
-            Catch ex As Exception
-                If failure Is Nothing Then failure = ex
-                If Not f.IsDisposed Then f.Close()
-            Finally
-                inner.Stop()
-                inner.Dispose()
-            End Try
         Next
     End Sub
 
