@@ -16,6 +16,10 @@ Partial Public Class frmSettings
         cmb.Items.Add("2018 to 2019")
         cmb.Items.Add("2019 to 2020")
         cmb.Items.Add("2020 to 2021")
+        ' The list runs on to the working year, so each tab saves and loads for it.
+        For iYr As Integer = 2021 To CInt(Val(Strings.Left(strInvYear, 4)))
+            cmb.Items.Add(iYr & " to " & (iYr + 1))
+        Next
     End Sub
     '''''''''''''''''''''''''''''''End Of Combo Fill Code'''''''''''''''''''''''''''''''
     '~~~~~~~~~~~~~~~~~~~~~Form Move Code start~~~~~~~~~~~~~~~~~~~~~~~~~
@@ -110,6 +114,11 @@ Partial Public Class frmSettings
         comboYearFill(cmbDbtyear)
         ' Only active, non-admin users are listed for rights assignment.
         comboFill(cmbUserNM, "User_Name", "User_List_tb", "User_Status='Active' and User_Type<>'Admin'")
+        ' The rights lists hold the names that the login maps onto the rights flags.
+        CheckedListBox1.Items.Clear()
+        CheckedListBox1.Items.AddRange(frmLogin.strFormRights)
+        CheckedListBox2.Items.Clear()
+        CheckedListBox2.Items.AddRange(frmLogin.strReportRights)
         yDate = Format(Date.Today, "dd/MM/yyyy")
         TodaysDay = Date.Now.DayOfWeek.ToString()
         strDate = Convert.ToString(Format(Date.Today, "dd"))
@@ -215,8 +224,7 @@ Partial Public Class frmSettings
             strUid = ""
         End Try
         ' Converts the "yyyy/yy" year into the combo's "yyyy to yyyy" form, e.g. "2015/16" becomes
-        ' "2015 to 2016". Only 2012/13 through 2017/18 are mapped; any other value leaves
-        ' strSelectValue as it was.
+        ' "2015 to 2016"; a later year is turned the same way.
         If strInvYear = "2012/13" Then
             strSelectValue = "2012 to 2013"
         ElseIf strInvYear = "2013/14" Then
@@ -229,6 +237,8 @@ Partial Public Class frmSettings
             strSelectValue = "2016 to 2017"
         ElseIf strInvYear = "2017/18" Then
             strSelectValue = "2017 to 2018"
+        ElseIf strInvYear Like "####/##" Then
+            strSelectValue = Strings.Left(strInvYear, 4) & " to " & (Val(Strings.Left(strInvYear, 4)) + 1)
         End If
 
         cmbPOyear.Text = strSelectValue
@@ -348,6 +358,7 @@ Partial Public Class frmSettings
             ' The stored file name is joined to the plugins\InventImage folder under the start-up
             ' directory, e.g. "logo.png" becomes StartupPath\plugins\InventImage\logo.png.
             picCompLogo.ImageLocation = Application.StartupPath & "\plugins\InventImage\" & ds.Tables("Compload").Rows(0).Item("Company_Images").ToString
+            strpath = ds.Tables("Compload").Rows(0).Item("Company_Images").ToString
             ds.Clear()
             adp.Dispose()
         Catch ex As Exception

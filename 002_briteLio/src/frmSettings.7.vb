@@ -24,7 +24,7 @@ Partial Public Class frmSettings
             Dim i As Integer = 0
             strYear = ""
             ' Maps the combo text to the stored year key, e.g. "2014 to 2015" becomes "2014/15".
-            ' Text not listed here leaves strYear empty, so the query matches that empty key.
+            ' A later year of the list is read by getSettingYear.
             If (cmbCrdyear.Text = "2012 to 2013") Then
                 strYear = "2012/13"
             ElseIf (cmbCrdyear.Text = "2013 to 2014") Then
@@ -41,6 +41,8 @@ Partial Public Class frmSettings
                 strYear = "2018/19"
             ElseIf (Me.cmbCrdyear.Text = "2019 to 2020") Then
                 strYear = "2019/20"
+            Else
+                strYear = getSettingYear(cmbCrdyear.Text)
             End If
 
             ' Open throws if the connection is already open, so it is closed first.
@@ -49,7 +51,7 @@ Partial Public Class frmSettings
             End If
             con.Open()
             sqlselect.Connection = con
-            sqlselect.CommandText = "select * from Crd_No_Setting where Crd_Setting_Year='" & strYear & "' "
+            sqlselect.CommandText = "select * from CreditNote_No_Setting where Crd_Setting_Year='" & strYear & "' "
             adp.SelectCommand = sqlselect
             adp.Fill(ds, "Crd_Year_Sett")
             ' i is always 0, so this only tests whether at least one row came back. Only the first
@@ -75,7 +77,7 @@ Partial Public Class frmSettings
             adp.Dispose()
             ' Once a credit note exists for the year, the mode and start number are locked.
             ' "Update" in lblFinlCrdNo then makes CrdSave leave the numbering row untouched.
-            If Not (isNoPresent("Crd_No", "Crd_Details_tb", "InvYear='" & strYear & "'")) Then
+            If Not (isNoPresent("Crd_No", "CreditNote_Details_tb", "InvYear='" & strYear & "'")) Then
                 lblFinlCrdNo.Text = "Insert"
                 rdCrdAuto.Enabled = True
                 rdCrdMan.Enabled = True
@@ -185,7 +187,7 @@ Partial Public Class frmSettings
             cmd.Transaction = ts
             strYear = ""
 
-            ' Text that matches none of these leaves strYear empty.
+            ' A later year of the list is read by getSettingYear.
             If cmbCrdyear.Text = "2012 to 2013" Then
                 strYear = "2012/13"
 
@@ -213,6 +215,8 @@ Partial Public Class frmSettings
             ElseIf Me.cmbCrdyear.Text = "2020 to 2021" Then
                 strYear = "2020/21"
 
+            Else
+                strYear = getSettingYear(cmbCrdyear.Text)
             End If
             ' When notes already exist for the year, the numbering row is not written. Only the
             ' company details below are saved.
@@ -226,14 +230,14 @@ Partial Public Class frmSettings
                     ' must match the column order in the SQL above.
                     cmd.Parameters.AddWithValue("?", Trim(Me.txtCrdStart.Text))
                     cmd.Parameters.AddWithValue("?", strCrdNoSettin)
-                    cmd.Parameters.AddWithValue("?", Trim(Me.txtIPrefix.Text))
+                    cmd.Parameters.AddWithValue("?", Trim(Me.txtCrdPrefix.Text))
                     cmd.Parameters.AddWithValue("?", strYear)
                 Else
                     cmd.CommandText = "Insert into CreditNote_No_Setting (Crd_Setting_Year,Crd_IDSett,Crd_StartId,Crd_Prefix ) values (?,?,?,?)"
                     cmd.Parameters.AddWithValue("?", strYear)
                     cmd.Parameters.AddWithValue("?", strCrdNoSettin)
                     cmd.Parameters.AddWithValue("?", Trim(Me.txtCrdStart.Text))
-                    cmd.Parameters.AddWithValue("?", Trim(Me.txtIPrefix.Text))
+                    cmd.Parameters.AddWithValue("?", Trim(Me.txtCrdPrefix.Text))
                 End If
                 cmd.ExecuteNonQuery()
                 ' cmd is reused for the next statement, so the parameters bound here must be
@@ -248,7 +252,7 @@ Partial Public Class frmSettings
                 strCrdPrnt = "blank"
             End If
             Dim strInvStrip As String = ""
-            If rdInvStrpYes.Checked = True Then
+            If rdCrdStrpYes.Checked = True Then
                 strInvStrip = "True"
             Else
                 strInvStrip = "False"
@@ -473,7 +477,7 @@ Partial Public Class frmSettings
 
             Dim i As Integer = 0
             strYear = ""
-            ' Same mapping as for credit notes. Unlisted text leaves strYear empty.
+            ' Same mapping as for credit notes.
             If (cmbDbtyear.Text = "2012 to 2013") Then
                 strYear = "2012/13"
             ElseIf (cmbDbtyear.Text = "2013 to 2014") Then
@@ -490,6 +494,8 @@ Partial Public Class frmSettings
                 strYear = "2018/19"
             ElseIf (Me.cmbDbtyear.Text = "2019 to 2020") Then
                 strYear = "2019/20"
+            Else
+                strYear = getSettingYear(cmbDbtyear.Text)
             End If
 
             If con.State <> ConnectionState.Closed Then

@@ -88,7 +88,7 @@ Partial Public Class frmSettings
             sqlCmd.Transaction = ts
             strYear = ""
             ' Turns the combo text into the year key stored in Dbt_Setting_Year. For example,
-            ' "2015 to 2016" becomes "2015/16". Any text outside these nine leaves strYear empty.
+            ' "2015 to 2016" becomes "2015/16". Later years go through getSettingYear.
             If cmbDbtyear.Text = "2012 to 2013" Then
                 strYear = "2012/13"
             ElseIf cmbDbtyear.Text = "2013 to 2014" Then
@@ -107,6 +107,8 @@ Partial Public Class frmSettings
                 strYear = "2019/20"
             ElseIf cmbDbtyear.Text = "2020 to 2021" Then
                 strYear = "2020/21"
+            Else
+                strYear = getSettingYear(cmbDbtyear.Text)
             End If
 
             ' When the label reads Update, the numbering row is not written and only the company
@@ -123,12 +125,12 @@ Partial Public Class frmSettings
                     ' AddWithValue calls must stay in the same order as the placeholders: start id
                     ' first, then prefix.
                     sqlCmd.Parameters.AddWithValue("@StartId", Trim(txtDbtStart.Text))
-                    sqlCmd.Parameters.AddWithValue("@Prefix", Trim(txtIPrefix.Text))
+                    sqlCmd.Parameters.AddWithValue("@Prefix", Trim(txtDbtPrefix.Text))
                 Else
                     sqlCmd.CommandText = "Insert into DebitNote_No_Setting (Dbt_Setting_Year,Dbt_IDSett,Dbt_StartId,Dbt_Prefix ) values ('" & strYear & "','" & strDbtNoSettin & _
                                               "',?,?)"
                     sqlCmd.Parameters.AddWithValue("@StartId", Trim(txtDbtStart.Text))
-                    sqlCmd.Parameters.AddWithValue("@Prefix", Trim(txtIPrefix.Text))
+                    sqlCmd.Parameters.AddWithValue("@Prefix", Trim(txtDbtPrefix.Text))
                 End If
                 sqlCmd.ExecuteNonQuery()
                 ' The same command object is reused for the next statement, so the old parameters
@@ -146,7 +148,7 @@ Partial Public Class frmSettings
 
             ' Flags are stored as the text True or False, not as a Boolean column value.
             Dim strsrpYN As String = ""
-            If rdInvStrpYes.Checked = True Then
+            If rdDbtStrpYes.Checked = True Then
                 strsrpYN = "True"
             Else
                 strsrpYN = "False"
@@ -274,7 +276,7 @@ Partial Public Class frmSettings
     Private Sub genSetSave()
         ' These flag names do not match their checkboxes. Follow each one to its column: chkEsc
         ' goes to EscapAllow, chkDel to DelAllow, chkForm to PrintFrmAllow, chkList to
-        ' PrintListAllow, chkPO to QtCopyDef and chkCust to DirectCust.
+        ' PrintListAllow, chkPO to POCopyDef and chkCust to DirectCust.
         Dim INVSvt As Boolean = False
         Dim PoSetING As Boolean = False
         Dim ChlSetI As Boolean = False
@@ -321,7 +323,7 @@ Partial Public Class frmSettings
             ' Concatenating a Boolean writes the text True or False, which is the text genSetLoad
             ' turns back into Checked.
             sqlselect.CommandText = "Update Comapany_General_Setting_tb set SaveAllow='" & INVSvt & "',EscapAllow='" & PoSetING & "',PrintFrmAllow='" & ISetIng & "',PrintListAllow='" & CustSet & "',InvoiceDef='" & strDefInvType & _
-                                    "',DelAllow='" & ChlSetI & "',InvCopyDef='" & InvSet & "',QtCopyDef='" & POset & "',ChlCopyDef='" & CHlSet & "',IsCopyDef='" & IssSet & "',DirectCust='" & TaxVal & "',DirectChllan='" & DchaPo & "'  where CompId=" & strCmpId
+                                    "',DelAllow='" & ChlSetI & "',InvCopyDef='" & InvSet & "',POCopyDef='" & POset & "',ChlCopyDef='" & CHlSet & "',IsCopyDef='" & IssSet & "',DirectCust='" & TaxVal & "',DirectChllan='" & DchaPo & "'  where CompId=" & strCmpId
             sqlselect.ExecuteNonQuery()
             ts.Commit()
             con.Close()
