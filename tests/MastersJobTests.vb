@@ -103,6 +103,64 @@ Public Class MastersJobTests
     End Sub
 
     <Fact>
+    Public Sub M4_ProductWithItsUnitAndAnExtraSupplierIsSavedAndDeleted()
+        Ui.Run(Sub(ui)
+                   Ui.Exec("insert into Unit_Dtls (Unit_Name) values ('Nos')")
+                   Ui.Exec("insert into Supplier_Details_tb (Supplier_Name) values ('Steel Co')")
+                   Dim main = ui.Login()
+                   ui.Answer(Of frmProductDetails)(Sub(f)
+                                                       f.txtProdNM.Text = "Bolt"
+                                                       f.txtSize1.Text = "M8"
+                                                       f.cmbUnit.Text = "Nos"
+                                                       f.txtOpStock.Text = "12"
+                                                       ui.Answer(Of frmAddMoreSupplier)(Sub(s)
+                                                                                            s.cmbSupp.Text = "Steel Co"
+                                                                                            s.btnAdd.PerformClick()
+                                                                                            s.btnSave.PerformClick()
+                                                                                        End Sub)
+                                                       f.btnAddSup.PerformClick()
+                                                       Assert.Equal(1, f.dgvSupRate.Rows.Count)
+                                                       Ui.Press(f.picSave)
+                                                   End Sub)
+                   ui.Click(main.RawProductToolStripMenuItem)
+                   Dim prod = Ui.Table("select Prod_Id, Opening_Stock from Product_Details_tb where Product_Name='Bolt' and Product_size1='M8'")
+                   Assert.Equal(1, prod.Rows.Count)
+                   Assert.Equal(12.0, CDbl(prod.Rows(0)("Opening_Stock")))
+                   Assert.Equal(1, CInt(Ui.Value("select count(*) from Product_SupProvider_dtls where Prod_Id=?", prod.Rows(0)("Prod_Id"))))
+                   Assert.Equal(1, CInt(Ui.Value("select count(*) from Product_Unit_dtls where Prod_Id=?", prod.Rows(0)("Prod_Id"))))
+                   ui.Answer(Of frmProductList)(Sub(l)
+                                                    Assert.Equal("Bolt", l.dgvSup.Rows(0).Cells(1).Value)
+                                                    Ui.Press(l.picDelete)
+                                                    l.Close()
+                                                End Sub)
+                   ui.Click(main.RawProductListToolStripMenuItem)
+                   Assert.Equal(0, CInt(Ui.Value("select count(*) from Product_Details_tb")))
+                   Assert.Equal(0, CInt(Ui.Value("select count(*) from Product_SupProvider_dtls")))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub M4_AProductNeedsAUnitAndAFreeNameAndSize()
+        Ui.Run(Sub(ui)
+                   Ui.Exec("insert into Unit_Dtls (Unit_Name) values ('Nos')")
+                   Ui.Exec("insert into Product_Details_tb (Product_Name, Product_size1) values ('Bolt', 'M8')")
+                   Dim main = ui.Login()
+                   ui.Answer(Of frmProductDetails)(Sub(f)
+                                                       f.txtProdNM.Text = "Bolt"
+                                                       f.txtSize1.Text = "M8"
+                                                       Ui.Press(f.picSave)
+                                                       f.cmbUnit.Text = "Nos"
+                                                       Ui.Press(f.picSave)
+                                                       f.txtSize1.Text = "M10"
+                                                       Ui.Press(f.picSave)
+                                                   End Sub)
+                   ui.Click(main.RawProductToolStripMenuItem)
+                   Assert.Equal({"Please Select Unit", "Product Already Exist"}, ui.Messages.Take(2).ToArray())
+                   Assert.Equal(2, CInt(Ui.Value("select count(*) from Product_Details_tb")))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub M5_UnitIsAddedAndDeleted()
         Ui.Run(Sub(ui)
                    Dim main = ui.Login()
@@ -173,6 +231,24 @@ Public Class MastersJobTests
                    ui.Click(main.ChangePasswordToolStripMenuItem)
                    Assert.Contains("Old Password is not correct", ui.Messages)
                    Assert.Equal("two", Ui.Value("select User_Password from User_List_tb where User_Name='clerk'"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub M8_CustomersAreImportedFromTheSampleSheet()
+        Ui.Run(Sub(ui)
+                   Dim main = ui.Login()
+                   Dim sheet = Path.Combine(Ui.Folder, "plugins", "tech", "CustomerSample.xls")
+                   ui.Answer(Of frmImportCustomer)(Sub(f)
+                                                       f.opnFldg.FileName = sheet
+                                                       f.btnBrowse.PerformClick()
+                                                       Assert.True(f.dgvDetails.Rows.Count > 0, "the sheet's rows are not shown")
+                                                       f.btnLogin.PerformClick()
+                                                       f.Close()
+                                                   End Sub)
+                   ui.Click(main.ImportCustomerToolStripMenuItem)
+                   Assert.Contains("frmDone", ui.Dialogs)
+                   Assert.True(CInt(Ui.Value("select count(*) from Customer_Details_tb")) > 0)
                End Sub)
     End Sub
 End Class

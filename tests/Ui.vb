@@ -25,10 +25,12 @@ Public Class Ui
     ''' <summary>Modal dialogs shown, by class name, in order.</summary>
     Public ReadOnly Dialogs As New List(Of String)
     Private ReadOnly answers As New Dictionary(Of Type, Queue(Of Action(Of Form)))
+    ''' <summary>Dialogs answered since they were shown (touched on the test's thread only).</summary>
     Private ReadOnly handled As New HashSet(Of Form)
     ''' <summary>The first failure inside an answer: an assertion there fails the test too.</summary>
     Private failure As Exception
     Private done As Boolean
+    Private sweepPending As Boolean
 
     ''' <summary>Runs a test on its own STA thread with a fresh database; its failure is the test's.</summary>
     Public Shared Sub Run(body As Action(Of Ui))
@@ -63,47 +65,46 @@ Public Class Ui
     End Sub
 
     ''' <summary>
-    ''' Looks for modal dialogs from its own thread and hands each one, once, to the test's thread
-    ''' (BeginInvoke), where the dialog's loop runs the answer; a dialog that an answer opens in
-    ''' turn is answered the same way.
+    ''' Mono's form timers stop inside nested dialogs, so a thread of its own looks for a modal
+    ''' dialog and asks the test's thread (BeginInvoke) to sweep; the dialog's loop runs the sweep.
     ''' </summary>
     Private Sub Watch()
         Do Until done
             Thread.Sleep(50)
+            If sweepPending Then Continue Do
             Try
-                For Each f In Application.OpenForms.Cast(Of Form).ToList()
-                    If done OrElse Not f.Visible OrElse Not f.Modal OrElse Not f.IsHandleCreated Then Continue For
-                    SyncLock handled
-                        If handled.Contains(f) Then Continue For
-                        handled.Add(f)
-                    End SyncLock
-                    Dim d = f
-                    f.BeginInvoke(New MethodInvoker(Sub() Reply(d)))
-                Next
+                Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso x.IsHandleCreated)
+                If f Is Nothing OrElse done Then Continue Do
+                sweepPending = True
+                f.BeginInvoke(New MethodInvoker(AddressOf Sweep))
             Catch
-                ' The list of forms changed while it was read: read it again.
+                ' The list of forms changed while it was read, or the form went: look again.
+                sweepPending = False
             End Try
         Loop
     End Sub
 
-    ''' <summary>Answers one dialog on the test's thread: the queued answer, else the default one.</summary>
+    ''' <summary>On the test's thread: answers each modal dialog not answered since it was shown.</summary>
+    Private Sub Sweep()
+        sweepPending = False
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            If f.IsDisposed OrElse Not f.Visible OrElse Not f.Modal OrElse handled.Contains(f) Then Continue For
+            handled.Add(f)
+            ' The same default instance is often shown again at once: once hidden, it is a new dialog.
+            Dim d = f
+            Dim hidden As EventHandler = Nothing
+            hidden = Sub()
+                         If d.Visible Then Return
+                         RemoveHandler d.VisibleChanged, hidden
+                         handled.Remove(d)
+                     End Sub
+            AddHandler f.VisibleChanged, hidden
+            Reply(f)
+        Next
+    End Sub
+
+    ''' <summary>Answers one dialog: the queued answer, else the default one.</summary>
     Private Sub Reply(f As Form)
-        If f.IsDisposed OrElse Not f.Visible Then
-            SyncLock handled
-                handled.Remove(f)
-            End SyncLock
-            Return
-        End If
-        ' The same default instance is often shown again at once: once hidden, it is a new dialog.
-        Dim hidden As EventHandler = Nothing
-        hidden = Sub()
-                     If f.Visible Then Return
-                     RemoveHandler f.VisibleChanged, hidden
-                     SyncLock handled
-                         handled.Remove(f)
-                     End SyncLock
-                 End Sub
-        AddHandler f.VisibleChanged, hidden
         Dialogs.Add(f.GetType().Name)
         Dim lbl = f.Controls.Find("lblMessage", True).FirstOrDefault()
         If lbl IsNot Nothing Then Messages.Add(lbl.Text)
