@@ -10,9 +10,16 @@ Public Class StartJobTests
                    Dim login = Ui.Forms.frmLogin
                    login.Show()
                    ui.Pump()
-                   Assert.Contains("admin", login.cmbUserNM.Items.Cast(Of Object).Select(Function(o) o.ToString()))
+                   Assert.Equal({"admin"}, login.cmbUserNM.Items.Cast(Of Object).Select(Function(o) o.ToString()).ToArray())
                    login.cmbUserNM.Text = "admin"
                    login.txtPW.Text = "wrong"
+                   login.btnLogin.PerformClick()
+                   Assert.True(login.lblError.Visible)
+                   Assert.Null(ui.Open(Of frmNewMain)())
+                   ' A user who is no longer active is refused with his right password.
+                   Ui.Exec("insert into User_List_tb (User_Name, User_Password, User_Status, User_Type) values ('old', 'pw', 'Inactive', 'Admin')")
+                   login.cmbUserNM.Text = "old"
+                   login.txtPW.Text = "pw"
                    login.btnLogin.PerformClick()
                    Assert.True(login.lblError.Visible)
                    Assert.Null(ui.Open(Of frmNewMain)())
