@@ -1094,7 +1094,7 @@ Partial Public Class frmReportWizard
                     Else
                         strPhNo = strPhNo & " " & dsLbtRpt.Tables("lbtRpt").Rows(pp).Item("Supplier_Mob2").ToString
                     End If
-                    dblPaidAmt = Val(GetScalarValue("select sum(Receipt_Amt) from Sup_ReceptVoucher_Dtls where Bill_No=?", dsLbtRpt.Tables("lbtRpt").Rows(pp).Item("Bill_No").ToString))
+                    dblPaidAmt = Val(GetScalarValue("select sum(Receipt_Amt) from Sup_ReceptVoucher_Dtls where Bill_No=? and Status_Cancel='Clear'", dsLbtRpt.Tables("lbtRpt").Rows(pp).Item("Bill_No").ToString))
                     dblOpeningBal = Val(dsLbtRpt.Tables("lbtRpt").Rows(pp).Item("Grd_Amt").ToString)
                     dblLbtBal = dblOpeningBal - dblPaidAmt
                     If dblLbtBal > 0.0 Then
@@ -1166,7 +1166,7 @@ Partial Public Class frmReportWizard
                     Else
                         strPhNo = strPhNo & " " & dsOutStandingRpt.Tables("OutStandingRpt").Rows(pp).Item("Customer_Mob2").ToString & "/"
                     End If
-                    dblPaidAmt = Val(GetScalarValue("select sum(Receipt_Amt) from Cust_ReceptVoucher_Dtls where Inv_No=?", dsOutStandingRpt.Tables("OutStandingRpt").Rows(pp).Item("Inv_No").ToString))
+                    dblPaidAmt = Val(GetScalarValue("select sum(Receipt_Amt) from Cust_ReceptVoucher_Dtls where Inv_No=? and Status_Cancel='Clear'", dsOutStandingRpt.Tables("OutStandingRpt").Rows(pp).Item("Inv_No").ToString))
                     dblOpeningBal = Val(dsOutStandingRpt.Tables("OutStandingRpt").Rows(pp).Item("Balance_Amt").ToString)
                     dblOutBal = dblOpeningBal - dblPaidAmt
                     If dblOutBal > 0.0 Then
