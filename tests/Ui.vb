@@ -61,7 +61,7 @@ Public Class Ui
         Dim finished = t.Join(TimeSpan.FromMinutes(2))
         ui.done = True
         If Not finished Then Throw New TimeoutException("the test did not finish; dialogs: " & String.Join(", ", ui.Dialogs) & "; messages: " & String.Join(" / ", ui.Messages))
-        If err IsNot Nothing Then Throw New Exception(err.Message, err)
+        If err IsNot Nothing Then Throw New Exception(err.Message & vbNewLine & "dialogs: " & String.Join(", ", ui.Dialogs) & "; messages: " & String.Join(" / ", ui.Messages), err)
     End Sub
 
     ''' <summary>
