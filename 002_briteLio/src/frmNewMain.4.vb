@@ -285,7 +285,7 @@ Partial Public Class frmNewMain
                 ' Columns are read by position, with 0 holding the year label and 1 the enabled
                 ' flag, so the table's column order must not change.
                 strSot = ds.Tables("Working_dates").Rows(strVal)(0)
-                ' Only these labels set intYr. Any other value leaves it at 0 and the label
+                ' A "yyyy/yy" label sets intYr. Any other value leaves it at 0 and the label
                 ' unchanged, and 0 then counts as an earlier year below.
                 If strSot = "2012/13" Then
                     intYr = 2012
@@ -311,6 +311,9 @@ Partial Public Class frmNewMain
                 ElseIf strSot = "2019/20" Then
                     intYr = 2019
                     lblWorkYr.Text = "Working On : 2019 to 2020"
+                ElseIf strSot Like "####/##" Then
+                    intYr = Val(strSot.Substring(0, 4))
+                    lblWorkYr.Text = "Working On : " & intYr & " to " & intYr + 1
                 End If
                 strStYr = ds.Tables("Working_dates").Rows(strVal)(1)
                 If strStYr = "Enabled" Then

@@ -970,7 +970,7 @@ Partial Class frmNewMain
         Me.tblDataMain.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 97.10145!))
         Me.tblDataMain.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 2.898551!))
         Me.tblDataMain.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 20.0!))
-        Me.tblDataMain.Controls.Add(Me.PictureBox1, 0, 0)
+        Me.tblDataMain.Controls.Add(Me.PictureBox1, 1, 0)
         Me.tblDataMain.Controls.Add(Me.pnlStockList, 0, 0)
         Me.tblDataMain.Location = New System.Drawing.Point(6, 75)
         Me.tblDataMain.Name = "tblDataMain"
