@@ -71,10 +71,7 @@ Public Class StartJobTests
                End Sub)
     End Sub
 
-    ' Fails under Mono: the list's RowTemplate has its own DefaultCellStyle (frmNewMain.Designer.vb:1052),
-    ' and Mono's rows share that one style object, so marking a low row red (frmNewMain.6.vb, fill) marks
-    ' every row red. Skipped until the program's code gives a marked row a style of its own.
-    <Fact(Skip:="fault: Mono shares the RowTemplate style, so every stock row turns red (frmNewMain.6.vb fill)")>
+    <Fact>
     Public Sub S3_StockListSearchesAndMarksLowStock()
         Ui.Run(Sub(ui)
                    Ui.Exec("insert into Product_Details_tb (Product_Name, Product_size1, Opening_Stock, WQty, Product_Price) values ('Bolt', 'M8', 3, 5, 2)")

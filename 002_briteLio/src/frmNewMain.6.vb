@@ -218,6 +218,8 @@ Partial Public Class frmNewMain
                 dgvLiveLst.Rows.Add(ds.Tables("StockList").Rows(cnt).Item("Prod_Id").ToString(), ds.Tables("StockList").Rows(cnt).Item("Product_Name").ToString(), ds.Tables("StockList").Rows(cnt).Item("Product_size1").ToString(), ds.Tables("StockList").Rows(cnt).Item("Prod_HSN").ToString(), ds.Tables("StockList").Rows(cnt).Item("Prod_Type").ToString(), ds.Tables("StockList").Rows(cnt).Item("Prod_Location").ToString(), stktot, tot_qty, ds.Tables("StockList").Rows(cnt).Item("WQty").ToString())
                 ' A stock exactly equal to WQty also counts as low and is painted red.
                 If tot_qty <= Val(ds.Tables("StockList").Rows(cnt).Item("WQty").ToString()) Then
+                    ' Mono's rows share the row template's style object: the marked row gets its own.
+                    dgvLiveLst.Rows(dgvLiveLst.Rows.Count - 1).DefaultCellStyle = New DataGridViewCellStyle(dgvLiveLst.RowTemplate.DefaultCellStyle)
                     dgvLiveLst.Rows(dgvLiveLst.Rows.Count - 1).DefaultCellStyle.ForeColor = System.Drawing.ColorTranslator.FromHtml("#FF0000")
                     dgvLiveLst.Rows(dgvLiveLst.Rows.Count - 1).DefaultCellStyle.SelectionBackColor = System.Drawing.ColorTranslator.FromHtml("#FF0000")
                     dgvLiveLst.Rows(dgvLiveLst.Rows.Count - 1).DefaultCellStyle.SelectionForeColor = System.Drawing.ColorTranslator.FromHtml("#FFF")
