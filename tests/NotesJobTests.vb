@@ -117,8 +117,8 @@ Public Class NotesJobTests
                    Assert.Equal("B-77", t.Rows(0)(1))
                    Assert.Equal(94.0, CDbl(t.Rows(0)(2)))
                    Assert.Equal(2.0, CDbl(Ui.Value("select Qty from DebitNote_Oth_Details where Prod_Id=1")))
-                   ' The stock list as its own formula has it: opening 10, received 5, debit note 2 added back.
-                   Assert.Equal("17", main.dgvLiveLst.Rows(0).Cells(7).Value.ToString)
+                   ' The stock list: opening 10, received 5, 2 returned to the supplier.
+                   Assert.Equal("13", main.dgvLiveLst.Rows(0).Cells(7).Value.ToString)
 
                    ui.Answer(Of frmDebitNoteList)(Sub(l)
                                                       Assert.Equal(1, l.dgvInv.Rows.Count)

@@ -208,11 +208,11 @@ Partial Public Class frmNewMain
                     dbtQty = Val(ds1.Tables("dbtNote").Rows(0).Item("Qty").ToString())
                 End If
                 ds1.Tables("dbtNote").Rows.Clear()
-                ' Live stock is opening plus received, less net sales (invoiced plus unbilled
-                ' challans, minus debit notes), plus credit notes. Example: opening 10, received
-                ' 20, invoiced 8, unbilled challans 3 (sellQty 11), debit 2, credit 1 gives 10 +
-                ' 20 - (11 - 2) + 1 = 22.
-                tot_qty = (ppOpeningStk + grnqty) - (sellQty - dbtQty) + sales_CRqty
+                ' Live stock is opening plus received, less sales (invoiced plus unbilled challans)
+                ' and goods returned to suppliers (debit notes), plus credit notes. Example:
+                ' opening 10, received 20, invoiced 8, unbilled challans 3 (sellQty 11), debit 2,
+                ' credit 1 gives 10 + 20 - (11 + 2) + 1 = 18.
+                tot_qty = (ppOpeningStk + grnqty) - (sellQty + dbtQty) + sales_CRqty
                 ' Prod_Id must stay in column 0, because GetDetailsToolStripMenuItem_Click reads
                 ' the product id from that column.
                 dgvLiveLst.Rows.Add(ds.Tables("StockList").Rows(cnt).Item("Prod_Id").ToString(), ds.Tables("StockList").Rows(cnt).Item("Product_Name").ToString(), ds.Tables("StockList").Rows(cnt).Item("Product_size1").ToString(), ds.Tables("StockList").Rows(cnt).Item("Prod_HSN").ToString(), ds.Tables("StockList").Rows(cnt).Item("Prod_Type").ToString(), ds.Tables("StockList").Rows(cnt).Item("Prod_Location").ToString(), stktot, tot_qty, ds.Tables("StockList").Rows(cnt).Item("WQty").ToString())
