@@ -212,6 +212,119 @@ Public Class SettingsJobTests
                End Sub)
     End Sub
 
+    ''' <summary>The merge's source: a file of the older product, with the tables and columns that frmDataMerger reads.</summary>
+    Private Shared Function MergeSource(folder As String) As String
+        Dim file = Path.Combine(folder, "older.mdb")
+        Dim con = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file & ";Jet OLEDB:Database Password=x"
+        Dim run = Sub(sql As String)
+                      Using c As New System.Data.OleDb.OleDbConnection(con)
+                          c.Open()
+                          Dim cmd As New System.Data.OleDb.OleDbCommand(sql, c)
+                          cmd.ExecuteNonQuery()
+                      End Using
+                  End Sub
+        Dim cust = "Cust1,Cust2,Cust3,Cust4"
+        Dim tables = New Dictionary(Of String, String) From {
+            {"Product_Details_tb", "Prod_iD,Product_Name,Prod_Desc,Prod_HSN,TaxPer1,TaxPer2,TaxPer3"},
+            {"Prod_OthDetails_tb", "Prod_iD,Unit_Id"}, {"Unit_Details_tb", "Unit_Id,Unit_Name"},
+            {"Product_Sub_Rlation_tb", "Prod_Rel_Id,Prod_iD,SubHeading"}, {"Master_City_info", "Master_ID,Master_City,Master_State"},
+            {"Customer_Details_tb", "Customer_ID,Customer_Name,Master_ID,Master_ID2,Customer_AddressB1,Customer_AddressB2,Customer_AddressB3,Customer_AddressS1,Customer_AddressS2,Customer_AddressS3,Customer_Tele1,Customer_Tele2,Customer_Mob,Customer_Email,Customer_Pincode,Customer_Pincode2,Customer_PAN_No,CreditLmt,TDS,Customer_GST_NO,Customer_GSTApplicable"},
+            {"1_Challan_tb", "Customer_ID,Challan_No,Challan_Dt,Order_No,Ord_Dt,Challan_Tot_Amt,RepId,InvYear,Chl_Notes," & cust.Replace("Cust", "Challan_Cust")},
+            {"1_Challan_Other_tb", "Challan_No,Prod_iD,Prod_Rel_Id,Qty,Unit_Id,Per,Rate,Challan_Amt,Challan_Wdth,Challan_Height,Challan_Depth,Challan_Length,Challan_Cust5," & cust.Replace("Cust", "Challan_Cust")},
+            {"1_Invoice_tb", "Customer_ID,Inv_No,Inv_Dt,Challan_No,Challan_Dt,Order_No,Ord_Dt,LR_No,LR_Dt,Disp_thro,Inv_Tot_Amt,Dis_Per,Dis_Amt,P_F_Charg,Sub_Total,TaxNm,TaxPer,Tax_Amt,LBTNm,LBT_Per,LBT_Amt,Tax_Head3,Tax_Per3,Tax_Amt3,Other_ChrNm,Other_Amt,Grd_Amt,RepId,InvYear,Inv_Note,Round_Off," & cust.Replace("Cust", "Inv_Cust")},
+            {"1_Inv_Other_tb", "Inv_No,Prod_iD,Prod_Rel_Id,Qty,Unit_Id,Per,Rate,Dis_Per,Dis_Amt,P_F_Charg,Ass_Value,TaxNm,TaxPer,Tax_Amt,LBTNm,LBT_Per,LBT_Amt,Other_ChrNm,Other_Amt,Inv_Amt,Inv_Wdth,Inv_Height,Inv_Depth,Inv_Length,Inv_Cust5,TaxNm3,TaxPer3,Tax_Amt3," & cust.Replace("Cust", "Inv_Cust")},
+            {"Invoice_No_Setting", "Inv_Setting_Year,Inv_IDSett,Inv_StartId"}, {"ChallanNo_Setting", "Chal_Setting_Year,Inv_IDSett,Cha_StartId"}}
+        ' The replacement makes the file from the script of the same name beside it.
+        IO.File.WriteAllText(Path.ChangeExtension(file, ".sql"), String.Concat(tables.Select(Function(t) "create table " & t.Key & " (" & t.Value & ");" & vbLf)))
+        run("insert into Unit_Details_tb values (3, 'Box')")
+        run("insert into Product_Details_tb values (1, 'Hex Bolt', 'M8', '7318', 9, 9, 0)")
+        run("insert into Prod_OthDetails_tb values (1, 3)")
+        run("insert into Customer_Details_tb (Customer_ID, Customer_Name, Customer_Mob, CreditLmt) values (4, 'Old Traders', '98450', 500)")
+        run("insert into 1_Challan_tb values (4, 'CH/1-19', '2019-05-04', 'PO7', '2019-05-01', 90, 0, '2019/20', '', '', '', '', '')")
+        run("insert into 1_Challan_Other_tb values ('CH/1-19', 1, 0, 3, 3, 1, 30, 90, '', '', '', '', '', '', '', '', '')")
+        run("insert into 1_Invoice_tb (Customer_ID, Inv_No, Inv_Dt, Challan_No, Challan_Dt, Ord_Dt, LR_Dt, Grd_Amt, InvYear) values (4, 'INV/1-19', '2019-05-06', 'CH/1-19', '2019-05-04', '2019-05-01', '2019-05-06', 106, '2019/20')")
+        run("insert into 1_Inv_Other_tb (Inv_No, Prod_iD, Qty, Unit_Id, Rate, Inv_Amt) values ('INV/1-19', 1, 3, 3, 30, 90)")
+        run("insert into Invoice_No_Setting values ('2019/20', 'INV', 4)")
+        run("insert into ChallanNo_Setting values ('2019/20', 'CH', 6)")
+        Return file
+    End Function
+
+    ''' <summary>
+    ''' Mono's WindowsFormsSynchronizationContext posts to one control made on the process's first
+    ''' UI thread; each test has a thread of its own, so the merge's completion is posted to the form.
+    ''' </summary>
+    Private Class FormContext
+        Inherits Threading.SynchronizationContext
+        Private ReadOnly form As Control
+        Public Sub New(form As Control)
+            Me.form = form
+        End Sub
+        Public Overrides Sub Post(d As Threading.SendOrPostCallback, state As Object)
+            form.BeginInvoke(d, state)
+        End Sub
+        Public Overrides Sub Send(d As Threading.SendOrPostCallback, state As Object)
+            form.Invoke(d, state)
+        End Sub
+        Public Overrides Function CreateCopy() As Threading.SynchronizationContext
+            Return Me
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub T4_MergeDataBehindTheMasterPasswordBringsTheOlderDatabasesRows()
+        Dim dir = Path.Combine(Path.GetTempPath(), "briteLioMerge_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Try
+            Dim source = MergeSource(dir)
+            Ui.Run(Sub(ui)
+                       Dim main = ui.Login()
+                       ui.Answer(Of frmPasswordProcess)(Sub(f)
+                                                            f.txtPassword.Text = "wrong"
+                                                            f.btnOk.PerformClick()
+                                                            f.txtPassword.Text = CStr(Ui.Value("select * from MasterPassword_tb"))
+                                                            f.btnOk.PerformClick()
+                                                        End Sub)
+                       ' The file dialog: the user types the file's name and opens it.
+                       Dim pick As Action(Of Form) = Sub(d)
+                                                         Dim fd = ui.Open(Of frmDataMerger)().opnFldg
+                                                         Dim field = Function(n As String) GetType(FileDialog).GetField(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(fd)
+                                                         DirectCast(field("fileNameComboBox"), ComboBox).Text = source
+                                                         DirectCast(field("openSaveButton"), Button).PerformClick()
+                                                     End Sub
+                       GetType(Ui).GetMethod("Answer").MakeGenericMethod(GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)).Invoke(ui, {pick})
+                       Dim finished = ""
+                       ui.Answer(Of frmDataMerger)(Sub(f)
+                                                       Ui.Press(f.btnBrowse)
+                                                       Assert.Equal(source, f.txtPath.Text)
+                                                       Dim previous = Threading.SynchronizationContext.Current
+                                                       Threading.SynchronizationContext.SetSynchronizationContext(New FormContext(f))
+                                                       Ui.Press(f.btnLogin)
+                                                       Dim until = Now.AddSeconds(60)
+                                                       Do While f.lblText.Text <> "All Data Imported Successfully" AndAlso Now < until
+                                                           ui.Pump(1)
+                                                       Loop
+                                                       Threading.SynchronizationContext.SetSynchronizationContext(previous)
+                                                       finished = f.lblText.Text
+                                                       f.Close()
+                                                   End Sub)
+                       ui.Click(main.MegeDataToolStripMenuItem)
+                       Assert.Equal({"Invalid Master Password"}, ui.Messages)
+                       Assert.Equal("All Data Imported Successfully", finished)
+                       Assert.Equal("7318", Ui.Value("select Prod_HSN from Product_Details_tb where Product_Name='Hex Bolt' and Product_size1='NA'"))
+                       Assert.Equal("98450", Ui.Value("select Customer_Mob1 from Customer_Details_tb where Customer_Name='Old Traders'"))
+                       Dim cust = Ui.Value("select Customer_ID from Customer_Details_tb where Customer_Name='Old Traders'")
+                       Assert.Equal(1, CInt(Ui.Value("select count(*) from Challan_Details_tb where trim(Chl_No)='CH/1-19' and Customer_ID=?", cust)))
+                       Assert.Equal(1, CInt(Ui.Value("select count(*) from Challan_Oth_Details where trim(Chl_No)='CH/1-19' and Qty=3")))
+                       Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_Details_tb where Inv_No='INV/1-19' and Grd_Amt=106 and Customer_ID=?", cust)))
+                       Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_Oth_Details where Inv_No='INV/1-19' and Qty=3")))
+                       Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_No_Setting where Inv_Setting_Year='2019/20' and Inv_StartId=4")))
+                       Assert.Equal(1, CInt(Ui.Value("select count(*) from Chl_No_Setting where Chl_Setting_Year='2019/20' and Chl_StartId=6")))
+                   End Sub)
+        Finally
+            Directory.Delete(dir, True)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub T6_CheckForUpdateShowsTheVersionAndNoConnection()
         Ui.Run(Sub(ui)
