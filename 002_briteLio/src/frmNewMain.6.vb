@@ -208,16 +208,18 @@ Partial Public Class frmNewMain
                     dbtQty = Val(ds1.Tables("dbtNote").Rows(0).Item("Qty").ToString())
                 End If
                 ds1.Tables("dbtNote").Rows.Clear()
-                ' Live stock is opening plus received, less net sales (invoiced plus unbilled
-                ' challans, minus debit notes), plus credit notes. Example: opening 10, received
-                ' 20, invoiced 8, unbilled challans 3 (sellQty 11), debit 2, credit 1 gives 10 +
-                ' 20 - (11 - 2) + 1 = 22.
-                tot_qty = (ppOpeningStk + grnqty) - (sellQty - dbtQty) + sales_CRqty
+                ' Live stock is opening plus received, less sales (invoiced plus unbilled challans)
+                ' and goods returned to suppliers (debit notes), plus credit notes. Example:
+                ' opening 10, received 20, invoiced 8, unbilled challans 3 (sellQty 11), debit 2,
+                ' credit 1 gives 10 + 20 - (11 + 2) + 1 = 18.
+                tot_qty = (ppOpeningStk + grnqty) - (sellQty + dbtQty) + sales_CRqty
                 ' Prod_Id must stay in column 0, because GetDetailsToolStripMenuItem_Click reads
                 ' the product id from that column.
                 dgvLiveLst.Rows.Add(ds.Tables("StockList").Rows(cnt).Item("Prod_Id").ToString(), ds.Tables("StockList").Rows(cnt).Item("Product_Name").ToString(), ds.Tables("StockList").Rows(cnt).Item("Product_size1").ToString(), ds.Tables("StockList").Rows(cnt).Item("Prod_HSN").ToString(), ds.Tables("StockList").Rows(cnt).Item("Prod_Type").ToString(), ds.Tables("StockList").Rows(cnt).Item("Prod_Location").ToString(), stktot, tot_qty, ds.Tables("StockList").Rows(cnt).Item("WQty").ToString())
                 ' A stock exactly equal to WQty also counts as low and is painted red.
                 If tot_qty <= Val(ds.Tables("StockList").Rows(cnt).Item("WQty").ToString()) Then
+                    ' Mono's rows share the row template's style object: the marked row gets its own.
+                    dgvLiveLst.Rows(dgvLiveLst.Rows.Count - 1).DefaultCellStyle = New DataGridViewCellStyle(dgvLiveLst.RowTemplate.DefaultCellStyle)
                     dgvLiveLst.Rows(dgvLiveLst.Rows.Count - 1).DefaultCellStyle.ForeColor = System.Drawing.ColorTranslator.FromHtml("#FF0000")
                     dgvLiveLst.Rows(dgvLiveLst.Rows.Count - 1).DefaultCellStyle.SelectionBackColor = System.Drawing.ColorTranslator.FromHtml("#FF0000")
                     dgvLiveLst.Rows(dgvLiveLst.Rows.Count - 1).DefaultCellStyle.SelectionForeColor = System.Drawing.ColorTranslator.FromHtml("#FFF")
@@ -421,13 +423,13 @@ Partial Public Class frmNewMain
             con.Open()
             cmd.Connection = con
             cmd2.Connection = con
-            cmd.CommandText = "select GRN_Id,Round_Off,Total_Amt from GRN_Details_tb Order By GRN_Id"
+            cmd.CommandText = "select GRNID,Round_Off,Total_Amt from GRN_Details_tb Order By GRNID"
             adp.SelectCommand = cmd
             adp.Fill(ds, "GRN_Details_tb")
             Do While cnt <= ds.Tables("GRN_Details_tb").Rows.Count - 1
                 ' Each GRN total is rounded to a whole amount, and the round-off is computed from
                 ' the total as read, before rounding.
-                cmd2.CommandText = "Update GRN_Details_tb set Total_Amt=" & Round(Val(ds.Tables("GRN_Details_tb").Rows(cnt)("Total_Amt").ToString()), 0) & ", Round_Off=" & calcROundOffTax(Val(ds.Tables("GRN_Details_tb").Rows(cnt).Item("Total_Amt").ToString())) & " where GRN_Id=" & ds.Tables("GRN_Details_tb").Rows(cnt)("GRN_Id").ToString()
+                cmd2.CommandText = "Update GRN_Details_tb set Total_Amt=" & Round(Val(ds.Tables("GRN_Details_tb").Rows(cnt)("Total_Amt").ToString()), 0) & ", Round_Off=" & calcROundOffTax(Val(ds.Tables("GRN_Details_tb").Rows(cnt).Item("Total_Amt").ToString())) & " where GRNID=" & ds.Tables("GRN_Details_tb").Rows(cnt)("GRNID").ToString()
                 cmd2.ExecuteNonQuery()
                 cnt = cnt + 1
             Loop

@@ -807,7 +807,6 @@ Partial Class frmNewMain
         Me.EmailSetupToolStripMenuItem.Name = "EmailSetupToolStripMenuItem"
         Me.EmailSetupToolStripMenuItem.Size = New System.Drawing.Size(233, 22)
         Me.EmailSetupToolStripMenuItem.Text = "Email Setup"
-        Me.EmailSetupToolStripMenuItem.Visible = False
         '
         'SettingToolStripMenuItem1
         '
@@ -850,7 +849,6 @@ Partial Class frmNewMain
         Me.CheckForUpdateToolStripMenuItem.Name = "CheckForUpdateToolStripMenuItem"
         Me.CheckForUpdateToolStripMenuItem.Size = New System.Drawing.Size(233, 22)
         Me.CheckForUpdateToolStripMenuItem.Text = "Check for Update"
-        Me.CheckForUpdateToolStripMenuItem.Visible = False
         '
         'LogOffToolStripMenuItem
         '
@@ -972,7 +970,7 @@ Partial Class frmNewMain
         Me.tblDataMain.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 97.10145!))
         Me.tblDataMain.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 2.898551!))
         Me.tblDataMain.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 20.0!))
-        Me.tblDataMain.Controls.Add(Me.PictureBox1, 0, 0)
+        Me.tblDataMain.Controls.Add(Me.PictureBox1, 1, 0)
         Me.tblDataMain.Controls.Add(Me.pnlStockList, 0, 0)
         Me.tblDataMain.Location = New System.Drawing.Point(6, 75)
         Me.tblDataMain.Name = "tblDataMain"
