@@ -41,11 +41,6 @@ Public Class ReportsJobTests
         Ins("Sup_ReceptVoucher_Dtls", "Recpt_No", "1", "Recpt_Date", "d:21", "Supplier_ID", 1, "Bill_No", "B-77", "Receipt_Amt", 300, "Payment_Type", "Cash", "Status_Cancel", "Clear")
     End Sub
 
-    ''' <summary>A click on a picture button, as the user's.</summary>
-    Private Shared Sub Press(c As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>
     ''' Answers the next print, file or folder dialog (Mono shows each as CommonDialog's form):
     ''' a file name typed into the name box when given, then OK or Save.
@@ -71,7 +66,7 @@ Public Class ReportsJobTests
     Private Shared Sub PrintFromList(Of TList As Form, TPrint As Form)(ui As Ui, item As ToolStripMenuItem, answer As Action(Of TPrint))
         ui.Answer(Of TList)(Sub(l)
                                 ui.Answer(Of TPrint)(answer)
-                                Press(l.Controls.Find("picPrint", True)(0))
+                                Ui.Press(l.Controls.Find("picPrint", True)(0))
                                 l.Close()
                             End Sub)
         item.PerformClick()
@@ -108,7 +103,7 @@ Public Class ReportsJobTests
                                                                          r.Close()
                                                                      End Sub)
                                           Dim n = ui.Dialogs.Count
-                                          Press(w.picPrint)
+                                          Ui.Press(w.picPrint)
                                           Dim t = Date.Now
                                           While ui.Dialogs.Count = n AndAlso (Date.Now - t).TotalSeconds < 10
                                               ui.Pump(1)
@@ -147,7 +142,7 @@ Public Class ReportsJobTests
                            AnswerDialog(ui, export)
                            r.btnExport.PerformClick()
                            r.btnEmail.PerformClick()
-                           Press(r.picClose)
+                           Ui.Press(r.picClose)
                            Assert.False(r.Visible)
                        End Sub)
                    Dim printed = Directory.GetFiles(Path.Combine(Ui.Folder, "printed"))
@@ -183,7 +178,7 @@ Public Class ReportsJobTests
                                                                                                                          shown("Dbt") = Viewer(r)
                                                                                                                          r.Close()
                                                                                                                      End Sub)
-                   ui.Answer(Of frmSelectType)(Sub(t) Press(t.lblCust))
+                   ui.Answer(Of frmSelectType)(Sub(t) Ui.Press(t.lblCust))
                    PrintFromList(Of frmVoucherList, rptRcpt)(ui, main.VoucherListToolStripMenuItem, Sub(r)
                                                                                                                          shown("Rcpt") = Viewer(r)
                                                                                                                          r.Close()
@@ -296,7 +291,7 @@ Public Class ReportsJobTests
                                                      w.dtpEnd.Value = New Date(2026, 5, 31)
                                                      w.FolderBrowserDialog1.SelectedPath = dir
                                                      AnswerDialog(ui)
-                                                     Press(w.picPrint)
+                                                     Ui.Press(w.picPrint)
                                                      Dim t = Date.Now
                                                      While Not ui.Messages.Contains("GSTR1 Report Export Successfully") AndAlso (Date.Now - t).TotalSeconds < 10
                                                          ui.Pump(1)
