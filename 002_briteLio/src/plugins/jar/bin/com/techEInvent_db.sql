@@ -1535,3 +1535,5 @@ INSERT INTO GRN_AlignCumFormulaSetting_tb (GRN_Set_Id,RepId,GRN_TextNm,GRN_Colum
 INSERT INTO GRN_AlignCumFormulaSetting_tb (GRN_Set_Id,RepId,GRN_TextNm,GRN_ColumnNm,GRN_CustomizedText,GRN_TextWidth,GRN_lblWidth,GRN_CharWidth,GRN_HiddenFormula,GRN_Visible,GRN_lblVisible,GRN_DataType) VALUES (26, 3, 'txtCustm2', 'Custom 2 :', '', 140, 100, 50, 'No Formula', 'False', 'False', '');
 INSERT INTO GRN_AlignCumFormulaSetting_tb (GRN_Set_Id,RepId,GRN_TextNm,GRN_ColumnNm,GRN_CustomizedText,GRN_TextWidth,GRN_lblWidth,GRN_CharWidth,GRN_HiddenFormula,GRN_Visible,GRN_lblVisible,GRN_DataType) VALUES (27, 3, 'txtCustm3', 'Custom 3 :', '', 140, 100, 50, 'No Formula', 'False', 'False', '');
 INSERT INTO GRN_AlignCumFormulaSetting_tb (GRN_Set_Id,RepId,GRN_TextNm,GRN_ColumnNm,GRN_CustomizedText,GRN_TextWidth,GRN_lblWidth,GRN_CharWidth,GRN_HiddenFormula,GRN_Visible,GRN_lblVisible,GRN_DataType) VALUES (28, 3, 'txtCustm4', 'Custom 4 :', '', 140, 100, 50, 'No Formula', 'False', 'False', '');
+-- products: the product table under the name the GRN, PO, credit and debit note edit paths and the report wizard read
+CREATE VIEW Raw_Product_dtls AS SELECT * FROM Product_Details_tb;
