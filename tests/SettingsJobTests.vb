@@ -55,6 +55,27 @@ Public Class SettingsJobTests
     End Sub
 
     <Fact>
+    Public Sub T1_TheInvoiceTabKeepsItsNumberingModeWhenTheCreditNoteIsManual()
+        Ui.Run(Sub(ui)
+                   Dim main = ui.Login()
+                   ui.Answer(Of frmSettings)(Sub(f)
+                                                 f.rdCrdMan.Checked = True : Apply(f.btnCrdSave)
+                                                 f.Close()
+                                             End Sub)
+                   ui.Click(main.SettingToolStripMenuItem1)
+                   ui.Answer(Of frmSettings)(Sub(f)
+                                                 Assert.True(f.rdIAuto.Checked)
+                                                 Apply(f.btnInvSave)
+                                                 f.Close()
+                                             End Sub)
+                   ui.Click(main.SettingToolStripMenuItem1)
+                   Dim y = mdlConnect.strInvYear
+                   Assert.Equal("auto", Ui.Value("select Inv_IDSett from Inv_No_Setting where Inv_Setting_Year=?", y))
+                   Assert.Equal("manual", Ui.Value("select Crd_IDSett from CreditNote_No_Setting where Crd_Setting_Year=?", y))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub T1_CompanyGeneralAutoLogOffBillingAndRightsSaveAndLoadBack()
         Ui.Run(Sub(ui)
                    Ui.Exec("insert into User_List_tb (UserID, User_Name, User_Password, User_Status, User_Type) values (2, 'clerk', 'pw', 'Active', 'User')")
@@ -62,7 +83,8 @@ Public Class SettingsJobTests
                    ui.Answer(Of frmSettings)(Sub(f)
                                                  f.txtCmpName.Text = "Acme Works" : Apply(f.btnCompSave)
                                                  f.chkSv.Checked = Not f.chkSv.Checked : Apply(f.btnGenSave)
-                                                 f.rdnYes.Checked = True : f.txtMinute.SelectedIndex = 4 : Apply(f.btnAutoLogOffSave)
+                                                 f.rdnYes.Checked = True : f.txtMinute.SelectedIndex = 2 : Apply(f.btnAutoLogOffSave)
+                                                 f.txtMinute.SelectedIndex = 4 : Apply(f.btnAutoLogOffSave)
                                                  f.chkGrn.Checked = Not f.chkGrn.Checked : Apply(f.btnBillingSave)
                                                  f.cmbUserNM.Text = "clerk"
                                                  For i = 0 To f.CheckedListBox1.Items.Count - 1
@@ -78,6 +100,7 @@ Public Class SettingsJobTests
                    Assert.Equal((Not sv).ToString, Ui.Value("select SaveAllow from Comapany_General_Setting_tb where CompId=1"))
                    Assert.Equal("Acme Works", Ui.Value("select Company_Name from Company_Details_tb where CompId=1"))
                    Assert.Equal("Yes", Ui.Value("select Status from IdealTime_tb where UserID=1 and IdealTimeMin=5"))
+                   Assert.Equal(1, CInt(Ui.Value("select count(*) from IdealTime_tb where UserID=1")))
                    Assert.Equal("Invoice", Ui.Value("select Form_Name from User_Control where User_Name='2' and Desc_Control='Form'"))
                    Assert.Equal((Not grn).ToString, mdlConnect.strGRNRequired)
 
@@ -157,6 +180,23 @@ Public Class SettingsJobTests
                    Assert.Equal("Working On : " & start & " to " & (start + 1), main.lblWorkYr.Text)
                    Dim row = Ui.Table("select wrk_dts, wrk_Enable from Working_dates where User_Id=1").Rows.Cast(Of DataRow).Single()
                    Assert.Equal({chosen, "Enabled"}, {row(0).ToString, row(1).ToString})
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub T2_ARefusedWorkingYearLeavesTheYearAsItWas()
+        Ui.Run(Sub(ui)
+                   Dim main = ui.Login()
+                   Dim was = mdlConnect.strInvYear
+                   ui.Answer(Of frmSelectDate)(Sub(f)
+                                                   f.CmbFinan.Text = "2090 to 2091"
+                                                   f.btnSave.PerformClick()
+                                                   Assert.Equal(was, mdlConnect.strInvYear)
+                                                   f.btnCancel.PerformClick()
+                                               End Sub)
+                   ui.Click(main.FinaYearToolStripMenuItem)
+                   Assert.Equal({"Please Select Valid Working Year"}, ui.Messages)
+                   Assert.Equal(was, mdlConnect.strInvYear)
                End Sub)
     End Sub
 

@@ -40,7 +40,7 @@ Public Class frmSelectDate
             ElseIf CmbFinan.Text = "2019 to 2020" Then
                 strInvYear = "2019/20"
 
-            ElseIf CmbFinan.Text Like "#### to ####" Then
+            ElseIf CmbFinan.Text Like "#### to ####" AndAlso CmbFinan.Items.Contains(CmbFinan.Text) Then
                 strInvYear = Strings.Left(CmbFinan.Text, 4) & "/" & Strings.Right(CmbFinan.Text, 2)
             End If
             Me.Close()
@@ -183,7 +183,7 @@ Public Class frmSelectDate
 
         ElseIf CmbFinan.Text = "2019 to 2020" Then
             strInvYear = "2019/20"
-        ElseIf CmbFinan.Text Like "#### to ####" Then
+        ElseIf CmbFinan.Text Like "#### to ####" AndAlso CmbFinan.Items.Contains(CmbFinan.Text) Then
             strInvYear = Strings.Left(CmbFinan.Text, 4) & "/" & Strings.Right(CmbFinan.Text, 2)
         End If
         ' The main window label changes even if validation below rejects the text.

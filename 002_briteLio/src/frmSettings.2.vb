@@ -45,6 +45,7 @@ Partial Public Class frmSettings
     Dim PONoSett As String = ""
     Dim strChlNoSettin As String = ""
     Dim strCrdNoSettin As String = ""
+    Dim strInvNoSettin As String = ""
     Dim strInvSerNoSettin As String = ""
     Dim strDbtNoSettin As String = ""
     Dim strCrdPrnt As String = ""

@@ -271,13 +271,13 @@ Partial Public Class frmSettings
             cmbIyear.Text = strSelectValue
             txtIStart.Text = ds.Tables("Invoice_Setting").Rows(0).Item("Inv_StartId").ToString
             txtIPrefix.Text = ds.Tables("Invoice_Setting").Rows(0).Item("Inv_Prefix").ToString
-            strCrdNoSettin = ds.Tables("Invoice_Setting").Rows(0).Item("Inv_IDSett").ToString
+            strInvNoSettin = ds.Tables("Invoice_Setting").Rows(0).Item("Inv_IDSett").ToString
             lblFinInvNo.Text = "Update"
             rdIAuto.Enabled = False
             rdIMan.Enabled = False
             ds.Tables("Invoice_Setting").Clear()
             ' Any stored value other than "manual" is shown as auto.
-            If strCrdNoSettin = "manual" Then
+            If strInvNoSettin = "manual" Then
                 rdIAuto.Checked = False
                 rdIMan.Checked = True
                 txtIStart.Enabled = False
@@ -317,7 +317,7 @@ Partial Public Class frmSettings
         If rdIMan.Checked = True Then
             ' Manual numbering takes no start number.
             txtIStart.Enabled = False
-            strCrdNoSettin = "manual"
+            strInvNoSettin = "manual"
         End If
 
     End Sub
@@ -326,7 +326,7 @@ Partial Public Class frmSettings
     Private Sub rdAuto_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdIAuto.CheckedChanged
         If rdIAuto.Checked = True Then
             txtIStart.Enabled = True
-            strCrdNoSettin = "auto"
+            strInvNoSettin = "auto"
         End If
     End Sub
 

@@ -126,13 +126,13 @@ Partial Public Class frmSettings
                     sqlInvSave.Parameters.AddWithValue("@StartId", Trim(txtIStart.Text))
                     ' The If(..., "") sends an empty string rather than Nothing when the setting
                     ' was never chosen.
-                    sqlInvSave.Parameters.AddWithValue("@IDSett", If(strCrdNoSettin, ""))
+                    sqlInvSave.Parameters.AddWithValue("@IDSett", If(strInvNoSettin, ""))
                     sqlInvSave.Parameters.AddWithValue("@Prefix", Trim(txtIPrefix.Text))
                     sqlInvSave.Parameters.AddWithValue("@Year", If(strYear, ""))
                 Else
                     sqlInvSave.CommandText = "Insert into Inv_No_Setting (Inv_Setting_Year,Inv_IDSett,Inv_StartId,Inv_Prefix ) values (?,?,?,?)"
                     sqlInvSave.Parameters.AddWithValue("@Year", If(strYear, ""))
-                    sqlInvSave.Parameters.AddWithValue("@IDSett", If(strCrdNoSettin, ""))
+                    sqlInvSave.Parameters.AddWithValue("@IDSett", If(strInvNoSettin, ""))
                     sqlInvSave.Parameters.AddWithValue("@StartId", Trim(txtIStart.Text))
                     sqlInvSave.Parameters.AddWithValue("@Prefix", Trim(txtIPrefix.Text))
                 End If

@@ -381,6 +381,7 @@ Partial Public Class frmSettings
             End If
             sqlCmd.ExecuteNonQuery()
             ts.Commit()
+            strUid = strLoginID
             con.Close()
         Catch ex As Exception
             ts.Rollback()
