@@ -196,15 +196,20 @@ Public Class PurchaseJobTests
                    Seed()
                    Ui.Exec("update Company_Details_tb set GRNRequire='False'")
                    Dim main = ui.Login()
+                   Dim shown = ""
                    ui.Answer(Of frmGRNDetails)(Sub(f)
                                                    Supplier(f, "Steel Co")
                                                    AddLine(f, "Nut", "3")
+                                                   shown = f.txtRndof.Text
                                                    f.btnSave.PerformClick()
                                                End Sub)
                    ui.Click(main.NewGRNToolStripMenuItem)
                    Dim grn = Year() & "-1"
-                   ' 3 x 2 = 6, with 9% + 9%: 7.08, rounded to 7.
+                   ' 3 x 2 = 6, with 9% + 9%: 7.08, rounded down to 7; the recompute keeps the round-off shown.
                    Assert.Equal(7.0, CDbl(Ui.Value("select Grd_Amt from GRN_Details_tb where GRN_No=? and PO_No=''", grn)))
+                   ui.Click(main.UpdateGRNNOToolStripMenuItem)
+                   Assert.Equal("0.08", shown)
+                   Assert.Equal(0.08, CDbl(Ui.Value("select Round_Off from GRN_Details_tb")), 2)
 
                    ui.Answer(Of frmGRNList)(Sub(l)
                                                 l.txtSearch.Text = "steel"
@@ -214,6 +219,7 @@ Public Class PurchaseJobTests
                                                                                 Assert.Equal(1, f.dgvPurOrd.Rows.Count)
                                                                                 Raise(f.lblPart, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
                                                                                 AddLine(f, "Bolt", "2")
+                                                                                shown = f.txtRndof.Text
                                                                                 f.btnSave.PerformClick()
                                                                             End Sub)
                                                 Ui.Press(l.picEdit)
@@ -222,9 +228,11 @@ Public Class PurchaseJobTests
                                                                                r.Close()
                                                                            End Sub)
                                                 l.PrintToolStripMenuItem.PerformClick()
-                                                Ui.Exec("update GRN_Details_tb set Total_Amt=18.6, Round_Off=0")
+                                                ' 7.08 + 2 x 5 with 18%: 18.88, rounded up to 19.
                                                 ui.Click(main.UpdateGRNNOToolStripMenuItem)
                                                 Assert.Equal(19.0, CDbl(Ui.Value("select Total_Amt from GRN_Details_tb")))
+                                                Assert.Equal("0.12", shown)
+                                                Assert.Equal(0.12, CDbl(Ui.Value("select Round_Off from GRN_Details_tb")), 2)
                                                 Ui.Press(l.picDelete)
                                                 l.Close()
                                             End Sub)

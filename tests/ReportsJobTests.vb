@@ -218,11 +218,14 @@ Public Class ReportsJobTests
         Ui.Run(Sub(ui)
                    Seed()
                    Dim main = ui.Login()
+                   ' The stock reports show the main window's stock: opening 10, received 15, invoiced 10,
+                   ' unbilled challan 10, returned to the supplier 1, credited 1: 5.
+                   Assert.Equal("5", main.dgvLiveLst.Rows(0).Cells(7).Value.ToString)
                    Dim expect As New Dictionary(Of ToolStripMenuItem, String) From {
                        {main.CustomerPhBookToolStripMenuItem, "1" & vbTab & "Acme Stores" & vbTab & "9800000001"},
                        {main.SupplierPhBookToolStripMenuItem, "Steel Co" & vbTab & "9700000001"},
-                       {main.StockReportToolStripMenuItem, "Steel Rod"},
-                       {main.LowLevelStockReportToolStripMenuItem, "Steel Rod"},
+                       {main.StockReportToolStripMenuItem, "Steel Rod" & vbTab & vbTab & vbTab & vbTab & "5"},
+                       {main.LowLevelStockReportToolStripMenuItem, "Steel Rod" & vbTab & vbTab & vbTab & vbTab & "5"},
                        {main.PurchaseReportToolStripMenuItem, "2026/27-1" & vbTab & "01-05-2026" & vbTab & "Steel Co"},
                        {main.PurchaseItemWiseReportToolStripMenuItem, "Steel Co" & vbTab & "Steel Rod" & vbTab & vbTab & "20"},
                        {main.GRNReportToolStripMenuItem, "B-77" & vbTab & "05-05-2026" & vbTab & "Steel Co" & vbTab & "Steel Rod" & vbTab & vbTab & "20" & vbTab & "15"},

@@ -345,6 +345,7 @@ Ret:
             rpOff = 0
         End Try
 
+        dGrdTotal = dGrandTot
         txtRndof.Text = "0." & Format(rpOff, "00")
         txtPurGrdTot.Text = Round(dGrandTot, 0)
     End Sub

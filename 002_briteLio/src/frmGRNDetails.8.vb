@@ -404,7 +404,7 @@ Partial Public Class frmGRNDetails
             cmd.Transaction = tran
             Dim hdr() As Object = {Val(lblcustID.Text), Format(dtpDateDt.Value, strSaveAcDtFormat), Trim(txtPO.Text), Trim(txtOrdr.Text), Format(dtpOrdrDt.Value, strSaveAcDtFormat), Trim(cmbDelType.Text),
                 Val(txtPurTotAmt.Text), Val(txtPurDisPer.Text), Val(txtIPurDisAmt.Text), Val(txtPurPkg.Text), Val(txtSub.Text), Trim(txtPurTaxNm1.Text), Val(txtPurTaxPer1.Text), Val(txtPurTaxAmt1.Text), Trim(txtPurTaxNM2.Text), Val(txtPurTaxPer2.Text), Val(txtPurTaxAmt2.Text), Trim(txtPurTaxNM3.Text), Val(txtPurTaxPer3.Text), Val(txtPurTaxAmt3.Text),
-                Trim(txtPurOth.Text), Val(txtPurOthAmt.Text), Val(txtPurGrdTot.Text), Val(txtPurGrdTot.Text), Val(txtRndof.Text), Trim(txtNote.Text), txtCustm.Text, txtCustm2.Text, txtCustm3.Text, txtCustm4.Text, Val(strGRNRptId), Val(strLoginID)}
+                Trim(txtPurOth.Text), Val(txtPurOthAmt.Text), Val(txtPurGrdTot.Text), dGrdTotal, Val(txtRndof.Text), Trim(txtNote.Text), txtCustm.Text, txtCustm2.Text, txtCustm3.Text, txtCustm4.Text, Val(strGRNRptId), Val(strLoginID)}
             Const strCols As String = "Supplier_ID,GRN_Date,PO_No,Bill_No,Bill_Date,DeliveryType,PO_Tot_Amt,Dis_Per,Dis_Amt,P_F_Charg,Sub_Total,Tax_Name1,Tax_Per1,Tax_Amt1,Tax_Name2,Tax_Per2,Tax_Amt2,Tax_Name3,Tax_Per3,Tax_Amt3,Other_ChrNm,Other_Amt,Grd_Amt,Total_Amt,Round_Off,GRN_Note,GRN_Cust1,GRN_Cust2,GRN_Cust3,GRN_Cust4,RepId"
             For Each v As Object In hdr
                 cmd.Parameters.AddWithValue("?", v)

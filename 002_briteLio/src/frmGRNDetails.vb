@@ -19,6 +19,7 @@ Partial Public Class frmGRNDetails
     Dim strGRNRptId As String = "5"
     Dim a As Integer = 1
     Public strGRNNo As String = ""
+    Private dGrdTotal As Double = 0
     Private strPONoSettin As String = ""
     Dim strTab As String = ""
     Private strOthText As String = ""

@@ -442,19 +442,19 @@ Partial Public Class frmNewMain
         frmDone.ShowDialog(Me)
     End Sub
     ''' <summary>
-    ''' Returns the digits after the decimal point as a round-off, taking the distance to the next
+    ''' Returns the fraction in paise as a round-off, taking the distance to the next
     ''' whole number when above 50. Example: 123.75 gives 75, then 100 - 75 = 25, returned as
-    ''' "0.25".
+    ''' "0.25"; 123.7 gives 70, returned as "0.30".
     ''' </summary>
     Private Function calcROundOffTax(ByVal dGrandTot As Double)
         Dim RoundOffTax As Integer = 0
         Try
             Dim dInvTot As Double = dGrandTot
             ' The split relies on "." being the decimal separator in the current culture; with any
-            ' other separator, or a whole number, str(1) does not exist and the result is "0.0".
+            ' other separator, or a whole number, str(1) does not exist and the result is "0.00".
             Dim strInvTot As String = Convert.ToString(dInvTot)
             Dim str As String() = strInvTot.Split(".")
-            Dim num1 As Integer = CInt(str(1))
+            Dim num1 As Integer = CInt(Microsoft.VisualBasic.Left(str(1) & "0", 2))
             If num1 > 50 Then
                 RoundOffTax = 100 - num1
             Else
@@ -463,7 +463,7 @@ Partial Public Class frmNewMain
         Catch ex As Exception
             RoundOffTax = 0
         End Try
-        Return "0." & RoundOffTax
+        Return "0." & Format(RoundOffTax, "00")
     End Function
 
     Private Sub RG23PartIToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

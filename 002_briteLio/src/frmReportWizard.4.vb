@@ -242,7 +242,7 @@ Partial Public Class frmReportWizard
                     End If
                     dtSetGrnQty.Tables("dbtNote").Rows.Clear()
 
-                    dblStock = dblOpeingQty + dblGRN - (dblSalQty - intDebitQty) + dblLoc
+                    dblStock = dblOpeingQty + dblGRN - (dblSalQty + intDebitQty) + dblLoc
                     If dblStock <= Val(dtsetInv.Tables("inv").Rows(pp).Item("WQty")) Then
                         dtTbl.Rows.Add(pp + 1, dtsetInv.Tables("inv").Rows(pp).Item("Product_Name").ToString, dtsetInv.Tables("inv").Rows(pp).Item("Product_size1").ToString, dtsetInv.Tables("inv").Rows(pp).Item("Prod_Type").ToString, dtsetInv.Tables("inv").Rows(pp).Item("Prod_Location").ToString, dblStock, dblOrder, dtsetInv.Tables("inv").Rows(pp).Item("Product_Code").ToString, dtsetInv.Tables("inv").Rows(pp).Item("WQty").ToString)
                     End If
@@ -651,7 +651,7 @@ Partial Public Class frmReportWizard
                     End If
                     dtSetGrnQty.Tables("dbtNote").Rows.Clear()
 
-                    dblStock = dblOpeningQty + dblGRN - (dblSalQty - dblDbtQty) + dblCRNDbt
+                    dblStock = dblOpeningQty + dblGRN - (dblSalQty + dblDbtQty) + dblCRNDbt
 
                     dtTbl.Rows.Add(pp + 1, dtsetInv.Tables("inv").Rows(pp).Item("Product_Name").ToString, dtsetInv.Tables("inv").Rows(pp).Item("Product_size1").ToString, dtsetInv.Tables("inv").Rows(pp).Item("Prod_Type").ToString, dtsetInv.Tables("inv").Rows(pp).Item("Prod_Location").ToString, dblStock, dtsetInv.Tables("inv").Rows(pp).Item("Product_Code").ToString)
                     pp = pp + 1
