@@ -182,7 +182,7 @@ Public Class MastersJobTests
     End Sub
 
     <Fact>
-    Public Sub M6_TaxIsAddedAndListed()
+    Public Sub M6_TaxIsAddedListedAndEdited()
         Ui.Run(Sub(ui)
                    Dim main = ui.Login()
                    ui.Answer(Of frmTax_Dtls)(Sub(f)
@@ -192,12 +192,23 @@ Public Class MastersJobTests
                                              End Sub)
                    ui.Click(main.TaxDetailsToolStripMenuItem)
                    Assert.Equal(1.5, CDbl(Ui.Value("select Tax_Value from Tax_Details_tb where Tax_Name='CESS'")))
+                   ' Setting > Tax List has no shortcut key: the user reaches it only when it is shown.
+                   Assert.True(main.TaxListToolStripMenuItem.Available)
                    ui.Answer(Of frmTaxList)(Sub(l)
                                                 Assert.Equal(4, l.dgvSup.Rows.Count)
+                                                Assert.Equal("CESS", l.dgvSup.Rows(0).Cells(1).Value)
+                                                ui.Answer(Of frmTax_Dtls)(Sub(f)
+                                                                              Assert.Equal("CESS", f.txtTaxNM.Text)
+                                                                              f.txtTaxValue.Text = "2"
+                                                                              Ui.Press(f.picSave)
+                                                                          End Sub)
+                                                Ui.Press(l.picEdit)
+                                                Assert.Equal("2", l.dgvSup.Rows(0).Cells(2).Value)
                                                 l.Close()
                                             End Sub)
                    ui.Click(main.TaxListToolStripMenuItem)
                    Assert.Contains("frmTaxList", ui.Dialogs)
+                   Assert.Equal(2.0, CDbl(Ui.Value("select Tax_Value from Tax_Details_tb where Tax_Name='CESS'")))
                End Sub)
     End Sub
 

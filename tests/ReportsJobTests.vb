@@ -258,6 +258,20 @@ Public Class ReportsJobTests
     End Sub
 
     <Fact>
+    Public Sub R3_AUserRunsFromTheReportsMenuOnlyTheReportsTickedForHim()
+        Ui.Run(Sub(ui)
+                   Seed()
+                   Ui.Exec("insert into User_List_tb (UserID, User_Name, User_Password, User_Status, User_Type) values (2, 'clerk', 'pw', 'Active', 'User')")
+                   Ui.Exec("insert into User_Control (User_Name, Form_Name, Desc_Control, Cmp_ID) values ('2', 'Sales Report', 'Report', 1)")
+                   Dim main = ui.Login("clerk", "pw")
+                   Assert.Contains("Acme Stores", Wizard(ui, main.SalesReportToolStripMenuItem))
+                   Assert.Equal("", Wizard(ui, main.PurchaseReportToolStripMenuItem))
+                   Assert.Equal("", Ui.Forms.frmReportWizard.cmbRptNm.Text)
+                   Assert.Contains("Sorry! There is no data as per your search", ui.Messages)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub R3_AWizardReportIsPrintedExportedAndMailed()
         Ui.Run(Sub(ui)
                    Seed()

@@ -772,7 +772,6 @@ Partial Class frmNewMain
         Me.TaxListToolStripMenuItem.Name = "TaxListToolStripMenuItem"
         Me.TaxListToolStripMenuItem.Size = New System.Drawing.Size(233, 22)
         Me.TaxListToolStripMenuItem.Text = "Tax List"
-        Me.TaxListToolStripMenuItem.Visible = False
         '
         'NewUserToolStripMenuItem
         '

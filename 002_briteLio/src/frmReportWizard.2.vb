@@ -76,6 +76,9 @@ Partial Public Class frmReportWizard
         If bGSTR1Rpt = True Then
             cmbRptNm.Items.Add("GSTR1 Report")
         End If
+        ' A report its menu item named but the list does not offer (no right) is not kept; Contractor
+        ' Ph. Book has no right of its own.
+        If cmbRptNm.Items.IndexOf(cmbRptNm.Text) < 0 And cmbRptNm.Text <> "Contractor Ph. Book" Then cmbRptNm.Text = ""
 
         clearData()
     End Sub
