@@ -108,6 +108,22 @@ Public Class StartJobTests
     End Sub
 
     <Fact>
+    Public Sub S4_LoggingInAgainCountsNoFurtherUse()
+        Ui.Run(Sub(ui)
+                   For i = 1 To 3
+                       Dim main = ui.Login()
+                       Dim deadline = Date.Now.AddSeconds(10)
+                       Do While main.lblTrialDaysLeft.Text <> "29 Times Left" AndAlso Date.Now < deadline
+                           ui.Pump()
+                       Loop
+                       Assert.Equal("29 Times Left", main.lblTrialDaysLeft.Text)
+                       ui.Click(main.LogOffToolStripMenuItem)
+                   Next
+                   Assert.Equal(1, CInt(Ui.Value("select TotalPendTime from TotalCntNumber_tb where ID=1")))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub S4_TheThirtiethStartEndsTheTrial()
         Ui.Run(Sub(ui)
                    Ui.Exec("update TotalCntNumber_tb set TotalPendTime=29")
@@ -132,6 +148,22 @@ Public Class StartJobTests
                    main = ui.Login()
                    Assert.True(main.Visible)
                    ui.Click(main.ExitToolStripMenuItem)
+                   Assert.Empty(Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub S5_TheClosePictureLogsOffAndExitsAsTheSettingMenuDoes()
+        Ui.Run(Sub(ui)
+                   Dim main = ui.Login()
+                   ui.Answer(Of frmLogOff)(Sub(d) Ui.Press(d.picLogOff))
+                   Ui.Press(main.picClose)
+                   ui.Pump()
+                   Assert.Equal({"frmLogin"}, Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible).Select(Function(f) f.Name).ToArray())
+                   main = ui.Login()
+                   ui.Answer(Of frmLogOff)(Sub(d) Ui.Press(d.picExit))
+                   Ui.Press(main.picClose)
+                   ui.Pump()
                    Assert.Empty(Application.OpenForms.Cast(Of Form).Where(Function(f) f.Visible))
                End Sub)
     End Sub

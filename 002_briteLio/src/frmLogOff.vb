@@ -54,22 +54,16 @@ Public Class frmLogOff
         pnlSwitch.Visible = False
     End Sub
 
+    ''' <summary>
+    ''' Log Off and Exit only end this dialog with their answer; the main window then logs off or
+    ''' exits as its Setting menu does (picClose_Click), once no dialog holds it.
+    ''' </summary>
     Private Sub picLogOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picLogOff.Click, pnlLogOff.Click, lblLogOff.Click
-        ' Saved credentials are kept only when the setting holds exactly the string "True"; any
-        ' other value, including empty, clears them.
-        If My.Settings.strDelChkRem = "True" Then
-        Else
-            frmLogin.txtPW.Text = ""
-            frmLogin.cmbUserNM.Text = ""
-        End If
-        frmLogin.cmbUserNM.Select()
-        frmLogin.lblError.Visible = False
-        frmLogin.Show()
-        frmNewMain.Close()
+        Me.DialogResult = DialogResult.Retry
     End Sub
 
     Private Sub picExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picExit.Click, pnlExit.Click, lblExit.Click
-        Application.Exit()
+        Me.DialogResult = DialogResult.Abort
     End Sub
 
 End Class

@@ -139,19 +139,16 @@ Partial Public Class frmNewMain
             Dim strSqlInfoSDt, strSqlInfoEDt As Date
             ''Check Licence is Present or Deleted from Serial Key Tb
             strCompId = ""
-            ' An empty result means this company has no SerialKey_tb row, so it runs as a trial. A
-            ' use is counted down only when strTrialExpValue is "FrstTm".
+            ' An empty result means this company has no SerialKey_tb row, so it runs as a trial.
             strCompId = GetValuefromSerialID("CompId", "SerialKey_tb", "CompId in (select max(CompId) as CompId from SerialKey_tb where CompId=" + strCmpId + ")")
             If strCompId = "" Then 'No Licence Present
                 strSerailMode = "Trial"
                 strModeDtls = "Trial"
-                If strTrialExpValue = "FrstTm" Then
-                    strLicMsg = getCntDnForLicence()
-                    ' This method runs on the background thread t1, so the message form is shown
-                    ' through Invoke, which runs FillDelegateData on the thread that owns the
-                    ' label.
-                    lblTrialDaysLeft.Invoke(New LoadDataMain(AddressOf FillDelegateData))
-                End If
+                strLicMsg = getCntDnForLicence()
+                ' This method runs on the background thread t1, so the message form is shown
+                ' through Invoke, which runs FillDelegateData on the thread that owns the
+                ' label.
+                lblTrialDaysLeft.Invoke(New LoadDataMain(AddressOf FillDelegateData))
                 Exit Sub
             End If
 
@@ -164,10 +161,8 @@ Partial Public Class frmNewMain
             If strExpVal <> "" Then
                 If GetValuefromSerialID("Mode", "SerialKey_tb", "SerialID in (select max(SerialID)   from SerialKey_tb where CompId=" + strCmpId + ")") = "Trial" Then
                     strModeDtls = "Trial"
-                    If strTrialExpValue = "FrstTm" Then
-                        strLicMsg = getCntDnForLicence()
-                        lblTrialDaysLeft.Invoke(New LoadDataMain(AddressOf FillDelegateData))
-                    End If
+                    strLicMsg = getCntDnForLicence()
+                    lblTrialDaysLeft.Invoke(New LoadDataMain(AddressOf FillDelegateData))
                     strSerailMode = "Process"
                     Exit Sub
                 ElseIf GetValuefromSerialID("Mode", "SerialKey_tb", "SerialID in (select max(SerialID) from SerialKey_tb where CompId=" + strCmpId + ")") = "Pre Renew" Then
@@ -294,10 +289,11 @@ Partial Public Class frmNewMain
 #End Region
 
     ''' <summary>
-    ''' Each call adds one to the stored use count, up to a limit of 30. For example, a stored 27
+    ''' A run's first call adds one to the stored use count, up to a limit of 30. For example, a stored 27
     ''' becomes 28, is saved, and gives "2 Times Left". A stored 29 becomes 30 and is saved as
     ''' expired. From 30 on, the count is no longer saved. With no As clause the function returns
-    ''' Object, and it returns Nothing if any step fails.
+    ''' Object, and it returns Nothing if any step fails. The login form's Load sets strTrialExpValue
+    ''' "FrstTm" once a run; a later log-in's call adds nothing and shows the count as it stands.
     ''' </summary>
     Private Function getCntDnForLicence()
         Dim olecmd1 As New OleDbCommand
@@ -314,7 +310,8 @@ Partial Public Class frmNewMain
 
             ' An empty TotalCntNumber_tb makes Rows(0) throw. The Catch then leaves the count
             ' unchanged and the result Nothing.
-            tempDys = Integer.Parse(datsAsts.Tables("TotalCntN_tb").Rows(0)("TotalPendTime").ToString) + 1
+            tempDys = Integer.Parse(datsAsts.Tables("TotalCntN_tb").Rows(0)("TotalPendTime").ToString) + IIf(strTrialExpValue = "FrstTm", 1, 0)
+            strTrialExpValue = ""
             datsAsts.Tables("TotalCntN_tb").Rows.Clear()
             datsAsts.Dispose()
             dataAdapter.Dispose()
@@ -398,7 +395,11 @@ Partial Public Class frmNewMain
     ''this sub call when down arrow press or click its close the program 
     Private Sub picClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
                                 Handles picClose.Click
-        frmLogOff.ShowDialog(Me)
+        ' The dialog's Log Off (Retry) and Exit (Abort) run as Setting > Log Off and Exit.
+        Select Case frmLogOff.ShowDialog(Me)
+            Case DialogResult.Retry : LogOffToolStripMenuItem_Click(sender, e)
+            Case DialogResult.Abort : ExitToolStripMenuItem_Click(sender, e)
+        End Select
     End Sub
 
     ''it minionsed the form if click ondown arrow 
