@@ -96,6 +96,27 @@ Public Class SettingsJobTests
     End Sub
 
     <Fact>
+    Public Sub T1_AutoLogOffReturnsAnIdleMainWindowToTheLogin()
+        Ui.Run(Sub(ui)
+                   Dim main = ui.Login()
+                   ui.Answer(Of frmSettings)(Sub(f)
+                                                 f.rdnYes.Checked = True : f.txtMinute.SelectedIndex = 0 : Apply(f.btnAutoLogOffSave)
+                                                 f.Close()
+                                             End Sub)
+                   ui.Click(main.SettingToolStripMenuItem1)
+                   Dim t0 = Date.Now
+                   ' A mouse move after 20 s starts the minute again, so the window is still open past the first minute.
+                   Do While Date.Now < t0.AddSeconds(20) : ui.Pump() : Loop
+                   Cursor.Position = New Drawing.Point(Cursor.Position.X + 20, Cursor.Position.Y + 20)
+                   Do While Date.Now < t0.AddSeconds(70) : ui.Pump() : Loop
+                   Assert.True(main.Visible)
+                   Do While main.Visible AndAlso Date.Now < t0.AddSeconds(95) : ui.Pump() : Loop
+                   Assert.False(main.Visible)
+                   Assert.NotNull(ui.Open(Of frmLogin)())
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub T1_BackupNowLeavesACopyAndTheScheduleIsSaved()
         Dim dir = Path.Combine(Path.GetTempPath(), "briteLioBackupNow_" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)

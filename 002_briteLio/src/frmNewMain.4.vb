@@ -227,6 +227,7 @@ Partial Public Class frmNewMain
         End Try
         ' Outside the Try, so the mail settings load even when the company load fails.
         getSMTPSetting()
+        frmSettings.AutoLogOffStart()
     End Sub
 
     ''' <summary>
@@ -377,6 +378,7 @@ Partial Public Class frmNewMain
     ''' </summary>
     Private Sub frmNewMain_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         writeinLog("briteLio Application Closed")
+        frmSettings.timAutoLogOff.Stop()
 
     End Sub
 End Class

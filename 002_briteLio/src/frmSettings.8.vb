@@ -1,6 +1,7 @@
 Imports System.Data.OleDb
 Partial Public Class frmSettings
     Inherits System.Windows.Forms.Form
+    Implements IMessageFilter
 
 #Region "Auto Debit Note Settings"
     Private Sub DbtSave()
@@ -342,6 +343,46 @@ Partial Public Class frmSettings
     End Sub
 #End Region
 #Region "Auto Log Off Setting"
+    ''' <summary>
+    ''' Called when the main window applies the settings: the logged-in user's IdealTime_tb row
+    ''' with "Yes" starts the idle clock for its minutes; otherwise it stays stopped.
+    ''' </summary>
+    Friend Sub AutoLogOffStart()
+        Dim sqlCmd As New OleDbCommand
+        timAutoLogOff.Stop()
+        Try
+            If con.State <> ConnectionState.Closed Then con.Close()
+            con.Open()
+            sqlCmd.Connection = con
+            sqlCmd.CommandText = "select IdealTimeMin from IdealTime_tb where UserID=? and Status='Yes'"
+            sqlCmd.Parameters.AddWithValue("?", strLoginID)
+            Dim objMin As Object = sqlCmd.ExecuteScalar()
+            con.Close()
+            If objMin IsNot Nothing Then
+                timAutoLogOff.Interval = CInt(objMin) * 60000
+                Application.RemoveMessageFilter(Me)
+                Application.AddMessageFilter(Me)
+                timAutoLogOff.Start()
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>A key or mouse message of any window of the program starts the idle clock again.</summary>
+    Private Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+        If timAutoLogOff.Enabled AndAlso ((m.Msg >= &H100 AndAlso m.Msg <= &H108) OrElse (m.Msg >= &H200 AndAlso m.Msg <= &H20E)) Then
+            timAutoLogOff.Stop()
+            timAutoLogOff.Start()
+        End If
+        Return False
+    End Function
+
+    ''' <summary>The idle time is up: the main window logs off as Setting > Log Off does.</summary>
+    Private Sub timAutoLogOff_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timAutoLogOff.Tick
+        timAutoLogOff.Stop()
+        frmNewMain.LogOffToolStripMenuItem.PerformClick()
+    End Sub
+
     Private Sub btnAutoLogOffSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
               Handles btnAutoLogOffSave.Click
         AutoLogOffSave()
