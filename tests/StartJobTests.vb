@@ -92,34 +92,23 @@ Public Class StartJobTests
     End Sub
 
     <Fact>
-    Public Sub S4_TrialCountsEachStartAndBuyOpensRegistration()
+    Public Sub S4_TrialCountsOneUseARunAndBuyOpensRegistration()
         Ui.Run(Sub(ui)
-                   Dim main = ui.Login()
-                   Dim deadline = Date.Now.AddSeconds(10)
-                   Do While main.lblTrialDaysLeft.Text <> "29 Times Left" AndAlso Date.Now < deadline
-                       ui.Pump()
-                   Loop
-                   Assert.Equal("29 Times Left", main.lblTrialDaysLeft.Text)
-                   Assert.Equal(1, CInt(Ui.Value("select TotalPendTime from TotalCntNumber_tb where ID=1")))
-                   Assert.Equal("Trial", mdlConnect.strModeDtls)
-                   main.btnRegister.PerformClick()
-                   Assert.Contains("frmRegistration", ui.Dialogs)
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub S4_LoggingInAgainCountsNoFurtherUse()
-        Ui.Run(Sub(ui)
+                   ' Logging in again in the same run counts no further use.
+                   Dim main As frmNewMain = Nothing
                    For i = 1 To 3
-                       Dim main = ui.Login()
+                       If main IsNot Nothing Then ui.Click(main.LogOffToolStripMenuItem)
+                       main = ui.Login()
                        Dim deadline = Date.Now.AddSeconds(10)
                        Do While main.lblTrialDaysLeft.Text <> "29 Times Left" AndAlso Date.Now < deadline
                            ui.Pump()
                        Loop
                        Assert.Equal("29 Times Left", main.lblTrialDaysLeft.Text)
-                       ui.Click(main.LogOffToolStripMenuItem)
                    Next
                    Assert.Equal(1, CInt(Ui.Value("select TotalPendTime from TotalCntNumber_tb where ID=1")))
+                   Assert.Equal("Trial", mdlConnect.strModeDtls)
+                   main.btnRegister.PerformClick()
+                   Assert.Contains("frmRegistration", ui.Dialogs)
                End Sub)
     End Sub
 
@@ -133,6 +122,15 @@ Public Class StartJobTests
                        ui.Pump()
                    Loop
                    Assert.Equal("Trail Period Expired", main.lblTrialDaysLeft.Text)
+                   Assert.Equal("TExp", mdlConnect.strModeDtls)
+                   ' A later log-in of the same run finds the trial still expired.
+                   ui.Click(main.LogOffToolStripMenuItem)
+                   mdlConnect.strModeDtls = ""
+                   main = ui.Login()
+                   deadline = Date.Now.AddSeconds(10)
+                   Do While mdlConnect.strModeDtls <> "TExp" AndAlso Date.Now < deadline
+                       ui.Pump()
+                   Loop
                    Assert.Equal("TExp", mdlConnect.strModeDtls)
                End Sub)
     End Sub
