@@ -13,7 +13,7 @@ Public Class CalendarCell
         ' make DirectCast throw.
         Dim ctl As CalendarEditingControl = DirectCast(DataGridView.EditingControl, CalendarEditingControl)
         ' An empty cell opens the picker on the current date and time.
-        If Me.Value Is Nothing Then
+        If Me.Value Is Nothing OrElse TypeOf Me.Value Is DBNull Then
             ctl.Value = CType(Me.DefaultNewRowValue, Date)
         Else
             ctl.Value = CType(Me.Value, Date)
