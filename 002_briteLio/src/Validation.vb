@@ -249,11 +249,12 @@ Module Validation
                 iLastValue = 0
             End Try
             gridnewSerialNo = iLastValue + 1
-            ' A single pass bumps the number each time a row holds it: with prefix "A" and 2 rows
-            ' it starts at "A/3", and becomes "A/4" if a row holds "A/3".
+            ' The number is bumped each time a row holds it and the rows are scanned again: with
+            ' prefix "A" and 2 rows it starts at "A/3", and becomes "A/4" if a row holds "A/3".
             For iCnt As Integer = 0 To dgv.Rows.Count - 1
                 If strStarNo & "/" & gridnewSerialNo = dgv.Item(iNoCol, iCnt).Value Then
                     gridnewSerialNo = gridnewSerialNo + 1
+                    iCnt = -1
                 End If
             Next
             gridnewSerialNo = strStarNo & "/" & gridnewSerialNo
