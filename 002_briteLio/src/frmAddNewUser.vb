@@ -58,6 +58,7 @@ Partial Public Class frmAddNewUser
         btnChPass.Visible = False
         EditUserName = ""
         EditPW = ""
+        Dim blnLoadErr As Boolean = False
         If strEdit = "Edit" Then
             Label15.Visible = False
             txtOldPW.Visible = False
@@ -91,7 +92,7 @@ Partial Public Class frmAddNewUser
                     drPerson = cmdPerson.ExecuteReader()
                     If drPerson.Read Then
                         txtFirstNM.Text = drPerson(1)
-                        txtMiddlNM.Text = drPerson(2)
+                        txtMiddlNM.Text = drPerson(2).ToString
                         txtLastNM.Text = drPerson(3)
                         dtpDOB.Value = drPerson(4)
                         If drPerson(5).ToString = "" Then
@@ -110,21 +111,24 @@ Partial Public Class frmAddNewUser
                             txtMob.Text = drPerson(8)
                         End If
 
-                        cmbCity.Text = drPerson("Person_City")
+                        cmbCity.Text = drPerson("Person_City").ToString
                         cmbGender.Text = drPerson("Person_Gender")
-                        txtPinCode.Text = drPerson("Person_Pincode")
-                        txtEmail.Text = drPerson("Email_ID")
+                        txtPinCode.Text = drPerson("Person_Pincode").ToString
+                        txtEmail.Text = drPerson("Email_ID").ToString
 
                     End If
                     drPerson.Close()
                 End If
                 drUser.Close()
             Catch ex As Exception
-
+                blnLoadErr = True
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            Finally
+                If con.State <> ConnectionState.Closed Then con.Close()
             End Try
         End If
 
-        If strModeDtls = "Expire" Then
+        If strModeDtls = "Expire" OrElse blnLoadErr Then
             picSave.Visible = False
             SaveToolStripMenuItem.Enabled = False
         Else
@@ -271,7 +275,7 @@ Partial Public Class frmAddNewUser
                 End If
 
             Else
-                If strEdit = "Edit" Then
+                If strEdit = "Edit" AndAlso drLOgin.HasRows Then
                     If EditUserName = Trim(txtLoginNM.Text) Then
                         frmMessgage.lblMessage.Text = "User Name already taken"
                         frmMessgage.ShowDialog(Me)
@@ -285,6 +289,8 @@ Partial Public Class frmAddNewUser
             drLOgin.Close()
         Catch ex As Exception
 
+        Finally
+            If con.State <> ConnectionState.Closed Then con.Close()
         End Try
     End Sub
 
