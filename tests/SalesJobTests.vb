@@ -90,6 +90,8 @@ Public Class SalesJobTests
                                                     Assert.Equal(1, l.dgvInv.Rows.Count)
                                                     ui.Answer(Of frmChallanDetails)(Sub(f)
                                                                                         Assert.Equal(1, f.dgvChallan.Rows.Count)
+                                                                                        ' A saved challan keeps its customer.
+                                                                                        Assert.False(f.cmbCustNM.Enabled)
                                                                                         Items(f)
                                                                                         AddLine(f, f.dgvChallan, "Nut", "2")
                                                                                         f.btnSave.PerformClick()

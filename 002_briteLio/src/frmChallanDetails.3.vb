@@ -160,7 +160,7 @@ Partial Public Class frmChallanDetails
                 strlblName = sqLDset.Tables(0).Rows(k).Item("Challan_TextNm").ToString.Trim
                 ' This swaps the three-letter prefix for "lbl" to find the caption label, so
                 ' "txtOrdr" becomes "lblOrdr". A name shorter than three characters throws, and
-                ' the outer catch ends the whole layout silently.
+                ' the outer catch ends the whole layout and shows the message.
                 strTextNm = strlblName.Substring(3).Insert(0, "lbl")
                 strWidth = sqLDset.Tables(0).Rows(k).Item("Challan_TextWidth").ToString
                 strLblWidth = sqLDset.Tables(0).Rows(k).Item("Challan_lblWidth").ToString
@@ -184,7 +184,7 @@ Partial Public Class frmChallanDetails
                 End If
 
                 ' A settings row whose name matches no control in flwAllDefContr gives Nothing
-                ' here. The exception stops all remaining rows without any message.
+                ' here. The exception stops all remaining rows and its message is shown.
                 If flwAllDefContr.Controls(strlblName).GetType.ToString.Contains("TextBox") Then
                     Dim txtNm As TextBox = flwAllDefContr.Controls(strlblName)
                     txtNm.MaxLength = sqLDset.Tables(0).Rows(k).Item("Challan_CharWidth").ToString
@@ -302,7 +302,9 @@ Partial Public Class frmChallanDetails
             dgvHeader.Size = New Point(pnlParti.Width + 45, dgvHeader.Height)
             dgvChallan.Size = New Point(pnlParti.Width + 45, dgvChallan.Height)
         Catch ex As Exception
-
+            MsgBox(ex.Message.ToString)
+        Finally
+            con.Close()
         End Try
     End Sub
 
@@ -314,7 +316,6 @@ Partial Public Class frmChallanDetails
         cmbCustNM.Enabled = True
         ' An empty strChlNo loads nothing, and the customer combo stays enabled.
         If strChlNo <> "" Then
-            Dim strIInvYear As String = ""
 
             Try
                 Dim strcustId As String = ""
@@ -335,8 +336,8 @@ Partial Public Class frmChallanDetails
                 sqlAdp.Fill(sqlDst, "Challan_tb")
                 txtCHNo.Text = sqlDst.Tables("Challan_tb").Rows(0).Item("Chl_No")
                 cmbCustNM.Text = sqlDst.Tables("Challan_tb").Rows(0).Item("Customer_Name")
-                If strIInvYear <> "" Then cmbCustNM.Enabled = False
-                dtpChlDate.Value = Format(DateTime.Parse(sqlDst.Tables("Challan_tb").Rows(0).Item("Chl_Date")), "dd/MM/yyyy")
+                If strInvYear <> "" Then cmbCustNM.Enabled = False
+                dtpChlDate.Value = Convert.ToDateTime(sqlDst.Tables("Challan_tb").Rows(0).Item("Chl_Date")).Date
 
                 strcustId = sqlDst.Tables("Challan_tb").Rows(0).Item("c.Customer_Id")
                 strPORepID = sqlDst.Tables("Challan_tb").Rows(0).Item("RepId")
@@ -379,9 +380,11 @@ Partial Public Class frmChallanDetails
                     strProduct = ""
                     strUnit = ""
                     strCpNo = ""
+                    strProdNm = ""
+                    strPrSize = ""
                     Try
-                        ' strProdNm and strPrSize are not reset for each line. If a product lookup
-                        ' fails, the message is shown and the line keeps the previous line's name
+                        ' strProdNm and strPrSize are reset for each line. If a product lookup
+                        ' fails, the message is shown and the line has an empty name
                         ' and size.
                         sqlCmd.CommandText = "Select * from Product_Details_tb where Prod_Id=" & Val(sqlDst.Tables("Challan_Oth_Details").Rows(i).Item("Prod_Id")) & ""
                         sqlAdp1.SelectCommand = sqlCmd
