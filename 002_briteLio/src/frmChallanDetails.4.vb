@@ -85,6 +85,9 @@ Partial Public Class frmChallanDetails
 
                             For intLoop = 0 To sds.Tables("ChallanAlign_tb").Rows.Count - 1
                                 strFirstName = sds.Tables("ChallanAlign_tb").Rows(intLoop).Item("Challan_TextNm").ToString
+                                ' Header fields (txtCHNo and the like) also fall in the top 16, but
+                                ' they are not line fields in flwCotrl, so they are not checked here.
+                                If flwCotrl.Controls.Item(strFirstName) Is Nothing Then Continue For
                                 strName = ""
                                 If (Trim(sds.Tables("ChallanAlign_tb").Rows(intLoop).Item("Challan_CustomizedText").ToString) = "") Then
                                     strName = sds.Tables("ChallanAlign_tb").Rows(intLoop).Item("Challan_ColumnNm").ToString
@@ -107,7 +110,9 @@ Partial Public Class frmChallanDetails
                             sdap.Dispose()
 
                         Catch ex As Exception
-
+                            frmMessgage.lblMessage.Text = ex.Message
+                            frmMessgage.ShowDialog(Me)
+                            Exit Sub
                         End Try
 
                         ' Val reads blank or non-numeric text as 0, so such a quantity is rejected
