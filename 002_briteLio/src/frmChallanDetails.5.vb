@@ -171,6 +171,7 @@ Partial Public Class frmChallanDetails
             txtParti.AutoCompleteSource = AutoCompleteSource.ListItems
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
