@@ -68,11 +68,20 @@ Public Class SalesJobTests
     Public Sub C1_C2_ChallanIsSavedFoundEditedPrintedAndDeleted()
         Ui.Run(Sub(ui)
                    Seed()
+                   Ui.Exec("insert into Product_Details_tb (Prod_Id,Product_Name,Product_Price,Unit_Id,Product_size1,Product_size2) values (3,'Pipe',7,1,'10','20')")
+                   Ui.Exec("insert into Product_Details_tb (Prod_Id,Product_Name,Product_Price,Unit_Id,Product_size1,Product_size2) values (4,'Pipe',8,1,'10','30')")
                    Dim main = ui.Login()
                    ui.Answer(Of frmChallanDetails)(Sub(f)
                                                        Assert.Equal("1", f.txtCHNo.Text)
                                                        Customer(f, "Acme Stores")
                                                        Assert.StartsWith("12 Main Rd,", f.txtAddr.Text)
+                                                       ' A size of two parts picks the product with both parts, and its rate.
+                                                       f.txtParti.Text = "Pipe"
+                                                       Raise(f.txtParti, "OnLostFocus", EventArgs.Empty)
+                                                       f.cmbSize.Text = "10 X 30"
+                                                       Raise(f.cmbSize, "OnLostFocus", EventArgs.Empty)
+                                                       Assert.Equal("4", f.txtProdID.Text)
+                                                       Assert.Equal("8.00", f.txtRate.Text)
                                                        AddLine(f, f.dgvChallan, "Bolt", "4")
                                                        f.btnSave.PerformClick()
                                                    End Sub)

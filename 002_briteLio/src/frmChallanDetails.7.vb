@@ -44,6 +44,7 @@ Partial Public Class frmChallanDetails
             ' Each product row adds one entry, joined as Size1 X Size2 X Size3 with blank or "NA"
             ' parts skipped; sizes 10, 20 and NA give "10 X 20".
             While i <= set1.Tables("PrdList").Rows.Count - 1
+                strSubHead = ""
                 If set1.Tables("PrdList").Rows(i)("Product_size1").ToString = "" Or set1.Tables("PrdList").Rows(i)("Product_size1").ToString = "NA" Then
                 Else
                     strSubHead = set1.Tables("PrdList").Rows(i)("Product_size1").ToString
@@ -100,9 +101,9 @@ Partial Public Class frmChallanDetails
         Dim set1 As DataSet
         Dim price As Double
         Try
-            strWhereCnd = "  and Product_size1='" & StrQuoteReplace(Trim(cmbSize.Text)) & "' "
+            strWhereCnd = SizeWhereCnd(Trim(cmbSize.Text))
 
-            ' The product ID is resolved from the name plus the first size column only.
+            ' The product ID is resolved from the name plus the size columns that make up the chosen entry.
             txtProdID.Text = GetValuefromID("Prod_Id", "Product_Details_tb", "Product_Name='" & StrQuoteReplace(Trim(txtParti.Text)) & "'  " & strWhereCnd)
 
             If txtParti.Text = "" Then
@@ -176,6 +177,17 @@ Partial Public Class frmChallanDetails
         End Try
 
     End Sub
+
+    Private Function SizeWhereCnd(ByVal strSize As String) As String
+        Dim parts() As String = Split(strSize, " X ")
+        Dim strCnd As String = "  and Product_size1='" & StrQuoteReplace(Trim(parts(0))) & "' "
+        If parts.Length = 2 Then
+            strCnd = strCnd & " and ((Product_size2='" & StrQuoteReplace(Trim(parts(1))) & "' and (Product_size3 is null or Product_size3='' or Product_size3='NA')) or ((Product_size2 is null or Product_size2='' or Product_size2='NA') and Product_size3='" & StrQuoteReplace(Trim(parts(1))) & "')) "
+        ElseIf parts.Length >= 3 Then
+            strCnd = strCnd & " and Product_size2='" & StrQuoteReplace(Trim(parts(1))) & "' and Product_size3='" & StrQuoteReplace(Trim(parts(2))) & "' "
+        End If
+        Return strCnd
+    End Function
 
     Private Sub txtSubHead_LostFocus(sender As Object, e As System.EventArgs) Handles txtSubHead.LostFocus
     End Sub
@@ -317,7 +329,7 @@ Partial Public Class frmChallanDetails
 
     Private Sub dgvOrdOth_CellFormatting(sender As Object, e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgvOrdOth.CellFormatting
         ' Cells showing "Error" keep their default formatting.
-        If e.Value.Equals("Error") Then
+        If e.Value Is Nothing OrElse e.Value.Equals("Error") Then
             Exit Sub
         End If
         ' Any other non-"OK" text in the first column wraps, and rows grow to show it in full.
