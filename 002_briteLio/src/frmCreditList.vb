@@ -60,7 +60,7 @@ Public Class frmCreditList
             Dim InvYrPreIDSet As String = GetValuefromID("Crd_YrPreFix", "Company_Details_tb", "CompId=" + strCmpId)
             ' The Inv_No stored by this program is the year, a hyphen and the number, as search
             ' builds it; when Crd_YrPreFix is not "True" only the part after the first hyphen is
-            ' shown. An Inv_No with no hyphen makes InvNo(1) throw, the empty Catch swallows it,
+            ' shown. An Inv_No with no hyphen makes InvNo(1) throw, the Catch reports it,
             ' and the grid keeps only the rows added so far.
             While Not i > oDS.Tables("Inv_Dtls").Rows.Count - 1
                 If InvYrPreIDSet <> "True" Then
@@ -92,7 +92,8 @@ Public Class frmCreditList
             oSDA.Dispose()
             con.Close()
         Catch ex As Exception
-
+            con.Close()
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
     ''' <summary>
@@ -313,10 +314,12 @@ Public Class frmCreditList
                 frmMessgage.btnOk.Visible = True
                 frmMessgage.btnOk.Text = "Ok"
                 frmMessgage.lblMessage.Text = "Invoice Already is in Used" & vbCrLf & "Can't Delete this Invoice"
+                If db IsNot Nothing Then db.Rollback()
+                con.Close()
                 frmMessgage.ShowDialog(Me)
                 Exit Sub
             Else
-                db.Rollback()
+                If db IsNot Nothing Then db.Rollback()
             End If
 
         End Try
@@ -374,7 +377,7 @@ Public Class frmCreditList
                 rptCreditNote.ShowDialog(Me)
             End If
         Catch ex As Exception
-
+            MsgBox(If(dgvInv.CurrentRow Is Nothing, "Please Select Credit Note Details", ex.Message), MsgBoxStyle.Exclamation)
         End Try
     End Sub
    
