@@ -201,9 +201,17 @@ Public Class NotesJobTests
                    Dim main = ui.Login()
                    Dim inv = SeedInvoice()
                    Ui.Exec("insert into Customer_Details_tb (Customer_Name, Customer_GSTApplicable) values ('Zeta Mart', 'False')")
-                   ui.Answer(Of frmCreditNote)(Sub(f) f.cmbCustNM.SelectedItem = "Zeta Mart")
+                   ' A new name is offered for creation (answered No); a customer without a city after one with a
+                   ' state has no state of its own.
+                   ui.Answer(Of frmMessgage)(Sub(m) If m.btnClose.Visible Then m.btnClose.PerformClick() Else m.btnOk.PerformClick())
+                   ui.Answer(Of frmCreditNote)(Sub(f)
+                                                   f.cmbCustNM.Text = "New Buyer"
+                                                   Raise(f.cmbCustNM, "OnLeave", EventArgs.Empty)
+                                                   f.cmbCustNM.SelectedItem = "Acme Stores"
+                                                   f.cmbCustNM.SelectedItem = "Zeta Mart"
+                                               End Sub)
                    ui.Click(main.CrdNewNoteToolStripMenuItem)
-                   Assert.Equal("Please Enter GST State Of Zeta Mart", ui.Messages.Last)
+                   Assert.Equal({"Do you want to Create New Customer?", "Please Enter GST State Of Zeta Mart"}, ui.Messages.ToArray())
                    Assert.Null(ui.Open(Of frmCreditNote)())
 
                    ui.Answer(Of frmCreditNote)(Sub(f)
@@ -230,7 +238,7 @@ Public Class NotesJobTests
                                                End Sub)
                    ui.Click(main.CrdNewNoteToolStripMenuItem)
                    Assert.Equal({"Please Select Customer Name", "Please Enter Invoice No. :", "Please Enter Credit Note Details", "Please Enter Valid Qty", "You Already Entered Product on row 1"},
-                                ui.Messages.Skip(1).Take(5).ToArray())
+                                ui.Messages.Skip(2).Take(5).ToArray())
                    Assert.Equal(0, CInt(Ui.Value("select count(*) from CreditNote_Details_tb")))
                End Sub)
     End Sub

@@ -85,6 +85,7 @@ Partial Public Class frmCreditNote
             Master_ID = ""
             Master_Column = ""
             Master_City = ""
+            strCustBState = ""
 
             Dim sqlCust As New OleDbCommand
             Dim AdapterCust As New OleDbDataAdapter
@@ -249,6 +250,7 @@ Partial Public Class frmCreditNote
                 lblcustID.Text = ""
                 txtAddr.Enabled = False
                 btnEdit.Visible = False
+                Exit Sub
             End If
             ds.Tables("Customer_Details_tb").Rows.Clear()
 
@@ -299,7 +301,15 @@ Partial Public Class frmCreditNote
             End If
 
         Catch ex As Exception
-
+            With frmMessgage
+                .strMsgType = "Info"
+                .strMsgButton = "Diff"
+                .btnClose.Visible = False
+                .btnOk.Visible = True
+                .btnOk.Text = "Ok"
+                .lblMessage.Text = ex.Message
+                .ShowDialog(Me)
+            End With
         End Try
 
     End Sub
