@@ -39,7 +39,7 @@ Partial Public Class frmCreditNote
                     ' Rows(0) throws when no invoice matches. The outer catch then ends the load
                     ' silently, leaving the header fields as they were.
                     cmbCustNM.Text = DsPODsp2.Tables("Inv_Tb").Rows(0).Item("Customer_Name").ToString
-                    dtpDateDt.Value = Format(DsPODsp2.Tables("Inv_Tb").Rows(0).Item("Inv_Date"), "dd/MM/yyyy")
+                    dtpDateDt.Value = DsPODsp2.Tables("Inv_Tb").Rows(0).Item("Inv_Date")
                     strCustId = DsPODsp2.Tables("Inv_Tb").Rows(0).Item("Customer_Id")
                     strPORepID = DsPODsp2.Tables("Inv_Tb").Rows(0).Item("RepId")
                     txtInvTotAmt.Text = DsPODsp2.Tables("Inv_Tb").Rows(0).Item("Inv_Tot_Amt").ToString
@@ -87,6 +87,7 @@ Partial Public Class frmCreditNote
                     Dim sqlSelctPrdt As String = ""
                     For i As Integer = 0 To DsPODsp2.Tables("Inv_Oth_Details").Rows.Count - 1
                         strProdNm = ""
+                        sqlSelctPrdt = ""
                         strUnit = ""
                         ' A failed product lookup is confined to this row. The line is still added
                         ' with whatever product text was gathered.
@@ -168,13 +169,11 @@ Partial Public Class frmCreditNote
                     dtpInvDt.Value = DsPODsp2.Tables("Invoice_tb").Rows(0).Item("Inv_Date")
                     dtpOrdrDt.Value = DsPODsp2.Tables("Invoice_tb").Rows(0).Item("Ord_Dt")
                 Catch ex As Exception
-                    ' These string literals are converted to Date with the current culture. They
-                    ' give 1 January 1753 and 31 December 9998 only where dates are written day
-                    ' first.
-                    dtpDateDt.MinDate = "01/01/1753"
-                    dtpDateDt.MaxDate = "31/12/9998"
-                    dtpOrdrDt.MinDate = "01/01/1753"
-                    dtpOrdrDt.MaxDate = "31/12/9998"
+                    ' These bounds are the DateTimePicker limits, 1 January 1753 and 31 December 9998.
+                    dtpDateDt.MinDate = DateTimePicker.MinimumDateTime
+                    dtpDateDt.MaxDate = DateTimePicker.MaximumDateTime
+                    dtpOrdrDt.MinDate = DateTimePicker.MinimumDateTime
+                    dtpOrdrDt.MaxDate = DateTimePicker.MaximumDateTime
 
                 End Try
                 txtOrdr.Text = DsPODsp2.Tables("Invoice_tb").Rows(0).Item("Order_No").ToString
@@ -211,9 +210,9 @@ Partial Public Class frmCreditNote
             If con.State = ConnectionState.Open Then con.Close()
             con.Open()
             sqlPrdtComand.Connection = con
-            ' The invoice number is not trimmed here, so surrounding spaces in cmbInvNo stop a
-            ' match. When an item code repeats, only the first row is used.
-            sqlPrdtComand.CommandText = "Select Qty,Prod_Id,Rate from Inv_Oth_Details where Inv_No='" & Replace(cmbInvNo.Text, "'", "''") & "' and Item_Code='" & Replace(Trim(txtProdCode.Text), "'", "''") & "'"
+            ' The invoice number is trimmed as when the item list was filled. When an item code
+            ' repeats, only the first row is used.
+            sqlPrdtComand.CommandText = "Select Qty,Prod_Id,Rate from Inv_Oth_Details where Inv_No='" & Replace(Trim(cmbInvNo.Text), "'", "''") & "' and Item_Code='" & Replace(Trim(txtProdCode.Text), "'", "''") & "'"
             AdapterPrdt.SelectCommand = sqlPrdtComand
             AdapterPrdt.Fill(DsPrdt, "Prod_Dtls")
             If DsPrdt.Tables("Prod_Dtls").Rows.Count - 1 >= 0 Then
@@ -226,6 +225,7 @@ Partial Public Class frmCreditNote
             DsPrdt.Tables("Prod_Dtls").Rows.Clear()
         Catch ex As Exception
         End Try
+        If con.State = ConnectionState.Open Then con.Close()
         ' Both fields are enabled before the lookup. They are locked again only when a product row
         ' is found, so otherwise they stay editable.
         txtParti.Enabled = True
