@@ -58,7 +58,7 @@ Partial Public Class frmDebitNote
     ''' <summary>
     ''' Looks up the supplier by exact name and builds the billing or shipping address from it. The
     ''' GST state found here decides the tax split. If no name matches, the supplier id is cleared.
-    ''' If the state is blank or "NA", the screen closes.
+    ''' If a matched supplier's state is blank or "NA", the screen closes.
     ''' </summary>
     Private Sub custDetails()
         If cmbCustNM.Text = "" Then
@@ -90,6 +90,7 @@ Partial Public Class frmDebitNote
                 ' only the first row is used.
                 If i <= ds1.Tables("Supplier_Details_tb").Rows.Count - 1 Then
                     lblcustID.Text = ds1.Tables("Supplier_Details_tb").Rows(0).Item("Supplier_ID").ToString
+                    strCustBState = ""
                     If rdBilling.Checked = True Then
                         CustAdrs = ds1.Tables("Supplier_Details_tb").Rows(0).Item("Supplier_AddressB1").ToString
                         If CustAdrs = "" Then
@@ -128,7 +129,7 @@ Partial Public Class frmDebitNote
                             CustAdrs = CustAdrs & "," & vbNewLine
                         End If
                         ' An empty or "0" Master_ID skips the city lookup, so no city is added and
-                        ' strCustBState keeps its current value.
+                        ' strCustBState stays blank.
                         If ds1.Tables("Supplier_Details_tb").Rows(0).Item("Master_ID").ToString = "" Or ds1.Tables("Supplier_Details_tb").Rows(0).Item("Master_ID").ToString = "0" Then
                         Else
                             cmd.Connection = con
@@ -248,7 +249,7 @@ Partial Public Class frmDebitNote
                 ds1.Tables("Supplier_Details_tb").Rows.Clear()
                 ' A supplier with no GST state cannot be used, because the tax split depends on
                 ' it. After the message the form closes and no taxes are set.
-                If strCustBState = "" Or strCustBState = "NA" Then
+                If lblcustID.Text <> "" And (strCustBState = "" Or strCustBState = "NA") Then
                     frmMessgage.strMsgType = "Info"
                     frmMessgage.strMsgButton = "Diff"
                     frmMessgage.btnClose.Visible = False
@@ -290,7 +291,7 @@ Partial Public Class frmDebitNote
                     End If
                 End If
             Catch ex As Exception
-
+                MsgBox(ex.Message)
             End Try
         End If
     End Sub
