@@ -36,34 +36,34 @@ Partial Public Class frmDebitNote
                     dbAdap.SelectCommand = sqlselect
                     dbAdap.Fill(dbs, "Inv_Tb")
 
-                    ' With no matching row, Rows(0) throws and the outer Catch silently ends the
-                    ' load after the grids were cleared.
+                    ' With no matching row, Rows(0) throws and the outer Catch reports it and ends
+                    ' the load after the grids were cleared.
                     cmbCustNM.Text = dbs.Tables("Inv_Tb").Rows(0)!Supplier_Name.ToString
-                    dtpDateDt.Value = Format(dbs.Tables("Inv_Tb").Rows(0)!Inv_Date, "dd/MM/yyyy")
+                    dtpDateDt.Value = CDate(dbs.Tables("Inv_Tb").Rows(0)!Inv_Date)
                     dbAddr = dbs.Tables("Inv_Tb").Rows(0)!Supplier_Id
                     strPORepID = dbs.Tables("Inv_Tb").Rows(0)!RepId
                     txtInvTotAmt.Text = dbs.Tables("Inv_Tb").Rows(0)!Inv_Tot_Amt.ToString
                     txtOrdr.Text = dbs.Tables("Inv_Tb").Rows(0)!Req_No.ToString
                     dtpOrdrDt.Text = dbs.Tables("Inv_Tb").Rows(0)!Req_Date
                     cmbDelType.Text = dbs.Tables("Inv_Tb").Rows(0)!DeliveryType.ToString
-                    ' These fields are assigned without ToString, so a null in the database throws
-                    ' and stops the load at this point.
-                    txtInvDisPer.Text = dbs.Tables("Inv_Tb").Rows(0)!Dis_Per
-                    txtIInvDisAmt.Text = dbs.Tables("Inv_Tb").Rows(0)!Dis_Amt
+                    ' These fields are assigned with ToString, so a null in the database shows
+                    ' as empty text.
+                    txtInvDisPer.Text = dbs.Tables("Inv_Tb").Rows(0)!Dis_Per.ToString
+                    txtIInvDisAmt.Text = dbs.Tables("Inv_Tb").Rows(0)!Dis_Amt.ToString
                     txtInvPkg.Text = dbs.Tables("Inv_Tb").Rows(0)!P_F_Charg.ToString
                     txtSub.Text = dbs.Tables("Inv_Tb").Rows(0)!Sub_Total.ToString
                     txtInvTaxNm1.Text = dbs.Tables("Inv_Tb").Rows(0)!ExiseNm.ToString
-                    txtInvTaxPer1.Text = dbs.Tables("Inv_Tb").Rows(0)!ExisePer
-                    txtInvTaxAmt1.Text = dbs.Tables("Inv_Tb").Rows(0)!ExiseAmt
+                    txtInvTaxPer1.Text = dbs.Tables("Inv_Tb").Rows(0)!ExisePer.ToString
+                    txtInvTaxAmt1.Text = dbs.Tables("Inv_Tb").Rows(0)!ExiseAmt.ToString
                     txtInvTaxNM3.Text = dbs.Tables("Inv_Tb").Rows(0)!EdCess.ToString
-                    txtInvTaxPer3.Text = dbs.Tables("Inv_Tb").Rows(0)!EdCessPer
-                    txtInvTaxAmt3.Text = dbs.Tables("Inv_Tb").Rows(0)!EdCessAmt
+                    txtInvTaxPer3.Text = dbs.Tables("Inv_Tb").Rows(0)!EdCessPer.ToString
+                    txtInvTaxAmt3.Text = dbs.Tables("Inv_Tb").Rows(0)!EdCessAmt.ToString
                     txtInvTaxNM2.Text = dbs.Tables("Inv_Tb").Rows(0)!Cess.ToString
-                    txtInvTaxPer2.Text = dbs.Tables("Inv_Tb").Rows(0)!CessPer
-                    txtInvTaxAmt2.Text = dbs.Tables("Inv_Tb").Rows(0)!CessAmt
-                    txtInvOth.Text = dbs.Tables("Inv_Tb").Rows(0)!Other_ChrNm
-                    txtInvOthAmt.Text = dbs.Tables("Inv_Tb").Rows(0)!Other_Amt
-                    txtInvGrdTot.Text = dbs.Tables("Inv_Tb").Rows(0)!Grd_Amt
+                    txtInvTaxPer2.Text = dbs.Tables("Inv_Tb").Rows(0)!CessPer.ToString
+                    txtInvTaxAmt2.Text = dbs.Tables("Inv_Tb").Rows(0)!CessAmt.ToString
+                    txtInvOth.Text = dbs.Tables("Inv_Tb").Rows(0)!Other_ChrNm.ToString
+                    txtInvOthAmt.Text = dbs.Tables("Inv_Tb").Rows(0)!Other_Amt.ToString
+                    txtInvGrdTot.Text = dbs.Tables("Inv_Tb").Rows(0)!Grd_Amt.ToString
                     txtNote.Text = dbs.Tables("Inv_Tb").Rows(0)!Bill_Note.ToString
                     txtCustm.Text = dbs.Tables("Inv_Tb").Rows(0)!Inv_Cust1.ToString
                     txtCustm2.Text = dbs.Tables("Inv_Tb").Rows(0)!Inv_Cust2.ToString
@@ -82,8 +82,8 @@ Partial Public Class frmDebitNote
                     Dim DispPrd As String = ""
                     Dim dbAdduot As New OleDbDataAdapter
                     Dim dbAdd As New DataSet
-                    ' DbAddrs is not reset for each row, so if a product lookup fails, that grid
-                    ' row shows the previous product's name.
+                    ' DbAddrs is reset when a product lookup fails, so that grid row shows an
+                    ' empty name.
                     Dim DbAddrs As String = ""
                     For ij As Integer = 0 To dbs.Tables("Inv_Oth_Details").Rows.Count - 1
                         stAdd = ""
@@ -105,12 +105,14 @@ Partial Public Class frmDebitNote
                             stAdd = stAdd & ", " & dbAdd.Tables(0).Rows(0)!Prod_Type.ToString
                             stAdd = stAdd & ", " & dbAdd.Tables(0).Rows(0)!Prod_Location.ToString
                             ' This clear keeps Tables(0).Rows(0) on the current product. A failed
-                            ' lookup skips it, so the next Fill adds to the old table.
+                            ' lookup clears the table in the Catch instead.
                             dbAdd.Tables.Clear()
                             dbAdd.Dispose()
                             dbAdduot.Dispose()
                         Catch ex As Exception
-
+                            DbAddrs = ""
+                            stAdd = ""
+                            dbAdd.Tables.Clear()
                         End Try
 
                         DispPrd = GetValuefromID("Unit_Name", "Unit_Dtls", "Unit_Id=" & dbs.Tables("Inv_Oth_Details").Rows(ij)!Unit_Id)
@@ -148,7 +150,7 @@ Partial Public Class frmDebitNote
                     ' until the close-before-open step.
                     con.Close()
                 Catch ex As Exception
-
+                    MsgBox(ex.Message)
                 End Try
             End If
         End If
@@ -185,10 +187,10 @@ Partial Public Class frmDebitNote
                 Catch ex As Exception
                     ' These bounds are the DateTimePicker limits, MinimumDateTime and
                     ' MaximumDateTime.
-                    dtpDateDt.MinDate = "01/01/1753"
-                    dtpDateDt.MaxDate = "31/12/9998"
-                    dtpOrdrDt.MinDate = "01/01/1753"
-                    dtpOrdrDt.MaxDate = "31/12/9998"
+                    dtpDateDt.MinDate = DateTimePicker.MinimumDateTime
+                    dtpDateDt.MaxDate = DateTimePicker.MaximumDateTime
+                    dtpOrdrDt.MinDate = DateTimePicker.MinimumDateTime
+                    dtpOrdrDt.MaxDate = DateTimePicker.MaximumDateTime
                 End Try
                 dbs.Tables("Invoice_tb").Rows.Clear()
                 ' Only products that appear on a goods receipt carrying this bill number are
