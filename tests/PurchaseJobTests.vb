@@ -195,9 +195,12 @@ Public Class PurchaseJobTests
         Ui.Run(Sub(ui)
                    Seed()
                    Ui.Exec("update Company_Details_tb set GRNRequire='False'")
+                   ' A customized caption.
+                   Ui.Exec("update GRN_AlignCumFormulaSetting_tb set GRN_CustomizedText='Goods :' where GRN_TextNm='txtPurTotAmt'")
                    Dim main = ui.Login()
                    Dim shown = ""
                    ui.Answer(Of frmGRNDetails)(Sub(f)
+                                                   Assert.Equal("Goods :", Find(f, "lblPurTotAmt").Text)
                                                    Supplier(f, "Steel Co")
                                                    AddLine(f, "Nut", "3")
                                                    shown = f.txtRndof.Text

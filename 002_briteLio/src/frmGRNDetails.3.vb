@@ -72,7 +72,7 @@ Partial Public Class frmGRNDetails
                 If dstGetInfo.Tables(0).Rows(intCnt)("GRN_CustomizedText").ToString = "" Then
                     strLbl = dstGetInfo.Tables(0).Rows(intCnt)("GRN_ColumnNm")
                 Else
-                    strLbl = dstGetInfo.Tables(0).Rows(intCnt)("GRN_ColumnNm")
+                    strLbl = dstGetInfo.Tables(0).Rows(intCnt)("GRN_CustomizedText")
                 End If
                 Dim chkBox As New CheckBox
                 ' A hidden check box is created only for rows with a real formula. It holds the
@@ -258,7 +258,7 @@ Partial Public Class frmGRNDetails
                 If strUpFlg <> "" Then
                     cmbCustNM.Enabled = False
                 End If
-                dtpDateDt.Value = Format(DateTime.Parse(dstInfo.Tables("GRN_Tb").Rows(0)("GRN_Date")), "dd/MM/yyyy")
+                dtpDateDt.Value = DateTime.Parse(dstInfo.Tables("GRN_Tb").Rows(0)("GRN_Date")).Date
                 splt = dstInfo.Tables("GRN_Tb").Rows(0)("c.Supplier_Id")
 
                 ' loadOthControls reads this value to choose its setting rows.
@@ -339,6 +339,9 @@ Partial Public Class frmGRNDetails
                     strDes = ""
                     strProdUnit = ""
                     strOrdOth = ""
+                    strProdName = ""
+                    strProdsize = ""
+                    dblDiff = 0.0
                     Try
                         dblGtyPurch = Val(GetValuefromID("sum(Qty)", "GRN_Oth_Details", "GRN_No<>'" & SqlLiteralText(strGRNNo) & "' and Prod_Id=" & Val(dstInfo.Tables("GRN_Oth_Details").Rows(var)("Prod_Id"))))
                         dblGtyPO = Val(GetValuefromID("sum(Qty)", "PO_Oth_Details", " Prod_Id=" & Val(dstInfo.Tables("GRN_Oth_Details").Rows(var)("Prod_Id")) & " and PO_No='" & SqlLiteralText(txtPO.Text) & "'"))
@@ -414,6 +417,7 @@ Partial Public Class frmGRNDetails
                 ' Parameters are cleared so the next use of the shared command starts without
                 ' leftovers.
                 If sqlselect IsNot Nothing Then sqlselect.Parameters.Clear()
+                MessageBox.Show(ex.Message)
             End Try
 
         End If
