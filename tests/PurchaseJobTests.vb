@@ -195,13 +195,16 @@ Public Class PurchaseJobTests
         Ui.Run(Sub(ui)
                    Seed()
                    Ui.Exec("update Company_Details_tb set GRNRequire='False'")
-                   ' A customized caption.
+                   ' A customized caption, and a supplier of Nuts only.
                    Ui.Exec("update GRN_AlignCumFormulaSetting_tb set GRN_CustomizedText='Goods :' where GRN_TextNm='txtPurTotAmt'")
+                   Ui.Exec("insert into Product_SupProvider_dtls (Prod_Id,Supplier_Id) values (2,1)")
                    Dim main = ui.Login()
                    Dim shown = ""
                    ui.Answer(Of frmGRNDetails)(Sub(f)
                                                    Assert.Equal("Goods :", Find(f, "lblPurTotAmt").Text)
                                                    Supplier(f, "Steel Co")
+                                                   Assert.Equal(1, DirectCast(Find(f, "txtParti"), ComboBox).Items.Count)
+                                                   Ui.Exec("delete from Product_SupProvider_dtls")
                                                    AddLine(f, "Nut", "3")
                                                    shown = f.txtRndof.Text
                                                    f.btnSave.PerformClick()

@@ -216,8 +216,9 @@ Partial Public Class frmGRNDetails
                 Else
                     strCustAddr = strCustAddr & "," & vbCrLf
                 End If
-                ' An empty or "0" Master_ID skips the city lookup. strSuppBState is not cleared
-                ' here, so it keeps whatever value it already held.
+                ' An empty or "0" Master_ID skips the city lookup. strSuppBState is cleared
+                ' first, so no state from an earlier supplier is kept.
+                strSuppBState = ""
                 If dsCo.Tables("Supplier_Details_tb").Rows(0).Item("Master_ID").ToString() = "" Or dsCo.Tables("Supplier_Details_tb").Rows(0).Item("Master_ID").ToString() = "0" Then
 
                 Else
@@ -225,10 +226,11 @@ Partial Public Class frmGRNDetails
                     oleCommSel.CommandText = "Select * from Master_City_info where Master_ID=" & dsCo.Tables("Supplier_Details_tb").Rows(0).Item("Master_ID").ToString()
                     oleAdapSel.SelectCommand = oleCommSel
                     oleAdapSel.Fill(dsSel, "MasterCity")
-                    ' Rows(0) requires a matching Master_City_info row. If none exists it throws,
-                    ' and the outer Catch ends the method.
-                    strSuppBState = dsSel.Tables("MasterCity").Rows(0).Item("Master_State").ToString()
-                    strCity = dsSel.Tables("MasterCity").Rows(0).Item("Master_City").ToString()
+                    ' Without a matching Master_City_info row the state and city stay empty.
+                    If dsSel.Tables("MasterCity").Rows.Count > 0 Then
+                        strSuppBState = dsSel.Tables("MasterCity").Rows(0).Item("Master_State").ToString()
+                        strCity = dsSel.Tables("MasterCity").Rows(0).Item("Master_City").ToString()
+                    End If
                     dsSel.Tables("MasterCity").Rows.Clear()
                 End If
 
@@ -251,9 +253,9 @@ Partial Public Class frmGRNDetails
                     strCustAddr = strCustAddr & "," & strSuppBState & "."
                 End If
 
-                ' The column text must convert to Boolean, for example "True" or "False". Any
-                ' other text throws.
-                filled = dsCo.Tables("Supplier_Details_tb").Rows(0).Item("Supplier_GSTApplicable").ToString()
+                ' The column text should convert to Boolean, for example "True" or "False". Any
+                ' other text leaves it False.
+                Boolean.TryParse(dsCo.Tables("Supplier_Details_tb").Rows(0).Item("Supplier_GSTApplicable").ToString(), filled)
                 txtAddr.Text = strCustAddr
                 txtAddr.Enabled = False
                 lblcustID.Text = dsCo.Tables("Supplier_Details_tb").Rows(i).Item("Supplier_ID").ToString()
@@ -263,6 +265,7 @@ Partial Public Class frmGRNDetails
                 lblcustID.Text = ""
                 txtAddr.Enabled = False
                 btnEdit.Visible = False
+                Exit Sub
             End If
             dsCo.Tables("Supplier_Details_tb").Rows.Clear()
             ' GST rates depend on the supplier's state, so a missing state or "NA" stops here and
@@ -334,9 +337,9 @@ Partial Public Class frmGRNDetails
                 End If
             Else
                 comboFill(txtParti, "Product_Name", "Product_Details_tb", " Prod_Id in(select Prod_Id from Product_SupProvider_dtls where Supplier_Id=" & lblcustID.Text & ")")
-                ' Count - 1 > 0 needs at least two products linked to the supplier. With zero or
-                ' one linked product, every product is listed instead.
-                If txtParti.Items.Count - 1 > 0 Then
+                ' Count > 0 needs at least one product linked to the supplier. With no linked
+                ' product, every product is listed instead.
+                If txtParti.Items.Count > 0 Then
                 Else
                     comboFill(txtParti, "Product_Name", "Product_Details_tb", "")
                 End If
