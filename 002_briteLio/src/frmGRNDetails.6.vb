@@ -64,7 +64,7 @@ Partial Public Class frmGRNDetails
 
                     'fill the controls from the ds now
                     cmbCustNM.Text = ds.Tables("PO_Tb").Rows(0).Item("Supplier_Name").ToString
-                    dtpDateDt.Value = Format(ds.Tables("PO_Tb").Rows(0).Item("PO_Date"), "dd/MM/yyyy")
+                    dtpDateDt.Value = CDate(ds.Tables("PO_Tb").Rows(0).Item("PO_Date"))
                     strRepId = ds.Tables("PO_Tb").Rows(0).Item("Supplier_Id")
                     strPORepID = ds.Tables("PO_Tb").Rows(0).Item("RepId")
 
@@ -73,27 +73,27 @@ Partial Public Class frmGRNDetails
                     txtOrdr.Text = ds.Tables("PO_Tb").Rows(0).Item("Req_No").ToString
                     dtpOrdrDt.Text = ds.Tables("PO_Tb").Rows(0).Item("Req_Date")
                     cmbDelType.Text = ds.Tables("PO_Tb").Rows(0).Item("DeliveryType").ToString
-                    ' These columns are assigned without ToString. A null in any of them raises an
-                    ' exception, and the remaining fields and both grids are then left unfilled.
-                    txtPurDisPer.Text = ds.Tables("PO_Tb").Rows(0).Item("Dis_Per")
+                    ' These columns are assigned through ToString, so a null in any of them shows
+                    ' as empty text.
+                    txtPurDisPer.Text = ds.Tables("PO_Tb").Rows(0).Item("Dis_Per").ToString
 
-                    txtIPurDisAmt.Text = ds.Tables("PO_Tb").Rows(0).Item("Dis_Amt")
+                    txtIPurDisAmt.Text = ds.Tables("PO_Tb").Rows(0).Item("Dis_Amt").ToString
                     txtPurPkg.Text = ds.Tables("PO_Tb").Rows(0).Item("P_F_Charg").ToString
                     txtSub.Text = ds.Tables("PO_Tb").Rows(0).Item("Sub_Total").ToString
                     txtPurTaxNm1.Text = ds.Tables("PO_Tb").Rows(0).Item("ExiseNm").ToString
-                    txtPurTaxPer1.Text = ds.Tables("PO_Tb").Rows(0).Item("ExisePer")
-                    txtPurTaxAmt1.Text = ds.Tables("PO_Tb").Rows(0).Item("ExiseAmt")
+                    txtPurTaxPer1.Text = ds.Tables("PO_Tb").Rows(0).Item("ExisePer").ToString
+                    txtPurTaxAmt1.Text = ds.Tables("PO_Tb").Rows(0).Item("ExiseAmt").ToString
                     txtPurTaxNM3.Text = ds.Tables("PO_Tb").Rows(0).Item("EdCess").ToString
-                    txtPurTaxPer3.Text = ds.Tables("PO_Tb").Rows(0).Item("EdCessPer")
-                    txtPurTaxAmt3.Text = ds.Tables("PO_Tb").Rows(0).Item("EdCessAmt")
+                    txtPurTaxPer3.Text = ds.Tables("PO_Tb").Rows(0).Item("EdCessPer").ToString
+                    txtPurTaxAmt3.Text = ds.Tables("PO_Tb").Rows(0).Item("EdCessAmt").ToString
 
                     txtPurTaxNM2.Text = ds.Tables("PO_Tb").Rows(0).Item("Cess").ToString
-                    txtPurTaxPer2.Text = ds.Tables("PO_Tb").Rows(0).Item("CessPer")
-                    txtPurTaxAmt2.Text = ds.Tables("PO_Tb").Rows(0).Item("CessAmt")
+                    txtPurTaxPer2.Text = ds.Tables("PO_Tb").Rows(0).Item("CessPer").ToString
+                    txtPurTaxAmt2.Text = ds.Tables("PO_Tb").Rows(0).Item("CessAmt").ToString
 
-                    txtPurOth.Text = ds.Tables("PO_Tb").Rows(0).Item("Other_ChrNm")
-                    txtPurOthAmt.Text = ds.Tables("PO_Tb").Rows(0).Item("Other_Amt")
-                    txtPurGrdTot.Text = ds.Tables("PO_Tb").Rows(0).Item("Grd_Amt")
+                    txtPurOth.Text = ds.Tables("PO_Tb").Rows(0).Item("Other_ChrNm").ToString
+                    txtPurOthAmt.Text = ds.Tables("PO_Tb").Rows(0).Item("Other_Amt").ToString
+                    txtPurGrdTot.Text = ds.Tables("PO_Tb").Rows(0).Item("Grd_Amt").ToString
 
                     txtNote.Text = ds.Tables("PO_Tb").Rows(0).Item("PO_Note").ToString
                     txtCustm.Text = ds.Tables("PO_Tb").Rows(0).Item("PO_Cust1").ToString
@@ -116,11 +116,12 @@ Partial Public Class frmGRNDetails
                     Dim ds1 As New DataSet
                     Dim Da1 As New OleDbDataAdapter
                     Dim strTemp As String
-                    ' strTemp is not reset per row. When a product lookup fails, the previous
-                    ' row's product name stays in the first column while the description is empty.
+                    ' strTemp is reset per row. When a product lookup fails, the first column and
+                    ' the description are both left empty.
                     strTemp = ""
 
                     For i = 0 To ds.Tables("PO_Oth_Details").Rows.Count - 1
+                        strTemp = ""
                         strProdNm = ""
                         UnitName = ""
 
