@@ -57,6 +57,7 @@ Partial Public Class frmInvoiceDtls
             Dim strAddss1 As String = ""
             Dim strAddss2 As String = ""
             Dim strAddss3 As String = ""
+            strCustBState = ""
             Dim cityCmd As OleDb.OleDbCommand = New OleDb.OleDbCommand
             Dim adp1 As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter
             Dim ds As DataSet = New DataSet
@@ -242,7 +243,7 @@ Partial Public Class frmInvoiceDtls
                 Me.btnEdit.Visible = False
             End If
             ds2.Tables("Customer_Details_tb").Rows.Clear()
-            If strCustBState = "" Or strCustBState = "NA" Then
+            If lblcustID.Text <> "" And (strCustBState = "" Or strCustBState = "NA") Then
                 frmMessgage.strMsgType = "Info"
                 frmMessgage.strMsgButton = "Diff"
                 frmMessgage.btnClose.Visible = False
@@ -282,6 +283,7 @@ Partial Public Class frmInvoiceDtls
             txtParti.AutoCompleteMode = AutoCompleteMode.SuggestAppend
             txtParti.AutoCompleteSource = AutoCompleteSource.ListItems
         Catch ex As Exception
+            MsgBox(ex.Message)
             Exit Sub
         End Try
     End Sub
