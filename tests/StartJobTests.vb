@@ -182,6 +182,7 @@ Public Class StartJobTests
                        Dim copy = Directory.GetFiles(Path.Combine(dir, "AutoBackUP")).Single()
                        Assert.EndsWith(",MasterbriteLioBackUP.mdb", copy)
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from UserLog_BackUp_dtls")))
+                       Assert.Equal(copy, CStr(Ui.Value("select BackupPath from UserLog_BackUp_dtls")).Replace("\", "/"))
                    Finally
                        Directory.Delete(dir, True)
                    End Try

@@ -340,6 +340,7 @@ Partial Public Class frmNewMain
         lblfullDAte.Text = dttime.AddDays(-1)
         lblDate.Text = dttime.AddDays(-1).Day
         lblDay.Text = Format(DateTime.Parse(lblfullDAte.Text), "dddd")
+        lblYear.Text = Format(DateTime.Parse(lblfullDAte.Text), "yyyy")
 
     End Sub
 
@@ -350,6 +351,7 @@ Partial Public Class frmNewMain
         lblfullDAte.Text = dttime.AddDays(1)
         lblDate.Text = dttime.AddDays(1).Day
         lblDay.Text = Format(DateTime.Parse(lblfullDAte.Text), "dddd")
+        lblYear.Text = Format(DateTime.Parse(lblfullDAte.Text), "yyyy")
 
 
     End Sub
@@ -492,6 +494,7 @@ Partial Public Class frmNewMain
                 strBackDay = ""
                 strBackPT = ""
             End If
+            dr1.Close()
         Catch ex As Exception
 
         End Try
@@ -520,12 +523,14 @@ Partial Public Class frmNewMain
                 End If
 
             Loop
+            dr.Close()
         Catch ex As Exception
 
         End Try
         ' Nothing in this method sets iCountTotBack back to zero, so once it is 1, every later
         ' tick returns here without checking the schedule again.
         If iCountTotBack > 0 Then
+            con.Close()
             Exit Sub
         End If
 
@@ -548,6 +553,7 @@ Partial Public Class frmNewMain
             End If
 
         End If
+        con.Close()
     End Sub
 
 
@@ -566,7 +572,7 @@ Partial Public Class frmNewMain
                 ' The log row is written before the file copy, so the day already counts as backed
                 ' up if the copy then fails. Any insert error is swallowed and the copy still
                 ' runs.
-                cmd.CommandText = "Insert into UserLog_BackUp_dtls(BackUpDate,BackUpTime,BackupPath) values('" & Format(Date.Today, "MM-dd-yyyy") & "','" & TimeOfDay & "','" & strDrive + "techEInvent\" + strMonthBKUP & "," & strDateBKUP & strYearBKUP & ",Backup.mdb" & "')"
+                cmd.CommandText = "Insert into UserLog_BackUp_dtls(BackUpDate,BackUpTime,BackupPath) values('" & Format(Date.Today, "MM-dd-yyyy") & "','" & TimeOfDay & "','" & strBackPT & "AutoBackUP\" & strMonthBKUP & "," & strDateBKUP & strYearBKUP & ",MasterbriteLioBackUP.mdb" & "')"
                 cmd.ExecuteNonQuery()
 
             Catch ex As Exception
@@ -600,7 +606,13 @@ Partial Public Class frmNewMain
             End If
 
         Catch ex As Exception
-
+            frmMessgage.strMsgType = "Warning"
+            frmMessgage.strMsgButton = "Diff"
+            frmMessgage.btnClose.Visible = False
+            frmMessgage.btnOk.Visible = True
+            frmMessgage.btnOk.Text = "Ok"
+            frmMessgage.lblMessage.Text = "Auto backup could not be completed."
+            frmMessgage.ShowDialog(Me)
         End Try
     End Sub
 #End Region
