@@ -240,14 +240,15 @@ Partial Class frmNewMain
         'AddNewCustToolStripMenuItem
         '
         Me.AddNewCustToolStripMenuItem.Name = "AddNewCustToolStripMenuItem"
-        Me.AddNewCustToolStripMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F7
+        Me.AddNewCustToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
         Me.AddNewCustToolStripMenuItem.Size = New System.Drawing.Size(198, 22)
         Me.AddNewCustToolStripMenuItem.Text = "Add New"
         '
         'CustomerLilstToolStripMenuItem
         '
         Me.CustomerLilstToolStripMenuItem.Name = "CustomerLilstToolStripMenuItem"
-        Me.CustomerLilstToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Shift Or System.Windows.Forms.Keys.F7), System.Windows.Forms.Keys)
+        Me.CustomerLilstToolStripMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.Shift) _
+                    Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
         Me.CustomerLilstToolStripMenuItem.Size = New System.Drawing.Size(198, 22)
         Me.CustomerLilstToolStripMenuItem.Text = "Customer List"
         '
@@ -261,14 +262,15 @@ Partial Class frmNewMain
         'AddNewSupToolStripMenuItem
         '
         Me.AddNewSupToolStripMenuItem.Name = "AddNewSupToolStripMenuItem"
-        Me.AddNewSupToolStripMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F8
+        Me.AddNewSupToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
         Me.AddNewSupToolStripMenuItem.Size = New System.Drawing.Size(189, 22)
         Me.AddNewSupToolStripMenuItem.Text = "Add New"
         '
         'SupplierListToolStripMenuItem
         '
         Me.SupplierListToolStripMenuItem.Name = "SupplierListToolStripMenuItem"
-        Me.SupplierListToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Shift Or System.Windows.Forms.Keys.F8), System.Windows.Forms.Keys)
+        Me.SupplierListToolStripMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.Shift) _
+                    Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
         Me.SupplierListToolStripMenuItem.Size = New System.Drawing.Size(189, 22)
         Me.SupplierListToolStripMenuItem.Text = "Supplier List"
         '
