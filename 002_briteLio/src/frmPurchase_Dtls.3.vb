@@ -106,7 +106,11 @@ Partial Public Class frmPurchase_Dtls
                             da.Dispose()
 
                         Catch ex As Exception
-
+                            frmMessgage.lblMessage.Text = ex.Message
+                            frmMessgage.ShowDialog(Me)
+                            Exit Sub
+                        Finally
+                            con.Close()
                         End Try
                         If Val(txtQty.Text) <= 0 Then
                             frmMessgage.lblMessage.Text = "Please Enter Valid Qty"
@@ -211,6 +215,7 @@ Partial Public Class frmPurchase_Dtls
         Try
             For i As Integer = 0 To flwCotrl.Controls.Count - 1
                 If flwCotrl.Controls(i).GetType.ToString.Contains("Label") Then
+                    Try
                     Dim str As String = flwCotrl.Controls.Item(i).Text.ToString()
                     Dim strArr As String() = str.Split("="c)
                     Dim strArr1 As String()
@@ -243,6 +248,8 @@ Partial Public Class frmPurchase_Dtls
                         End If
                     Next
                     flwCotrl.Controls.Item(strStr).Text = Format(Val(solution), "0.00")
+                    Catch ex As Exception
+                    End Try
                 End If
             Next
         Catch ex As Exception
