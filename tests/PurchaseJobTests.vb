@@ -74,11 +74,23 @@ Public Class PurchaseJobTests
     Public Sub P1_OrderIsNumberedSavedAndEditedFromTheList()
         Ui.Run(Sub(ui)
                    Seed()
+                   ' The supplier supplies Bolts only: the product list holds just that one.
+                   Ui.Exec("insert into Product_SupProvider_dtls (Prod_Id,Supplier_Id) values (1,1)")
                    Dim main = ui.Login()
                    ui.Answer(Of frmPurchase_Dtls)(Sub(f)
                                                       Assert.Equal("1", f.txtPO.Text)
                                                       Supplier(f, "Steel Co")
                                                       Assert.StartsWith("Road 1,", f.txtAddr.Text)
+                                                      Assert.Equal(1, DirectCast(Find(f, "txtParti"), ComboBox).Items.Count)
+                                                      Ui.Exec("delete from Product_SupProvider_dtls")
+                                                      ' A name not yet on the list keeps the order open.
+                                                      Dim cmb = DirectCast(Find(f, "cmbCustNM"), ComboBox)
+                                                      cmb.SelectedIndex = -1
+                                                      cmb.Text = "New Co"
+                                                      GetType(ComboBox).GetMethod("OnSelectedIndexChanged", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(cmb, {EventArgs.Empty})
+                                                      Assert.Equal("", f.lblcustID.Text)
+                                                      Assert.DoesNotContain("Please Enter GST State Of New Co", ui.Messages)
+                                                      cmb.SelectedIndex = cmb.Items.IndexOf("Steel Co")
                                                       AddLine(f, "Bolt", "10")
                                                       f.btnSave.PerformClick()
                                                   End Sub)

@@ -64,6 +64,12 @@ Partial Public Class frmPurchase_Dtls
 
         Else
             Try
+                lblcustID.Text = ""
+                txtAddr.Text = ""
+                strSuppBState = ""
+                txtPurTaxPer1.Text = "0"
+                txtPurTaxPer2.Text = "0"
+                txtPurTaxPer3.Text = "0"
                 Dim strCustAdd As String = ""
                 Dim IGStCust As Boolean = False
                 Dim strCustAdd1 As String = ""
@@ -138,8 +144,7 @@ Partial Public Class frmPurchase_Dtls
                     End If
 
                     ' A Master_ID of "" or "0" skips the city lookup. strSuppBState is a form
-                    ' field and is not reset here, so it then keeps the state from the previous
-                    ' lookup.
+                    ' field and is reset at the start of the lookup, so it then stays empty.
                     If ds1.Tables("Supplier_Details_tb").Rows(0)("Master_ID").ToString() = "" Or ds1.Tables("Supplier_Details_tb").Rows(0)("Master_ID").ToString() = "0" Then
                     Else
                         sqlcmd.Connection = con
@@ -187,13 +192,13 @@ Partial Public Class frmPurchase_Dtls
                     lblcustID.Text = ""
                     txtAddr.Enabled = False
                     btnEdit.Visible = False
+                    Exit Try
                 End If
                 ds1.Tables("Supplier_Details_tb").Rows.Clear()
 
                 comboFill(Me.txtParti, "Product_Name", "Product_Details_tb", " Prod_Id in(select Prod_Id from Product_SupProvider_dtls where Supplier_Id=" & lblcustID.Text & ")")
-                ' Count - 1 > 0 holds only for two or more items. A supplier with zero or one
-                ' linked product gets the full product list instead.
-                If txtParti.Items.Count - 1 > 0 Then
+                ' A supplier with no linked product gets the full product list instead.
+                If txtParti.Items.Count > 0 Then
                 Else
                     comboFill(Me.txtParti, "Product_Name", "Product_Details_tb", "")
                 End If
@@ -329,44 +334,44 @@ Partial Public Class frmPurchase_Dtls
     ''' fill tax 3 and columns 16–18 fill tax 2. Columns 32–34 are not read.
     ''' </summary>
     Private Sub dgvInvoicePrevious_CellMouseDoubleClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgvPurOrd.CellMouseDoubleClick
-        ' A header double-click (RowIndex -1) or an empty cell throws here. Fields already copied
-        ' keep their new values, and the rest keep their old ones.
+        ' A header double-click (RowIndex -1) is ignored, and an empty cell loads as "".
+        If e.RowIndex < 0 Then Exit Sub
         Try
             iCurRow = e.RowIndex
-            txtParti.Text = dgvPurOrd.Item(0, iCurRow).Value.ToString
-            txtSubHead.Text = dgvPurOrd.Item(1, iCurRow).Value.ToString
-            txtQty.Text = dgvPurOrd.Item(2, iCurRow).Value.ToString
-            cmbUnit.Text = dgvPurOrd.Item(3, iCurRow).Value.ToString
-            txtPer.Text = dgvPurOrd.Item(4, iCurRow).Value.ToString
-            txtRate.Text = dgvPurOrd.Item(5, iCurRow).Value.ToString
-            txtDisPer.Text = dgvPurOrd.Item(6, iCurRow).Value.ToString
-            txtDisAmt.Text = dgvPurOrd.Item(7, iCurRow).Value.ToString
-            txtPkg.Text = dgvPurOrd.Item(8, iCurRow).Value.ToString
-            txtAssVal.Text = dgvPurOrd.Item(9, iCurRow).Value.ToString
-            txtTaxNM1.Text = dgvPurOrd.Item(10, iCurRow).Value.ToString
-            txtTaxPer1.Text = dgvPurOrd.Item(11, iCurRow).Value.ToString
-            txtTaxAmt1.Text = dgvPurOrd.Item(12, iCurRow).Value.ToString
-            txtTaxNM3.Text = dgvPurOrd.Item(13, iCurRow).Value.ToString
-            txtTaxPer3.Text = dgvPurOrd.Item(14, iCurRow).Value.ToString
-            txtTaxAmt3.Text = dgvPurOrd.Item(15, iCurRow).Value.ToString
-            txtTaxNM2.Text = dgvPurOrd.Item(16, iCurRow).Value.ToString
-            txtTaxPer2.Text = dgvPurOrd.Item(17, iCurRow).Value.ToString
-            txtTaxAmt2.Text = dgvPurOrd.Item(18, iCurRow).Value.ToString
-            txtOth.Text = dgvPurOrd.Item(19, iCurRow).Value.ToString
-            txtOthAmt.Text = dgvPurOrd.Item(20, iCurRow).Value.ToString
-            txtGrdTot.Text = dgvPurOrd.Item(21, iCurRow).Value.ToString
-            txtWdth.Text = dgvPurOrd.Item(22, iCurRow).Value.ToString
-            txtHgt.Text = dgvPurOrd.Item(23, iCurRow).Value.ToString
-            txtDpth.Text = dgvPurOrd.Item(24, iCurRow).Value.ToString
-            txtLen.Text = dgvPurOrd.Item(25, iCurRow).Value.ToString
-            txtCol1.Text = dgvPurOrd.Item(26, iCurRow).Value.ToString
-            txtCol2.Text = dgvPurOrd.Item(27, iCurRow).Value.ToString
-            txtCol3.Text = dgvPurOrd.Item(28, iCurRow).Value.ToString
-            txtCol4.Text = dgvPurOrd.Item(29, iCurRow).Value.ToString
-            txtCol5.Text = dgvPurOrd.Item(30, iCurRow).Value.ToString
-            txtUnitId.Text = dgvPurOrd.Item(31, iCurRow).Value.ToString
-            txtProdID.Text = dgvPurOrd.Item(35, iCurRow).Value.ToString
-            cmbSize.Text = dgvPurOrd.Item(36, iCurRow).Value.ToString
+            txtParti.Text = Convert.ToString(dgvPurOrd.Item(0, iCurRow).Value)
+            txtSubHead.Text = Convert.ToString(dgvPurOrd.Item(1, iCurRow).Value)
+            txtQty.Text = Convert.ToString(dgvPurOrd.Item(2, iCurRow).Value)
+            cmbUnit.Text = Convert.ToString(dgvPurOrd.Item(3, iCurRow).Value)
+            txtPer.Text = Convert.ToString(dgvPurOrd.Item(4, iCurRow).Value)
+            txtRate.Text = Convert.ToString(dgvPurOrd.Item(5, iCurRow).Value)
+            txtDisPer.Text = Convert.ToString(dgvPurOrd.Item(6, iCurRow).Value)
+            txtDisAmt.Text = Convert.ToString(dgvPurOrd.Item(7, iCurRow).Value)
+            txtPkg.Text = Convert.ToString(dgvPurOrd.Item(8, iCurRow).Value)
+            txtAssVal.Text = Convert.ToString(dgvPurOrd.Item(9, iCurRow).Value)
+            txtTaxNM1.Text = Convert.ToString(dgvPurOrd.Item(10, iCurRow).Value)
+            txtTaxPer1.Text = Convert.ToString(dgvPurOrd.Item(11, iCurRow).Value)
+            txtTaxAmt1.Text = Convert.ToString(dgvPurOrd.Item(12, iCurRow).Value)
+            txtTaxNM3.Text = Convert.ToString(dgvPurOrd.Item(13, iCurRow).Value)
+            txtTaxPer3.Text = Convert.ToString(dgvPurOrd.Item(14, iCurRow).Value)
+            txtTaxAmt3.Text = Convert.ToString(dgvPurOrd.Item(15, iCurRow).Value)
+            txtTaxNM2.Text = Convert.ToString(dgvPurOrd.Item(16, iCurRow).Value)
+            txtTaxPer2.Text = Convert.ToString(dgvPurOrd.Item(17, iCurRow).Value)
+            txtTaxAmt2.Text = Convert.ToString(dgvPurOrd.Item(18, iCurRow).Value)
+            txtOth.Text = Convert.ToString(dgvPurOrd.Item(19, iCurRow).Value)
+            txtOthAmt.Text = Convert.ToString(dgvPurOrd.Item(20, iCurRow).Value)
+            txtGrdTot.Text = Convert.ToString(dgvPurOrd.Item(21, iCurRow).Value)
+            txtWdth.Text = Convert.ToString(dgvPurOrd.Item(22, iCurRow).Value)
+            txtHgt.Text = Convert.ToString(dgvPurOrd.Item(23, iCurRow).Value)
+            txtDpth.Text = Convert.ToString(dgvPurOrd.Item(24, iCurRow).Value)
+            txtLen.Text = Convert.ToString(dgvPurOrd.Item(25, iCurRow).Value)
+            txtCol1.Text = Convert.ToString(dgvPurOrd.Item(26, iCurRow).Value)
+            txtCol2.Text = Convert.ToString(dgvPurOrd.Item(27, iCurRow).Value)
+            txtCol3.Text = Convert.ToString(dgvPurOrd.Item(28, iCurRow).Value)
+            txtCol4.Text = Convert.ToString(dgvPurOrd.Item(29, iCurRow).Value)
+            txtCol5.Text = Convert.ToString(dgvPurOrd.Item(30, iCurRow).Value)
+            txtUnitId.Text = Convert.ToString(dgvPurOrd.Item(31, iCurRow).Value)
+            txtProdID.Text = Convert.ToString(dgvPurOrd.Item(35, iCurRow).Value)
+            cmbSize.Text = Convert.ToString(dgvPurOrd.Item(36, iCurRow).Value)
         Catch ex As Exception
         End Try
     End Sub
