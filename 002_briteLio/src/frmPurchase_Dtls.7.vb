@@ -5,7 +5,7 @@ Partial Public Class frmPurchase_Dtls
 
     ''' <summary>
     ''' Loads the chosen revised order into the header fields, the line-item grid and the job-detail
-    ''' grid. Any error outside the per-product lookup stops the load without a message.
+    ''' grid. Any error outside the per-product lookup stops the load and shows its message.
     ''' </summary>
     Private Sub txtRevPO_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRevPO.SelectedIndexChanged
         ' The grids are cleared before any check. An unknown order number leaves them empty, while
@@ -24,9 +24,8 @@ Partial Public Class frmPurchase_Dtls
                     Newds = New DataSet
                     Dim sqlCmd1 As OleDbCommand
                     sqlCmd1 = New OleDbCommand
-                    ' A load that failed midway skips the Close at the end and leaves the
-                    ' connection open. Closing first keeps Open from throwing on an already open
-                    ' connection.
+                    ' The connection may have been left open elsewhere. Closing first keeps Open
+                    ' from throwing on an already open connection.
                     If con.State <> ConnectionState.Closed Then
                         con.Close()
                     End If
@@ -42,7 +41,7 @@ Partial Public Class frmPurchase_Dtls
                     ' Rows(0) assumes the order exists for this year with a matching supplier.
                     ' With no row the outer Catch ends the whole load, and the grids stay empty.
                     cmbCustNM.Text = Newds.Tables("PO_Tb").Rows(0).Item("Supplier_Name").ToString
-                    dtpDateDt.Value = Format(Newds.Tables("PO_Tb").Rows(0).Item("PO_Date"), "dd/MM/yyyy")
+                    dtpDateDt.Value = CDate(Newds.Tables("PO_Tb").Rows(0).Item("PO_Date"))
                     strId = Newds.Tables("PO_Tb").Rows(0).Item("Supplier_Id")
                     strPORepID = Newds.Tables("PO_Tb").Rows(0).Item("RepId")
                     txtPurTotAmt.Text = Newds.Tables("PO_Tb").Rows(0).Item("PO_Tot_Amt").ToString
@@ -94,6 +93,7 @@ Partial Public Class frmPurchase_Dtls
                     For z = 0 To Newds.Tables("PO_Oth_Details").Rows.Count - 1
                         StrRawPro = ""
                         StrUnit = ""
+                        strPROdid = ""
                         ' A failed product lookup is caught here, so the remaining lines still
                         ' load. That line's description is left blank.
                         Try
@@ -180,7 +180,9 @@ Partial Public Class frmPurchase_Dtls
                     sqldata.Dispose()
                     con.Close()
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message)
+                Finally
+                    con.Close()
                 End Try
             End If
         End If
