@@ -162,6 +162,10 @@ Partial Public Class frmReportWizard
             con.Close()
         Catch ex As Exception
 
+        Finally
+            dt.Dispose()
+            da.Dispose()
+            con.Close()
         End Try
     End Sub
 End Class
