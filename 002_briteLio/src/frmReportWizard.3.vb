@@ -125,8 +125,8 @@ Partial Public Class frmReportWizard
 
     ''' <summary>
     ''' Returns the Prod_Id values of the checked products as a comma-separated list. The result is
-    ''' "" when nothing is checked or no product name matches. If an exception occurs it is
-    ''' swallowed, and the ids collected so far are returned.
+    ''' "" when nothing is checked or no product name matches. If an exception occurs the error
+    ''' is shown, the connection is closed and "" is returned.
     ''' </summary>
     Private Function getProdId()
 
@@ -179,7 +179,9 @@ Partial Public Class frmReportWizard
             dtAdapter.Dispose()
             con.Close()
         Catch ex As Exception
-
+            If con.State <> ConnectionState.Closed Then con.Close()
+            strProdId = ""
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
         Return strProdId
 
