@@ -112,6 +112,10 @@ Partial Public Class frmSettings
                 Next
             End If
         Catch ex As Exception
+            ' Filling the user list at load runs this with no user found; that query failing is no fault to report.
+            If Not Validation.isBlank(strEmpID) Then MsgBox(ex.Message)
+        Finally
+            If odr IsNot Nothing AndAlso Not odr.IsClosed Then odr.Close()
         End Try
     End Sub
     ''' <summary>
@@ -143,6 +147,7 @@ Partial Public Class frmSettings
         End Try
         dssu.Clear()
         dasu.Dispose()
+        cnsub.Dispose()
     End Function
 #End Region
     Private Sub btnUserRightSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUserRightSave.Click
