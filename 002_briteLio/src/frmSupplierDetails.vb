@@ -193,6 +193,11 @@ Partial Public Class frmSupplierDetails
                 con.Close()
             Catch ex As Exception
                 writeinLog("Error in Retriving Supplier Data - " & ex.Message())
+            Finally
+                adp.Dispose()
+                ds.Dispose()
+                sqlAdp.Dispose()
+                con.Close()
             End Try
         End If
     End Sub
