@@ -33,6 +33,8 @@ Module mdlCheckAvailibility
             con.Close()
         Catch ex As Exception
            
+        Finally
+            con.Close()
         End Try
     End Function
     Public Function isNothingPresent(ByVal coloName As String, ByVal tablName As String, ByVal condCol As String, ByVal match As String) As Boolean
@@ -57,6 +59,9 @@ Module mdlCheckAvailibility
                 Exit Function
             End If
         Catch ex As Exception
+            Throw
+        Finally
+            con.Close()
         End Try
     End Function
     Public Function isValuePresent(ByVal coloName As String, ByVal tablName As String, ByVal condCol As String, ByVal match As String) As Boolean
@@ -83,11 +88,13 @@ Module mdlCheckAvailibility
 
             End If
         Catch ex As Exception
+            Throw
+        Finally
+            con.Close()
         End Try
-        con.Close()
     End Function
     Friend Function getUniqueNo() As String
-        getUniqueNo = Format(Date.Now, "ddMMyyhhmmss")
+        getUniqueNo = Format(Date.Now, "ddMMyyHHmmss")
     End Function
     Public Function getRcptNo(ByVal str As String) As String
         Dim arr() As String
