@@ -367,7 +367,7 @@ Module mdlConnect
     Function connection()
 
         Dim cn As New OleDbConnection(constrTemp)
-        Dim rd As OleDbDataReader
+        Dim rd As OleDbDataReader = Nothing
         Dim cmd As New OleDbCommand
         Try
 
@@ -385,6 +385,9 @@ Module mdlConnect
 
         Catch ex As Exception
             connection = constrTemp
+        Finally
+            If rd IsNot Nothing Then rd.Close()
+            cn.Close()
         End Try
 
     End Function
