@@ -28,6 +28,8 @@ Module mdlDelete
             End If
 
         Catch ex As Exception
+        Finally
+            con.Dispose()
         End Try
     End Function
 
