@@ -16,10 +16,12 @@ Module mdlEmail
         strPass = strSMTPPass
         strSMTPNm = strSMTP ' Default SMTP name
 
+        Dim msgMail As MailMessage = Nothing
+        Dim smtp As SmtpClient = Nothing
         Try
             Dim a As Attachment = Nothing
             'Define the MailMessage object.
-            Dim msgMail As New MailMessage()
+            msgMail = New MailMessage()
             msgMail.IsBodyHtml = True
             'Define the from address. We will static here. 
 
@@ -48,7 +50,7 @@ Module mdlEmail
             msgMail.Attachments.Add(a)
 
             'Define the SmtpClient.
-            Dim smtp As New SmtpClient(strSMTPNm)
+            smtp = New SmtpClient(strSMTPNm)
             smtp.Port = strPortNo
             smtp.EnableSsl = True
             smtp.Credentials = (New System.Net.NetworkCredential(strEmailFrom, strPass))
@@ -71,6 +73,9 @@ Module mdlEmail
 
             End With
 
+        Finally
+            If smtp IsNot Nothing Then smtp.Dispose()
+            If msgMail IsNot Nothing Then msgMail.Dispose()
         End Try
 
     End Function
@@ -94,7 +99,7 @@ Module mdlEmail
             sendFile(pdfFileNm & " Copy", Application.StartupPath & "\\" & pdfFileNm & ".pdf")
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub
