@@ -16,6 +16,9 @@ Module mdlInsertData
 
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            cmd.Dispose()
+            con.Close()
         End Try
     End Sub
 
