@@ -74,7 +74,7 @@ Public Class rptChallans
     ''' <summary>
     ''' Loads the layout settings for strChlRepID from Report_Details and creates the report class
     ''' named by Crystal_Name. With no row, or a name outside the four below, rpt keeps its previous
-    ''' value (Nothing on the first call). Any error here is swallowed.
+    ''' value (Nothing on the first call). Any error here is shown in a message box.
     ''' </summary>
     Private Sub reportNm()
         Dim cmd As New OleDbCommand
@@ -126,7 +126,7 @@ Public Class rptChallans
                     rpt = New cryChallanSingleLLBIAmt
             End Select
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -162,10 +162,9 @@ Public Class rptChallans
         ' only its data and texts are rebuilt.
         reportNm()
         ' In PrintFire mode each pass rebuilds the data and prints one copy, and the loop ends at
-        ' the Exit Sub once inti reaches the count. With "2#Original,Triplicate" the passes print
-        ' with strChlCopyText1 and then strChlCopyText3. A third pass builds the data again and
-        ' leaves without printing. In every other mode the Exit While at the end stops after one
-        ' pass.
+        ' the Exit While once inti reaches the count. With "2#Original,Triplicate" the passes print
+        ' with strChlCopyText1 and then strChlCopyText3. In every other mode the Exit While at the
+        ' end stops after one pass.
         While (1)
             If strPrintVal = "" Then
             Else
@@ -241,6 +240,7 @@ Public Class rptChallans
             ' Integer.MaxValue bytes raises OverflowException.
             Dim imgBkImage(fsData.Length + 1) As Byte
             imgBkImage = brData.ReadBytes(fsData.Length)
+            brData.Close()
             Dim fsDataADImage1 As IO.FileStream
             Try
                 fsDataADImage1 = New _
@@ -254,6 +254,7 @@ Public Class rptChallans
             Dim brDataADImage1 As New IO.BinaryReader(fsDataADImage1)
             Dim imgBkADImage1(fsDataADImage1.Length + 1) As Byte
             imgBkADImage1 = brDataADImage1.ReadBytes(fsDataADImage1.Length)
+            brDataADImage1.Close()
             Dim fsDataADImage2 As IO.FileStream
             Try
                 fsDataADImage2 = New _
@@ -267,6 +268,7 @@ Public Class rptChallans
             Dim brDataADImage2 As New IO.BinaryReader(fsDataADImage2)
             Dim imgBkADImage2(fsDataADImage2.Length + 1) As Byte
             imgBkADImage2 = brDataADImage2.ReadBytes(fsDataADImage2.Length)
+            brDataADImage2.Close()
             Dim fsDataADImage3 As IO.FileStream
             Try
                 fsDataADImage3 = New _
@@ -280,6 +282,7 @@ Public Class rptChallans
             Dim brDataADImage3 As New IO.BinaryReader(fsDataADImage3)
             Dim imgBkADImage3(fsDataADImage3.Length + 1) As Byte
             imgBkADImage3 = brDataADImage3.ReadBytes(fsDataADImage3.Length)
+            brDataADImage3.Close()
             Dim fsDataADImage4 As IO.FileStream
             Try
                 fsDataADImage4 = New _
@@ -293,6 +296,7 @@ Public Class rptChallans
             Dim brDataADImage4 As New IO.BinaryReader(fsDataADImage4)
             Dim imgBkADImage4(fsDataADImage4.Length + 1) As Byte
             imgBkADImage4 = brDataADImage4.ReadBytes(fsDataADImage4.Length)
+            brDataADImage4.Close()
             Dim fsDataOth As IO.FileStream
             Try
                 fsDataOth = New _
@@ -306,6 +310,7 @@ Public Class rptChallans
             Dim brDataOth As New IO.BinaryReader(fsDataOth)
             Dim imgBkOth(fsDataOth.Length + 1) As Byte
             imgBkOth = brDataOth.ReadBytes(fsDataOth.Length)
+            brDataOth.Close()
 
             Dim strHSBC As String = "" 'Challan - Other Details product HSN/CODE
             Dim strProdSize As String = "" 'Challan - Other Details Product Label - 22 'Product Size Dimension 1 
@@ -506,14 +511,15 @@ Public Class rptChallans
                     rowData.Item("ADImage4") = imgBkADImage2
                     rowData.Item("picCompDetails") = imgBkOth
                     ' Every item becomes exactly one row, but the last one is added only after the
-                    ' loop. Earlier rows get ADImage and ADImage2 after being added, which still
+                    ' loop. Earlier rows get ADImage and ADImage2 (images three and four, as in the
+                    ' other reports) after being added, which still
                     ' changes the row now held in the table.
                     If intRow = LLIntLtp Then
                     Else
                         challanDataTable.Rows.Add(rowData)
                     End If
-                    rowData.Item("ADImage") = imgBkADImage1
-                    rowData.Item("ADImage2") = imgBkADImage2
+                    rowData.Item("ADImage") = imgBkADImage3
+                    rowData.Item("ADImage2") = imgBkADImage4
                     intRow = intRow + 1
                 End While
                 dtSetLL.Tables("Chal_Othdtls").Rows.Clear()
@@ -1003,15 +1009,15 @@ Public Class rptChallans
                             Dim txt_Copy As TextObject = rpt.ReportDefinition.ReportObjects("txt_Copy")
                             txt_Copy.Text = strPrintCopy
                         End If
-                        ' Leaving here skips the page-label update and the hiding of
-                        ' frmChallanList.picLoading below.
+                        ' Leaving here skips the page-label update below.
                         If inti = Val(strSubDetail(0)) Then
-                            Exit Sub
+                            Exit While
                         End If
                         rpt.PrintOptions.PrinterName = strPrnt
                         ' One copy, collated; 0 and 0 for the page range print all pages.
                         rpt.PrintToPrinter(1, True, 0, 0)
                         inti = inti + 1
+                        If inti = Val(strSubDetail(0)) Then Exit While
                         Continue While
                     Else
                         ' Every other mode, including PrintFireWithNoAsk and the first build from
@@ -1059,10 +1065,12 @@ Public Class rptChallans
                 End If
             Catch ex As Exception
                 MsgBox(ex.Message)
+            Finally
+                con.Close()
             End Try
             Exit While
         End While
-        ' Reached after every pass except the two Exit Sub paths.
+        ' Reached after every pass except the Exit Sub path.
         frmChallanList.picLoading.Visible = False
     End Sub
 
@@ -1071,6 +1079,9 @@ Public Class rptChallans
     ''' </summary>
     Private Sub picClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picClose.Click, Button1.Click
         Me.Close()
+    End Sub
+    Private Sub rptChallans_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        con.Close()
     End Sub
     Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
         CrystalReportViewer2.ExportReport()
