@@ -107,6 +107,7 @@ Partial Public Class rptCreditNote
 
 
         Catch myerror As Exception
+            MsgBox(myerror.Message, MsgBoxStyle.Critical, "Credit Note")
         End Try
         ' These copy and prefix options are set even when the query above failed.
         strCopy1 = strPOCopyText1
