@@ -99,6 +99,7 @@ Partial Public Class rptCreditNote
             SavefilesReader1 = New System.IO.BinaryReader(SaveFilestream1)
             filedatas1 = New Byte(SaveFilestream1.Length + 1) {}
             filedatas1 = SavefilesReader1.ReadBytes(Convert.ToInt32(SaveFilestream1.Length))
+            SavefilesReader1.Close()
 
             Try
                 SaveFile2stream = New System.IO.FileStream(Application.StartupPath & "\plugins\InventImage\" & strAdv1, System.IO.FileMode.Open, System.IO.FileAccess.Read, IO.FileShare.ReadWrite)
@@ -108,6 +109,7 @@ Partial Public Class rptCreditNote
             SavefilesReader2 = New System.IO.BinaryReader(SaveFile2stream)
             filedata2 = New Byte(SaveFile2stream.Length + 1) {}
             filedata2 = SavefilesReader2.ReadBytes(Convert.ToInt32(SaveFile2stream.Length))
+            SavefilesReader2.Close()
 
             Try
                 SaveFile3stream = New System.IO.FileStream(Application.StartupPath & "\plugins\InventImage\" & strAdv2, System.IO.FileMode.Open, System.IO.FileAccess.Read, IO.FileShare.ReadWrite)
@@ -117,6 +119,7 @@ Partial Public Class rptCreditNote
             SavefilesReader3 = New System.IO.BinaryReader(SaveFile3stream)
             filedata3 = New Byte(SaveFile3stream.Length + 1) {}
             filedata3 = SavefilesReader3.ReadBytes(Convert.ToInt32(SaveFile3stream.Length))
+            SavefilesReader3.Close()
 
             Try
                 SaveFile4stream = New System.IO.FileStream(Application.StartupPath & "\plugins\InventImage\" & strAdv3, System.IO.FileMode.Open, System.IO.FileAccess.Read, IO.FileShare.ReadWrite)
@@ -126,6 +129,7 @@ Partial Public Class rptCreditNote
             SavefilesReader4 = New System.IO.BinaryReader(SaveFile4stream)
             filedata4 = New Byte(SaveFile4stream.Length + 1) {}
             filedata4 = SavefilesReader4.ReadBytes(Convert.ToInt32(SaveFile4stream.Length))
+            SavefilesReader4.Close()
 
             Try
                 SaveFile5stream = New System.IO.FileStream(Application.StartupPath & "\plugins\InventImage\" & strAdv4, System.IO.FileMode.Open, System.IO.FileAccess.Read, IO.FileShare.ReadWrite)
@@ -135,6 +139,7 @@ Partial Public Class rptCreditNote
             SavefilesReader5 = New System.IO.BinaryReader(SaveFile5stream)
             filedata5 = New Byte(SaveFile5stream.Length + 1) {}
             filedata5 = SavefilesReader5.ReadBytes(Convert.ToInt32(SaveFile5stream.Length))
+            SavefilesReader5.Close()
 
             Try
                 userProfilestream = New System.IO.FileStream(Application.StartupPath & "\plugins\InventImage\" & strStripImag, System.IO.FileMode.Open, System.IO.FileAccess.Read, IO.FileShare.ReadWrite)
@@ -144,6 +149,7 @@ Partial Public Class rptCreditNote
             userProfileReader = New System.IO.BinaryReader(userProfilestream)
             userProfile = New Byte(userProfilestream.Length + 1) {}
             userProfile = userProfileReader.ReadBytes(Convert.ToInt32(userProfilestream.Length))
+            userProfileReader.Close()
 
             confile = New OleDbCommand
             inv_det = New OleDbDataAdapter
@@ -301,6 +307,7 @@ Partial Public Class rptCreditNote
                                     End If
 
                                 ElseIf strtext = "Product_size" Then
+                                    newPrdsze = ""
                                     If (inv_ds.Tables("Inv_Othdtls").Rows(i)("Product_size1").ToString = "" Or inv_ds.Tables("Inv_Othdtls").Rows(i)("Product_size1").ToString = "NA") Then
                                     Else
                                         newPrdsze = inv_ds.Tables("Inv_Othdtls").Rows(i)("Product_size1").ToString
@@ -837,6 +844,7 @@ Partial Public Class rptCreditNote
                         End With
                         rpt.Export()
                     Catch ex As Exception
+                        MsgBox(ex.Message)
                     End Try
                 Else
 
@@ -855,7 +863,7 @@ Partial Public Class rptCreditNote
                         If strPrintButtonInvLst = "PrintFire" Then
                             CType(rpt.ReportDefinition.ReportObjects("txt_Copy"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = strPrintCopy
                             If n = Val(evr(0)) Then
-                                Exit Sub
+                                Exit Do
                             End If
                             rpt.PrintOptions.PrinterName = NamePR
                             rpt.PrintToPrinter(1, True, 0, i1)
@@ -901,6 +909,7 @@ Partial Public Class rptCreditNote
                     btnFirst.BackgroundImage = My.Resources.P_First_DL
                 End If
             Catch ex As Exception
+                MsgBox(ex.Message)
             End Try
             Exit Do
         Loop
