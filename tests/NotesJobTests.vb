@@ -147,11 +147,13 @@ Public Class NotesJobTests
         Ui.Run(Sub(ui)
                    Dim main = ui.Login()
                    Dim y As String = strInvYear
-                   Ui.Exec("insert into Customer_Details_tb (Customer_Name) values ('Acme Stores')")
-                   Ui.Exec("insert into Customer_Details_tb (Customer_Name) values ('Zeta Mart')")
+                   ' As the customer form and the product form save them: the GST flag, the product of the lines.
+                   Ui.Exec("insert into Customer_Details_tb (Customer_Name, Customer_GSTApplicable) values ('Acme Stores', 'True')")
+                   Ui.Exec("insert into Customer_Details_tb (Customer_Name, Customer_GSTApplicable) values ('Zeta Mart', 'True')")
+                   Ui.Exec("insert into Product_Details_tb (Product_Name, Product_Code, Product_size1, Unit_Id) values ('Bolt', 'B1', '', 0)")
                    Ui.Exec("insert into Supplier_Details_tb (Supplier_Name) values ('Steel Co')")
                    For i As Integer = 1 To 2
-                       Ui.Exec("insert into CreditNote_Details_tb (Customer_ID, Crd_Date, Inv_No, Grd_Amt, RepId, Crd_No, InvYear) values (?, ?, ?, ?, 5, ?, ?)", i, Date.Today, y & "-" & i, 100 * i, y & "-" & i, y)
+                       Ui.Exec("insert into CreditNote_Details_tb (Customer_ID, Crd_Date, Inv_Dt, Ord_Dt, LR_Dt, Inv_No, Grd_Amt, RepId, Crd_No, InvYear) values (?, ?, ?, ?, ?, ?, ?, 5, ?, ?)", i, Date.Today, Date.Today, Date.Today, Date.Today, y & "-" & i, 100 * i, y & "-" & i, y)
                        Ui.Exec("insert into CreditNote_Oth_Details (Crd_No, Prod_Id, Qty, Crd_Amt) values (?, 1, 1, ?)", y & "-" & i, 100 * i)
                        Ui.Exec("insert into DebitNote_Details_tb (Supplier_ID, Dbt_Date, Bill_No, Grd_Amt, RepId, Dbt_No, InvYear) values (1, ?, ?, ?, 6, ?, ?)", Date.Today, "B-" & i, 50 * i, y & "-" & i, y)
                        Ui.Exec("insert into DebitNote_Oth_Details (Dbt_No, Prod_Id, Qty, Dbt_Amt) values (?, 1, 1, ?)", y & "-" & i, 50 * i)

@@ -160,6 +160,9 @@ Public Class ReportsJobTests
     Public Sub R1_EachPrintFormShowsItsDocumentFromItsList()
         Ui.Run(Sub(ui)
                    Seed()
+                   ' A credit note line with a discount, and a layout field showing it.
+                   Ui.Exec("update CreditNote_Oth_Details set Dis_Amt=5, P_F_Charg=0")
+                   Ins("Report_Concat_Details_tb", "RepID", 5, "Align_FieldObjNm", "Label12", "ApplyFormat", "No", "Align_Formula", "Label|12=~Disc |Discnt|")
                    Dim main = ui.Login()
                    Dim shown As New Dictionary(Of String, String)
                    PrintFromList(Of frmPurchase_List, rptPurchase)(ui, main.OrderListToolStripMenuItem, Sub(r)
@@ -190,6 +193,7 @@ Public Class ReportsJobTests
                    Assert.Contains("paramInvNo: CN 1", shown("Crd"))
                    Assert.Contains("paramChlNo: INV 1", shown("Crd"))
                    Assert.Contains("paramAmtInWords: Rupees One Hundred Eighteen Only", shown("Crd"))
+                   Assert.Contains("Disc -5", shown("Crd"))
                    Assert.Contains("paramInvNo: DN 1", shown("Dbt"))
                    Assert.Contains("paramAmtInWords: Rupees Fifty Nine Only", shown("Dbt"))
                    Assert.Contains("Acme Stores", shown("Rcpt"))

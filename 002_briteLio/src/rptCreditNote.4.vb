@@ -42,6 +42,7 @@ Partial Public Class rptCreditNote
             If (PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK) Then
                 strPrinterName = PrintDialog1.PrinterSettings.PrinterName
             Else
+                frmCreditList.picLoading.Visible = False
                 Exit Sub
 
             End If
@@ -166,6 +167,12 @@ Partial Public Class rptCreditNote
             Dim objBinrBkImage As New BinaryReader(objBackground)
             ReDim bytCompBackImage(CInt(objBackground.Length + 1))
             bytCompBackImage = objBinrBkImage.ReadBytes(objBackground.Length)
+            objBinr.Close()
+            objBinr1.Close()
+            objBinr2.Close()
+            objBinr3.Close()
+            objBinr4.Close()
+            objBinrBkImage.Close()
             Dim strArray As String
             strArray = ""
             Dim strHSNCode As String = ""
@@ -283,39 +290,40 @@ Partial Public Class rptCreditNote
                                 End If
                             ElseIf strChildVal = "Discnt" Then
 
-                                If oDs.Tables("Inv_Othdtls").Rows(intCnt)("Dis_Amt").ToString = "0" Then
-                                    If oDs.Tables("Inv_Othdtls").Rows(intCnt)("P_F_Charg").ToString = "0" Then
-                                        If Val(oDs.Tables("Inv_Othdtls").Rows(intCnt)("Dis_Amt").ToString) = 0 Then
-                                            strFormulaReg = strFormulaReg + oDs.Tables("Inv_Othdtls").Rows(intCnt)("Dis_Amt").ToString
+                                If oDs.Tables("Crd_Othdtls").Rows(intCnt)("Dis_Amt").ToString = "0" Then
+                                    If oDs.Tables("Crd_Othdtls").Rows(intCnt)("P_F_Charg").ToString = "0" Then
+                                        If Val(oDs.Tables("Crd_Othdtls").Rows(intCnt)("Dis_Amt").ToString) = 0 Then
+                                            strFormulaReg = strFormulaReg + oDs.Tables("Crd_Othdtls").Rows(intCnt)("Dis_Amt").ToString
                                         Else
-                                            strFormulaReg = strFormulaReg + "-" + oDs.Tables("Inv_Othdtls").Rows(intCnt)("Dis_Amt").ToString
+                                            strFormulaReg = strFormulaReg + "-" + oDs.Tables("Crd_Othdtls").Rows(intCnt)("Dis_Amt").ToString
                                         End If
                                     Else
-                                        If Val(oDs.Tables("Inv_Othdtls").Rows(intCnt)("Dis_Amt").ToString) = 0 Then
-                                            strFormulaReg = strFormulaReg + oDs.Tables("Inv_Othdtls").Rows(intCnt)("Dis_Amt").ToString
+                                        If Val(oDs.Tables("Crd_Othdtls").Rows(intCnt)("Dis_Amt").ToString) = 0 Then
+                                            strFormulaReg = strFormulaReg + oDs.Tables("Crd_Othdtls").Rows(intCnt)("Dis_Amt").ToString
                                         Else
-                                            strFormulaReg = strFormulaReg + "-" + oDs.Tables("Inv_Othdtls").Rows(intCnt)("Dis_Amt").ToString
+                                            strFormulaReg = strFormulaReg + "-" + oDs.Tables("Crd_Othdtls").Rows(intCnt)("Dis_Amt").ToString
                                         End If
-                                        strFormulaReg = strFormulaReg + vbCrLf + oDs.Tables("Inv_Othdtls").Rows(intCnt)("P_F_Charg").ToString
+                                        strFormulaReg = strFormulaReg + vbCrLf + oDs.Tables("Crd_Othdtls").Rows(intCnt)("P_F_Charg").ToString
                                     End If
                                 Else
-                                    If oDs.Tables("Inv_Othdtls").Rows(intCnt)("P_F_Charg").ToString = "0" Then
-                                        If Val(oDs.Tables("Inv_Othdtls").Rows(intCnt)("Dis_Amt").ToString) = 0 Then
-                                            strFormulaReg = strFormulaReg + oDs.Tables("Inv_Othdtls").Rows(intCnt)("Dis_Amt").ToString
+                                    If oDs.Tables("Crd_Othdtls").Rows(intCnt)("P_F_Charg").ToString = "0" Then
+                                        If Val(oDs.Tables("Crd_Othdtls").Rows(intCnt)("Dis_Amt").ToString) = 0 Then
+                                            strFormulaReg = strFormulaReg + oDs.Tables("Crd_Othdtls").Rows(intCnt)("Dis_Amt").ToString
                                         Else
-                                            strFormulaReg = strFormulaReg + "-" + oDs.Tables("Inv_Othdtls").Rows(intCnt)("Dis_Amt").ToString
+                                            strFormulaReg = strFormulaReg + "-" + oDs.Tables("Crd_Othdtls").Rows(intCnt)("Dis_Amt").ToString
                                         End If
                                     Else
-                                        If Val(oDs.Tables("Inv_Othdtls").Rows(intCnt)("Dis_Amt").ToString) = 0 Then
-                                            strFormulaReg = strFormulaReg + oDs.Tables("Inv_Othdtls").Rows(intCnt)("Dis_Amt").ToString
+                                        If Val(oDs.Tables("Crd_Othdtls").Rows(intCnt)("Dis_Amt").ToString) = 0 Then
+                                            strFormulaReg = strFormulaReg + oDs.Tables("Crd_Othdtls").Rows(intCnt)("Dis_Amt").ToString
                                         Else
-                                            strFormulaReg = strFormulaReg + "-" + oDs.Tables("Inv_Othdtls").Rows(intCnt)("Dis_Amt").ToString
+                                            strFormulaReg = strFormulaReg + "-" + oDs.Tables("Crd_Othdtls").Rows(intCnt)("Dis_Amt").ToString
                                         End If
-                                        strFormulaReg = strFormulaReg + vbCrLf + oDs.Tables("Inv_Othdtls").Rows(intCnt)("P_F_Charg").ToString
+                                        strFormulaReg = strFormulaReg + vbCrLf + oDs.Tables("Crd_Othdtls").Rows(intCnt)("P_F_Charg").ToString
                                     End If
 
                                 End If
                             ElseIf strChildVal = "Product_size" Then
+                                strArray = ""
                                 ' Sizes that are empty or "NA" are skipped, and the others are
                                 ' joined with " X ", giving for example "10 X 20 X 5". Sizes 2 and
                                 ' 3 are added only when strArray already holds text.
@@ -1014,6 +1022,7 @@ Partial Public Class rptCreditNote
                         End With
                         rpt.Export()
                     Catch ex As Exception
+                        MessageBox.Show(ex.Message)
                     End Try
                 Else
                     ' Preview mode only loads the report into the viewer. The dual layout shows
@@ -1039,6 +1048,7 @@ Partial Public Class rptCreditNote
                             Dim CopyTextId As TextObject = CType(rpt.ReportDefinition.ReportObjects("txt_Copy"), TextObject)
                             CopyTextId.Text = strPrintCopy
                             If bytInvQty = Val(strCopyText(0)) Then
+                                frmCreditList.picLoading.Visible = False
                                 Exit Sub
                             End If
                             rpt.PrintOptions.PrinterName = strPrinterName
@@ -1099,7 +1109,7 @@ Partial Public Class rptCreditNote
                 End If
 
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
 
             End Try
             ' Every path that does not print PrintFire copies leaves the loop after one pass.
