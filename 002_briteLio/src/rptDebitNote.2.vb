@@ -92,7 +92,7 @@ Partial Public Class rptDebitNote
             rpt = New crystlDBInvoiceGSTDown
             End Select
         Catch ex As Exception
-
+            MessageBox.Show("The report layout could not be loaded: " & ex.Message, lblRpt.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         ' These run after the Try, so the purchase-order copy and prefix defaults apply even when
         ' the query fails.
