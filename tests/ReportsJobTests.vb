@@ -163,6 +163,11 @@ Public Class ReportsJobTests
                    ' A credit note line with a discount, and a layout field showing it.
                    Ui.Exec("update CreditNote_Oth_Details set Dis_Amt=5, P_F_Charg=0")
                    Ins("Report_Concat_Details_tb", "RepID", 5, "Align_FieldObjNm", "Label12", "ApplyFormat", "No", "Align_Formula", "Label|12=~Disc |Discnt|")
+                   ' A second debit note line whose product has no size, after one with sizes: each line shows its own.
+                   Ui.Exec("update Product_Details_tb set Product_size1='10', Product_size2='20' where Prod_Id=1")
+                   Ins("Product_Details_tb", "Prod_Id", 2, "Product_Name", "Bolt", "Product_size1", "", "Unit_Id", 0)
+                   Ins("DebitNote_Oth_Details", "Dbt_No", "2026/27-1", "Prod_Id", 2, "Qty", 1, "Unit_Id", 0, "Tax_Per1", 9, "Tax_Per2", 9, "Tax_Per3", 0)
+                   Ins("Report_Concat_Details_tb", "RepID", 6, "Align_FieldObjNm", "Label9", "ApplyFormat", "No", "Align_Formula", "Label|9=Product_size|")
                    Dim main = ui.Login()
                    Dim shown As New Dictionary(Of String, String)
                    PrintFromList(Of frmPurchase_List, rptPurchase)(ui, main.OrderListToolStripMenuItem, Sub(r)
@@ -196,6 +201,7 @@ Public Class ReportsJobTests
                    Assert.Contains("Disc -5", shown("Crd"))
                    Assert.Contains("paramInvNo: DN 1", shown("Dbt"))
                    Assert.Contains("paramAmtInWords: Rupees Fifty Nine Only", shown("Dbt"))
+                   Assert.Single(shown("Dbt").Split({vbCrLf, vbLf}, StringSplitOptions.None).Where(Function(l) l.Contains("10 X 20")))
                    Assert.Contains("Acme Stores", shown("Rcpt"))
                    Assert.Contains("500", shown("Rcpt"))
                End Sub)

@@ -99,6 +99,7 @@ Partial Public Class rptDebitNote
       If PrintDialog1.ShowDialog() = DialogResult.OK Then
         strPrtName = PrintDialog1.PrinterSettings.PrinterName
       Else
+        frmDebitNoteList.picLoading.Visible = False
         Exit Sub
       End If
     End If
@@ -173,6 +174,7 @@ Partial Public Class rptDebitNote
       ' The whole file is read. Convert.ToInt32 limits this to files whose length fits in an
       ' Integer.
       setImgCom = dsfive.ReadBytes(Convert.ToInt32(fs5.Length))
+      dsfive.Close()
 
       Try
         fs = New FileStream(Application.StartupPath & "\plugins\InventImage\" & strAdv1, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
@@ -182,6 +184,7 @@ Partial Public Class rptDebitNote
       br = New BinaryReader(fs)
       img1 = New Byte(fs.Length + 1) {}
       img1 = br.ReadBytes(Convert.ToInt32(fs.Length))
+      br.Close()
 
       Try
         fs1 = New FileStream(Application.StartupPath & "\plugins\InventImage\" & strAdv2, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
@@ -191,6 +194,7 @@ Partial Public Class rptDebitNote
       br1 = New BinaryReader(fs1)
       img2 = New Byte(fs1.Length + 1) {}
       img2 = br1.ReadBytes(Convert.ToInt32(fs1.Length))
+      br1.Close()
 
       Try
         fs2 = New FileStream(Application.StartupPath & "\plugins\InventImage\" & strAdv3, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
@@ -201,6 +205,7 @@ Partial Public Class rptDebitNote
       br2 = New BinaryReader(fs2)
       img3 = New Byte(fs2.Length + 1) {}
       img3 = br2.ReadBytes(Convert.ToInt32(fs2.Length))
+      br2.Close()
 
       Try
         fs3 = New FileStream(Application.StartupPath & "\plugins\InventImage\" & strAdv4, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
@@ -211,6 +216,7 @@ Partial Public Class rptDebitNote
       br3 = New BinaryReader(fs3)
       img4 = New Byte(fs3.Length + 1) {}
       img4 = br3.ReadBytes(Convert.ToInt32(fs3.Length))
+      br3.Close()
 
       Try
         fs4 = New FileStream(Application.StartupPath & "\plugins\InventImage\" & strStripImag, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
@@ -220,6 +226,7 @@ Partial Public Class rptDebitNote
       br4 = New BinaryReader(fs4)
       imgFive = New Byte(fs4.Length + 1) {}
       imgFive = br4.ReadBytes(Convert.ToInt32(fs4.Length))
+      br4.Close()
 
       strSizeNm = ""
       strHsn = ""
@@ -300,20 +307,19 @@ Partial Public Class rptDebitNote
                   strHsn = GetValuefromID("Prod_HSN", "Product_Details_tb", "Prod_Id=" & OleDS.Tables("Dbt_Othdtls").Rows(intI).Item("p.Prod_Id").ToString)
                   If strHsn = "" Then
                     ' With no HSN, the label text "HSN CODE :" is removed, then a trailing "[",
-                    ' "]" or line break. Replace removes every occurrence of that character in
-                    ' strHeader, not only the last one.
+                    ' "]" or line break. Only that trailing character is removed.
                     strHeader = strHeader.TrimEnd().Replace("HSN CODE :", "")
                     If Microsoft.VisualBasic.Right(strHeader, 1) = "[" Then
-                      strHeader = strHeader.TrimEnd().Replace("[", "")
+                      strHeader = strHeader.Substring(0, strHeader.Length - 1)
                     End If
                     If Microsoft.VisualBasic.Right(strHeader, 1) = "]" Then
-                      strHeader = strHeader.TrimEnd().Replace("]", "")
+                      strHeader = strHeader.Substring(0, strHeader.Length - 1)
                     End If
                     If Microsoft.VisualBasic.Right(strHeader, 1) = vbCr Then
-                      strHeader = strHeader.TrimEnd().Replace(vbCr, "")
+                      strHeader = strHeader.TrimEnd()
                     End If
                     If Microsoft.VisualBasic.Right(strHeader, 1) = vbLf Then
-                      strHeader = strHeader.TrimEnd().Replace(vbLf, "")
+                      strHeader = strHeader.TrimEnd()
                     End If
                   Else
                     strHeader = strHeader & GetValuefromID("Prod_HSN", "Product_Details_tb", "Prod_Id=" & OleDS.Tables("Dbt_Othdtls").Rows(intI).Item("p.Prod_Id").ToString)
@@ -368,6 +374,7 @@ Partial Public Class rptDebitNote
                     End If
                   End If
                 ElseIf strCmnHdr = "Product_size" Then
+                  strSizeNm = ""
 
                   ' Sizes are joined with " X ", and empty or "NA" values are skipped. Size2 and
                   ' size3 are appended only when strSizeNm already holds text, so sizes 10, NA and
@@ -908,7 +915,7 @@ Partial Public Class rptDebitNote
         End If
 
         ' Export sets only the first copy caption. It writes a PDF named with intInvId followed by
-        ' today's date as ddMMyyyy. Export errors are ignored, and nothing is previewed.
+        ' today's date as ddMMyyyy. Export errors are shown in a message, and nothing is previewed.
         If strExport = "Y" Then
           Try
             objReportDefgrand = rpt.ReportDefinition.ReportObjects("txt_Copy")
@@ -916,7 +923,7 @@ Partial Public Class rptDebitNote
 
             diskOpts = New CrystalDecisions.Shared.DiskFileDestinationOptions()
             formatOpts = New CrystalDecisions.Shared.PdfRtfWordFormatOptions()
-            diskOpts.DiskFileName = "E:\\" & "POoice-[Export-" & intInvId & Format(DateTime.Today, "ddMMyyyy") & "].pdf"
+            diskOpts.DiskFileName = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "POoice-[Export-" & intInvId & Format(DateTime.Today, "ddMMyyyy") & "].pdf")
             ExportOptions = rpt.ExportOptions
             With ExportOptions
               .ExportDestinationType = CrystalDecisions.Shared.ExportDestinationType.DiskFile
@@ -925,6 +932,7 @@ Partial Public Class rptDebitNote
             End With
             rpt.Export()
           Catch wx As Exception
+            MessageBox.Show(wx.Message)
           End Try
         Else
           ' With strPrintDefault set, the report is previewed in the viewer. "dual" layouts carry
@@ -951,8 +959,9 @@ Partial Public Class rptDebitNote
               objReportDefgrand = rpt.ReportDefinition.ReportObjects("txt_Copy")
               objReportDefgrand.Text = strPrintCopy
               ' With a count of 2, copies print at n = 0 and n = 1, and the third pass exits here.
-              ' Exit Sub also skips the page label update and the hiding of picLoading.
+              ' Exit Sub also skips the page label update.
               If n = Val(strArrKPY(0)) Then
+                frmDebitNoteList.picLoading.Visible = False
                 Exit Sub
               End If
               rpt.PrintOptions.PrinterName = strPrtName
@@ -1003,10 +1012,11 @@ Partial Public Class rptDebitNote
           btnFirst.BackgroundImage = CType(My.Resources.P_First_DL, System.Drawing.Image)
         End If
       Catch ex As Exception
+        MessageBox.Show(ex.Message)
       End Try
       Exit Do
     Loop
-    ' This hides the loading indicator on frmDebitNoteList. The Exit Sub paths above skip it.
+    ' This hides the loading indicator on frmDebitNoteList. The Exit Sub paths above hide it themselves.
     frmDebitNoteList.picLoading.Visible = False
   End Sub
 End Class
