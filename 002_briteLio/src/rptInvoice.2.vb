@@ -102,7 +102,7 @@ Partial Public Class rptInvoice
             End Select
 
         Catch ex As Exception
-
+            MsgBox("Unable to load the invoice report settings: " & ex.Message, MsgBoxStyle.Critical)
         End Try
 
         ' These run outside the Try, so the copy texts and order flags are set even when the query
