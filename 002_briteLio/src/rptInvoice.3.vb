@@ -84,6 +84,7 @@ Loopgst:
         Dim br As New BinaryReader(fs)
         Dim imgback(CInt(fs.Length + 1)) As Byte
         imgback = br.ReadBytes(Convert.ToInt32(fs.Length))
+        br.Close()
 
         Dim fsAdv1 As FileStream
         Try
@@ -94,6 +95,7 @@ Loopgst:
         Dim brAdv1 As New BinaryReader(fsAdv1)
         Dim imgAdv1(CInt(fsAdv1.Length + 1)) As Byte
         imgAdv1 = brAdv1.ReadBytes(Convert.ToInt32(fsAdv1.Length))
+        brAdv1.Close()
 
         Dim fsAdv2 As FileStream
         Try
@@ -104,6 +106,7 @@ Loopgst:
         Dim brAdv2 As New BinaryReader(fsAdv2)
         Dim imgAdv2(CInt(fsAdv2.Length + 1)) As Byte
         imgAdv2 = brAdv2.ReadBytes(Convert.ToInt32(fsAdv2.Length))
+        brAdv2.Close()
 
         Dim fsAdv3 As FileStream
         Try
@@ -114,6 +117,7 @@ Loopgst:
         Dim brAdv3 As New BinaryReader(fsAdv3)
         Dim imgAdv3(CInt(fsAdv3.Length + 1)) As Byte
         imgAdv3 = brAdv3.ReadBytes(Convert.ToInt32(fsAdv3.Length))
+        brAdv3.Close()
 
         Dim fsAdv4 As FileStream
         Try
@@ -124,6 +128,7 @@ Loopgst:
         Dim brAdv4 As New BinaryReader(fsAdv4)
         Dim imgAdv4(CInt(fsAdv4.Length + 1)) As Byte
         imgAdv4 = brAdv4.ReadBytes(Convert.ToInt32(fsAdv4.Length))
+        brAdv4.Close()
 
         Dim fsCompDtls As FileStream
         Try
@@ -134,6 +139,7 @@ Loopgst:
         Dim brCompDtls As New BinaryReader(fsCompDtls)
         Dim imgCompDtls(CInt(fsCompDtls.Length + 1)) As Byte
         imgCompDtls = brCompDtls.ReadBytes(Convert.ToInt32(fsCompDtls.Length))
+        brCompDtls.Close()
 
 
         Dim cmd As New OleDbCommand
@@ -308,6 +314,7 @@ Loopgst:
                             ' Sizes are joined with " X ", and a size that is empty or "NA" is
                             ' skipped. Size2 and size3 are only appended after a non-empty start.
                             ' Example: 10, 20 and NA give "10 X 20".
+                            tmpStrFin = ""
                             If dsInv.Tables("Inv_Othdtls").Rows(cnt)("Product_size1").ToString = "" Or dsInv.Tables("Inv_Othdtls").Rows(cnt)("Product_size1").ToString = "NA" Then
 
                             Else
@@ -972,6 +979,7 @@ Loopgst:
                     End With
                     rpt.Export()
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
                 End Try
             Else
                 ' This path previews in the viewer. A "dual" report carries two copy captions,
@@ -998,8 +1006,8 @@ Loopgst:
                         ' This check comes after the report is rebuilt. With a count of 2, copies
                         ' print at i = 0 and i = 1, and the pass with i = 2 ends here without
                         ' printing.
-                        If i = Val(arrTmpMultiPrn(0)) Then
-                            Exit Sub
+                        If i = If(tmpMulti = "", 1, Val(arrTmpMultiPrn(0))) Then
+                            GoTo PageInfoGST
                         End If
                         ' The printer chosen once at 27 is used for every copy in the loop.
                         rpt.PrintOptions.PrinterName = prtNm
@@ -1031,6 +1039,7 @@ Loopgst:
                     End If
                 End If
             End If
+PageInfoGST:
             ' The view starts on the first page, so Previous and First stay disabled either way.
             lblPageNo.Text = getTotalPageDetails()
             If TotalPage = 1 Then
@@ -1053,8 +1062,9 @@ Loopgst:
                 btnFirst.BackgroundImage = My.Resources.P_First_DL
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
-        ' This is reached whether or not the Try body failed. The Exit Sub returns above do not
+        ' This is reached whether or not the Try body failed. The Exit Sub return above does not
         ' reach it.
         frmInvoiceLIst.picLoading.Visible = False
     End Sub
