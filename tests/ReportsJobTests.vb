@@ -123,6 +123,11 @@ Public Class ReportsJobTests
     Public Sub R1_InvoiceIsPreviewedPrintedExportedAndMailedFromItsList()
         Ui.Run(Sub(ui)
                    Seed()
+                   ' A second line whose product has no size, after one with sizes: each line shows its own.
+                   Ui.Exec("update Product_Details_tb set Product_size1='10', Product_size2='20' where Prod_Id=1")
+                   Ins("Product_Details_tb", "Prod_Id", 2, "Product_Name", "Bolt", "Product_size1", "", "Unit_Id", 0)
+                   Ins("Inv_Oth_Details", "Inv_No", "2026/27-1", "InvYear", "2026/27", "Prod_Id", 2, "Qty", 1, "Unit_Id", 0, "Rate", 0)
+                   Ins("Report_Concat_Details_tb", "RepID", 4, "Align_FieldObjNm", "Label9", "ApplyFormat", "No", "Align_Formula", "Label|9=Product_size|")
                    Dim main = ui.Login()
                    Dim export = Path.Combine(Folder("export"), "invoice.txt")
                    Directory.CreateDirectory(Path.GetDirectoryName(export))
@@ -133,6 +138,7 @@ Public Class ReportsJobTests
                            Dim text = Viewer(r)
                            Assert.Contains("paramInvNo: INV 1", text)
                            Assert.Contains("Steel Rod" & vbTab & vbTab & "10", text)
+                           Assert.Single(text.Split({vbCrLf, vbLf}, StringSplitOptions.None).Where(Function(l) l.Contains("10 X 20")))
                            Assert.Contains("paramAmtInWords: Rupees One Thousand One Hundred Eighty Only", text)
                            Assert.Equal("Page 1 of 1", r.lblPageNo.Text)
                            ' One page: the page buttons are off.

@@ -135,6 +135,7 @@ ReportPrint:
         ' The array created on the line above is replaced by ReadBytes. Convert.ToInt32 throws for
         ' files of 2 GB or more.
         imgInvoice = brInvoice.ReadBytes(Convert.ToInt32(fsBgImage.Length))
+        brInvoice.Close()
 
         Try
             fsADImage1 = New FileStream(Application.StartupPath + "\plugins\InventImage\" & strAdv1, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
@@ -144,6 +145,7 @@ ReportPrint:
         brADImage1 = New BinaryReader(fsADImage1)
         imgADImage1 = New Byte(fsADImage1.Length + 1) {}
         imgADImage1 = brADImage1.ReadBytes(Convert.ToInt32(fsADImage1.Length))
+        brADImage1.Close()
 
 
         Try
@@ -154,6 +156,7 @@ ReportPrint:
         brADImage2 = New BinaryReader(fsADImage2)
         imgADImage2 = New Byte(fsADImage2.Length + 1) {}
         imgADImage2 = brADImage2.ReadBytes(Convert.ToInt32(fsADImage2.Length))
+        brADImage2.Close()
 
 
         Try
@@ -164,6 +167,7 @@ ReportPrint:
         brADImage3 = New BinaryReader(fsADImage3)
         imgADImage3 = New Byte(fsADImage3.Length + 1) {}
         imgADImage3 = brADImage3.ReadBytes(Convert.ToInt32(fsADImage3.Length))
+        brADImage3.Close()
 
 
         Try
@@ -174,6 +178,7 @@ ReportPrint:
         brADImage4 = New BinaryReader(fsADImage4)
         imgADImage4 = New Byte(fsADImage4.Length + 1) {}
         imgADImage4 = brADImage4.ReadBytes(Convert.ToInt32(fsADImage4.Length))
+        brADImage4.Close()
 
         Try
             fsStrImg = New FileStream(Application.StartupPath + "\plugins\InventImage\" & strStripImag, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
@@ -183,6 +188,7 @@ ReportPrint:
         brStrImg = New BinaryReader(fsStrImg)
         brStrImage = New Byte(fsStrImg.Length + 1) {}
         brStrImage = brStrImg.ReadBytes(Convert.ToInt32(fsStrImg.Length))
+        brStrImg.Close()
 
 
         Dim strProdSize As String = ""
@@ -284,10 +290,10 @@ ReportPrint:
                                 If strProfarma = "" Then
                                     strVarNm1 = strVarNm1.TrimEnd().Replace("HSN CODE :", "")
                                     If Strings.Right(strVarNm1, 1) = "[" Then
-                                        strVarNm1 = strVarNm1.TrimEnd().Replace("[", "")
+                                        strVarNm1 = strVarNm1.Remove(strVarNm1.Length - 1)
                                     End If
                                     If Strings.Right(strVarNm1, 1) = "]" Then
-                                        strVarNm1 = strVarNm1.TrimEnd().Replace("]", "")
+                                        strVarNm1 = strVarNm1.Remove(strVarNm1.Length - 1)
                                     End If
                                     If Strings.Right(strVarNm1, 1) = vbCr Then
                                         strVarNm1 = strVarNm1.TrimEnd().Replace(vbCr, "")
@@ -360,6 +366,7 @@ ReportPrint:
                                 ' Sizes 2 and 3 are appended with " X " only when strProdSize
                                 ' already holds something. Empty values and "NA" are skipped.
                                 ' Example: "10", "NA", "5" gives "10 X 5".
+                                strProdSize = ""
                                 If ds.Tables("Inv_Othdtls").Rows(ncount)("Product_size1").ToString = "" Or ds.Tables("Inv_Othdtls").Rows(ncount)("Product_size1").ToString = "NA" Then
                                 Else
                                     strProdSize = ds.Tables("Inv_Othdtls").Rows(ncount)("Product_size1").ToString
@@ -441,7 +448,7 @@ ReportPrint:
 
             ds.Tables("Inv_Othdtls").Rows.Clear()
             ' When the invoice has no item lines, drInv is still Nothing here. The exception that
-            ' follows is swallowed by the outer Catch, so no report is shown.
+            ' follows is caught by the outer Catch, which shows its message, so no report is shown.
             dtInvoice.Rows.Add(drInv)
             rpt.SetDataSource(dtInvoice)
 
@@ -1063,7 +1070,7 @@ ReportPrint:
             End If
 
             ' Export always uses the Original caption. The file name joins iInvId with today's
-            ' date as ddMMyyyy. Errors during export are swallowed.
+            ' date as ddMMyyyy. Errors during export are shown to the user.
             If strExport = "Y" Then
                 Try
                     Dim txtCopy As TextObject = rpt.ReportDefinition.ReportObjects("txt_Copy")
@@ -1082,7 +1089,7 @@ ReportPrint:
                     rpt.Export()
 
                 Catch ex As Exception
-
+                    MessageBox.Show(ex.Message)
                 End Try
             Else
                 ' In preview, a "dual" layout shows two copy captions and any other layout shows
@@ -1172,8 +1179,9 @@ ReportPrint:
 
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
-        ' This line runs after the Try even when an error was swallowed, but not after the early
+        ' This line runs after the Try even when an error was caught, but not after the early
         ' Returns.
         frmInvoiceLIst.picLoading.Visible = False
     End Sub
