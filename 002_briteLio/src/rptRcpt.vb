@@ -61,8 +61,8 @@ Public Class rptRcpt
                     rpt.SetParameterValue("paramLendName", ds.Tables("Sup_Voucher").Rows(0).Item("Customer_Name"))
                 End If
                 ' If the lookup returns text DateTime.Parse cannot read, it throws, and the
-                ' remaining parameters and ReportSource are skipped; the Catch only hides the
-                ' loading picture.
+                ' remaining parameters and ReportSource are skipped; the Catch hides the
+                ' loading picture and shows the error message.
                 rpt.SetParameterValue("paramBillDate", Format(DateTime.Parse(strDBDt), "dd/MM/yyyy"))
                 rpt.SetParameterValue("paramAmt", AmtInWord(Val(ds.Tables("Sup_Voucher").Rows(0).Item("Receipt_Amt"))))
                 rpt.SetParameterValue("paramMode", ds.Tables("Sup_Voucher").Rows(0).Item("Payment_Type"))
@@ -115,6 +115,9 @@ Public Class rptRcpt
             frmVoucherCancelList.picLoading.Visible = False
         Catch ex As Exception
             frmVoucherCancelList.picLoading.Visible = False
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, lblRpt.Text)
+        Finally
+            con.Close()
         End Try
     End Sub
     ''' <summary>
