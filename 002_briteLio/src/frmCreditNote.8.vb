@@ -555,6 +555,9 @@ Partial Public Class frmCreditNote
                     End If
                 Next
             Catch ex As Exception
+                frmMessgage.lblMessage.Text = ex.Message
+                frmMessgage.ShowDialog(Me)
+                Exit Sub
             End Try
             If Val(txtQty.Text) <= 0 Then
                 frmMessgage.lblMessage.Text = "Please Enter Valid Qty"
