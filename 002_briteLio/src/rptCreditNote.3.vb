@@ -21,7 +21,9 @@ Partial Public Class rptCreditNote
         If strPrintButtonInvLst = "PrintFire" Then
             If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 NamePR = PrintDialog1.PrinterSettings.PrinterName
-            Else : Exit Sub
+            Else
+                frmCreditList.picLoading.Visible = False
+                Exit Sub
             End If
         End If
         reportNm()
