@@ -957,7 +957,7 @@ Loopgst:
 
 
             ' Export writes one PDF labelled with strInvCopyText1, named
-            ' "Invoice-[Export-<InvId><ddMMyyyy>].pdf" in a fixed folder. A failure ends only this
+            ' "Invoice-[Export-<InvId><ddMMyyyy>].pdf" in My Documents. A failure ends only this
             ' block, and the page counter below still updates.
             If strExport = "Y" Then
                 Try
@@ -968,7 +968,7 @@ Loopgst:
 
                     Dim final As New PdfRtfWordFormatOptions
 
-                    Fileser.DiskFileName = "E:\\" + "Invoice-" + "[Export-" + CStr(iInvId) + Format(Date.Today, "ddMMyyyy") + "]" + ".pdf"
+                    Fileser.DiskFileName = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Invoice-" + "[Export-" + CStr(iInvId) + Format(Date.Today, "ddMMyyyy") + "]" + ".pdf")
 
                     Dim expp As ExportOptions = rpt.ExportOptions
 

@@ -1079,7 +1079,7 @@ ReportPrint:
                     Dim destinationOptionsadv As New DiskFileDestinationOptions()
                     Dim advWordOptions As New PdfRtfWordFormatOptions()
 
-                    destinationOptionsadv.DiskFileName = "E:\" & "\" & "Invoice-[Export-" & iInvId & Format(Date.Today, "ddMMyyyy") & "].pdf"
+                    destinationOptionsadv.DiskFileName = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Invoice-[Export-" & iInvId & Format(Date.Today, "ddMMyyyy") & "].pdf")
                     Dim objExportOptions As ExportOptions = rpt.ExportOptions
                     With objExportOptions
                         .ExportDestinationType = ExportDestinationType.DiskFile
