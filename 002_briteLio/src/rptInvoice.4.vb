@@ -1119,9 +1119,10 @@ ReportPrint:
                         ' The count is checked before printing, so exactly Val(strCopy(0)) copies
                         ' come out. Example: "3#Original,Duplicate,Triplicate" prints when ncnt is
                         ' 0, 1 and 2, and returns at 3. Returning here skips the page-button setup
-                        ' and the hiding of picLoading below. This path needs a non-empty copy
+                        ' below, so picLoading is hidden first. This path needs a non-empty copy
                         ' list, because strCopy is Nothing otherwise.
                         If ncnt = Val(strCopy(0)) Then
+                            frmInvoiceLIst.picLoading.Visible = False
                             Return
                         End If
 
