@@ -151,10 +151,11 @@ Partial Public Class frmPurchase_Dtls
                         sqlcmd.CommandText = "Select * from Master_City_info where Master_ID=" & ds1.Tables("Supplier_Details_tb").Rows(0)("Master_ID").ToString()
                         sqlda.SelectCommand = sqlcmd
                         sqlda.Fill(ds, "MasterCity")
-                        ' Rows(0) throws when no city row matches. The outer Catch then stops
-                        ' before the product list and taxes are set.
-                        strSuppBState = ds.Tables("MasterCity").Rows(0)("Master_State").ToString()
-                        strAdd2 = ds.Tables("MasterCity").Rows(0)("Master_City").ToString()
+                        ' Without a matching city row the state and city stay empty.
+                        If ds.Tables("MasterCity").Rows.Count > 0 Then
+                            strSuppBState = ds.Tables("MasterCity").Rows(0)("Master_State").ToString()
+                            strAdd2 = ds.Tables("MasterCity").Rows(0)("Master_City").ToString()
+                        End If
                         ds.Tables("MasterCity").Rows.Clear()
                     End If
                     If strAdd2 = "" Then
@@ -182,7 +183,7 @@ Partial Public Class frmPurchase_Dtls
                         End If
                     End If
 
-                    IGStCust = ds1.Tables("Supplier_Details_tb").Rows(0)("Supplier_GSTApplicable").ToString()
+                    Boolean.TryParse(ds1.Tables("Supplier_Details_tb").Rows(0)("Supplier_GSTApplicable").ToString(), IGStCust)
                     txtAddr.Text = strCustAdd
                     txtAddr.Enabled = False
                     lblcustID.Text = ds1.Tables("Supplier_Details_tb").Rows(i)("Supplier_ID").ToString()
