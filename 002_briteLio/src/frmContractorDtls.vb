@@ -150,8 +150,7 @@ Partial Public Class frmContractorDtls
             Dim oReadda1 As New OleDbDataAdapter
             Dim ds1 As New DataSet
             Try
-                ' Closes a connection left open when an earlier call failed partway and skipped
-                ' the Close below.
+                ' Closes a connection an earlier use of the form-wide con left open.
                 If Not con.State = ConnectionState.Closed Then : con.Close() : End If
                 con.Open()
                 sqlInsert.Connection = con
@@ -253,6 +252,11 @@ Partial Public Class frmContractorDtls
                 ' Errors are logged and swallowed; the form still opens with whatever had been
                 ' filled in.
                 writeinLog("Error in Retriving Contractor  Data - " & ex.Message)
+            Finally
+                oReadda1.Dispose()
+                ds1.Dispose()
+                oReadda.Dispose()
+                con.Close()
             End Try
         End If
     End Sub

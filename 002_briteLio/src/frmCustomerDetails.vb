@@ -195,6 +195,11 @@ Partial Public Class frmCustomerDetails
                 con.Close()
             Catch ex As Exception
                 writeinLog("Error in Retriving Customer Data - " & ex.Message())
+            Finally
+                adp.Dispose()
+                ds.Dispose()
+                sqlAdp.Dispose()
+                con.Close()
             End Try
         End If
     End Sub
