@@ -835,7 +835,7 @@ Partial Public Class rptCreditNote
                         CType(rpt.ReportDefinition.ReportObjects("txt_Copy"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = strCrdCopyText1
                         Dim diskDestination As New CrystalDecisions.Shared.DiskFileDestinationOptions
                         Dim pdfRtfWordformat As New CrystalDecisions.Shared.PdfRtfWordFormatOptions
-                        diskDestination.DiskFileName = "E:\\Invoice-[Export-" & iInvId & Format(Date.Today, "ddMMyyyy") & "].pdf"
+                        diskDestination.DiskFileName = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Invoice-[Export-" & iInvId & Format(Date.Today, "ddMMyyyy") & "].pdf")
 
                         Dim CrExportOptions As ExportOptions
                         CrExportOptions = rpt.ExportOptions

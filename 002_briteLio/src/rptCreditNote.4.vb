@@ -1012,7 +1012,7 @@ Partial Public Class rptCreditNote
                         Dim objDiskFileDestnOption As New DiskFileDestinationOptions
                         Dim objPDFRTFWordFrmtOptions As New PdfRtfWordFormatOptions
                         ' The file name carries the credit note id and today's date as ddMMyyyy.
-                        objDiskFileDestnOption.DiskFileName = "E:\" + "\Crdoice-[Export-" & iInvId & Format(Date.Today, "ddMMyyyy") & "].pdf"
+                        objDiskFileDestnOption.DiskFileName = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Crdoice-[Export-" & iInvId & Format(Date.Today, "ddMMyyyy") & "].pdf")
                         Dim objExpOptions As ExportOptions
                         objExpOptions = rpt.ExportOptions
                         With objExpOptions

@@ -987,10 +987,10 @@ PrintRecord:
                     Dim DiskOpts As New CrystalDecisions.Shared.DiskFileDestinationOptions
                     Dim wordExprt As New PdfRtfWordFormatOptions
 
-                    ' The file goes to the root of E:, with POID followed directly by the day,
+                    ' The file goes to My Documents, with POID followed directly by the day,
                     ' month and year digits. Any export error is ignored, so no file and no
                     ' message result.
-                    DiskOpts.DiskFileName = "E:\\" + "POoice" & "-[Export-" & rowsINo & Format(DateTime.Today, "ddMMyyyy") & "].pdf"
+                    DiskOpts.DiskFileName = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "POoice" & "-[Export-" & rowsINo & Format(DateTime.Today, "ddMMyyyy") & "].pdf")
                     Dim CrExportOptions As ExportOptions
                     CrExportOptions = rpt.ExportOptions
                     With CrExportOptions
