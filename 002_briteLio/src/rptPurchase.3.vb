@@ -105,6 +105,7 @@ Partial Public Class rptPurchase
             ' ReadBytes returns a new array of exactly the file length, which replaces the one
             ' dimensioned above.
             imgData6 = brFile6.ReadBytes(fsPic6.Length)
+            brFile6.Close()
 
             Try
                 fsPic = New FileStream(Application.StartupPath & "\plugins\InventImage\" & strAdv1, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
@@ -114,6 +115,7 @@ Partial Public Class rptPurchase
             brFile = New BinaryReader(fsPic)
             Dim imgADImage(fsPic.Length + 1) As Byte
             imgADImage = brFile.ReadBytes(fsPic.Length)
+            brFile.Close()
 
             Try
                 fsPic2 = New FileStream(Application.StartupPath & "\plugins\InventImage\" & strAdv2, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
@@ -123,6 +125,7 @@ Partial Public Class rptPurchase
             brFile2 = New BinaryReader(fsPic2)
             Dim imgADImage2(fsPic2.Length + 1) As Byte
             imgADImage2 = brFile2.ReadBytes(fsPic2.Length)
+            brFile2.Close()
 
             Try
                 fsPic3 = New FileStream(Application.StartupPath & "\plugins\InventImage\" & strAdv3, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
@@ -132,6 +135,7 @@ Partial Public Class rptPurchase
             brFile3 = New BinaryReader(fsPic3)
             Dim imgADImage3(fsPic3.Length + 1) As Byte
             imgADImage3 = brFile3.ReadBytes(fsPic3.Length)
+            brFile3.Close()
 
             Try
                 fsPic4 = New FileStream(Application.StartupPath & "\plugins\InventImage\" & strAdv4, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
@@ -141,6 +145,7 @@ Partial Public Class rptPurchase
             brFile4 = New BinaryReader(fsPic4)
             Dim imgADImage4(fsPic4.Length + 1) As Byte
             imgADImage4 = brFile4.ReadBytes(fsPic4.Length)
+            brFile4.Close()
 
             Try
                 fsPic5 = New FileStream(Application.StartupPath & "\plugins\InventImage\" & strStripImag, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
@@ -150,6 +155,7 @@ Partial Public Class rptPurchase
             brFile5 = New BinaryReader(fsPic5)
             Dim imgStripImage(fsPic5.Length + 1) As Byte
             imgStripImage = brFile5.ReadBytes(fsPic5.Length)
+            brFile5.Close()
 
             Dim cmd As New OleDbCommand
             Dim da01 As New OleDbDataAdapter

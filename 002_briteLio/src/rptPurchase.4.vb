@@ -106,6 +106,7 @@ PrintRecord:
         Dim brs As New BinaryReader(fsPic)
         Dim bkimg(fsPic.Length + 1) As Byte
         bkimg = brs.ReadBytes(Convert.ToInt32(fsPic.Length))
+        brs.Close()
 
         Dim fsPicADImage As FileStream
         Try
@@ -116,6 +117,7 @@ PrintRecord:
         Dim brsADImage As New BinaryReader(fsPicADImage)
         Dim bkADImage(fsPicADImage.Length + 1) As Byte
         bkADImage = brsADImage.ReadBytes(Convert.ToInt32(fsPicADImage.Length))
+        brsADImage.Close()
 
         Dim fsPicADImage2 As FileStream
         Try
@@ -126,6 +128,7 @@ PrintRecord:
         Dim brsADImage2 As New BinaryReader(fsPicADImage2)
         Dim bkADImage2(fsPicADImage2.Length + 1) As Byte
         bkADImage2 = brsADImage2.ReadBytes(Convert.ToInt32(fsPicADImage2.Length))
+        brsADImage2.Close()
 
         Dim fsPicADImage3 As FileStream
         Try
@@ -136,6 +139,7 @@ PrintRecord:
         Dim brsADImage3 As New BinaryReader(fsPicADImage3)
         Dim bkADImage3(fsPicADImage3.Length + 1) As Byte
         bkADImage3 = brsADImage3.ReadBytes(Convert.ToInt32(fsPicADImage3.Length))
+        brsADImage3.Close()
 
         Dim fsPicADImage4 As FileStream
         Try
@@ -146,6 +150,7 @@ PrintRecord:
         Dim brsADImage4 As New BinaryReader(fsPicADImage4)
         Dim bkADImage4(fsPicADImage4.Length + 1) As Byte
         bkADImage4 = brsADImage4.ReadBytes(Convert.ToInt32(fsPicADImage4.Length))
+        brsADImage4.Close()
 
 
         Dim fsPicCmp As FileStream
@@ -157,6 +162,7 @@ PrintRecord:
         Dim brsCmp As New BinaryReader(fsPicCmp)
         Dim bkCmp(fsPicCmp.Length + 1) As Byte
         bkCmp = brsCmp.ReadBytes(Convert.ToInt32(fsPicCmp.Length))
+        brsCmp.Close()
 
 
         Dim strPoSize As String = ""
