@@ -284,21 +284,21 @@ Partial Public Class rptPurchase
                             ElseIf strProduct_Subtotal = "HSN" Then
                                 strProd_HSN = ds01.Tables("PO_Oth_Details").Rows(rowCnt).Item("Prod_HSN").ToString
                                 ' With no HSN, the label "HSN CODE :" is removed, along with a
-                                ' "[", "]", CR or LF found at the end. Replace strips every
-                                ' occurrence in the accumulated text, not only the trailing one.
+                                ' "[", "]", CR or LF found at the end. Only that trailing
+                                ' character goes; earlier ones in the accumulated text stay.
                                 If strProd_HSN = "" Then
                                     strAdvanceText = strAdvanceText.TrimEnd().Replace("HSN CODE :", "")
                                     If Strings.Right(strAdvanceText, 1) = "[" Then
-                                        strAdvanceText = strAdvanceText.TrimEnd().Replace("[", "")
+                                        strAdvanceText = strAdvanceText.Remove(strAdvanceText.Length - 1)
                                     End If
                                     If Strings.Right(strAdvanceText, 1) = "]" Then
-                                        strAdvanceText = strAdvanceText.TrimEnd().Replace("]", "")
+                                        strAdvanceText = strAdvanceText.Remove(strAdvanceText.Length - 1)
                                     End If
                                     If Strings.Right(strAdvanceText, 1) = vbCr Then
-                                        strAdvanceText = strAdvanceText.TrimEnd().Replace(vbCr, "")
+                                        strAdvanceText = strAdvanceText.TrimEnd()
                                     End If
                                     If Strings.Right(strAdvanceText, 1) = vbLf Then
-                                        strAdvanceText = strAdvanceText.TrimEnd().Replace(vbLf, "")
+                                        strAdvanceText = strAdvanceText.TrimEnd()
                                     End If
 
                                 Else

@@ -269,21 +269,20 @@ PrintRecord:
                             strHSN = GetValuefromID("Prod_HSN", "Product_Details_tb", "Prod_Id=" & sqlDs.Tables("PO_Othdtls").Rows(rowNo).Item("p.Prod_Id").ToString)
                             If strHSN = "" Then
                                 ' With no HSN, the "HSN CODE :" caption and a trailing bracket or
-                                ' line break are removed. Replace acts on the whole text built so
-                                ' far, so every "[", "]", CR or LF in it goes, not only the last
-                                ' character.
+                                ' line break are removed. Only that last character goes; earlier
+                                ' ones in the text built so far stay.
                                 strFiledVal = strFiledVal.TrimEnd().Replace("HSN CODE :", "")
                                 If Microsoft.VisualBasic.Right(strFiledVal, 1) = "[" Then
-                                    strFiledVal = strFiledVal.TrimEnd().Replace("[", "")
+                                    strFiledVal = strFiledVal.Remove(strFiledVal.Length - 1)
                                 End If
                                 If Microsoft.VisualBasic.Right(strFiledVal, 1) = "]" Then
-                                    strFiledVal = strFiledVal.TrimEnd().Replace("]", "")
+                                    strFiledVal = strFiledVal.Remove(strFiledVal.Length - 1)
                                 End If
                                 If Microsoft.VisualBasic.Right(strFiledVal, 1) = vbCr Then
-                                    strFiledVal = strFiledVal.TrimEnd().Replace(vbCr, "")
+                                    strFiledVal = strFiledVal.TrimEnd()
                                 End If
                                 If Microsoft.VisualBasic.Right(strFiledVal, 1) = vbLf Then
-                                    strFiledVal = strFiledVal.TrimEnd().Replace(vbLf, "")
+                                    strFiledVal = strFiledVal.TrimEnd()
                                 End If
 
                             Else
