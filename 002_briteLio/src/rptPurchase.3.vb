@@ -31,7 +31,9 @@ Partial Public Class rptPurchase
         If strPrintButtonInvLst = "PrintFire" Then
             If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 strPrints = PrintDialog1.PrinterSettings.PrinterName
-            Else : Exit Sub
+            Else
+                frmPurchase_List.picLoading.Visible = False
+                Exit Sub
             End If
         End If
         reportNm()
@@ -1023,10 +1025,11 @@ Partial Public Class rptPurchase
                             ' Passes run until i reaches the copy count. With
                             ' "2#Original,Duplicate", passes i=0 and i=1 each print one copy, and
                             ' a third pass rebuilds the whole report only to leave here. Exit Sub
-                            ' skips the page label and the loading indicator reset at the end. If
+                            ' skips the page label, so the loading indicator is hidden first. If
                             ' no copy string was given, split_str is Nothing and the outer Catch
                             ' ends the pass without printing.
                             If CInt(i) = Val(split_str(0)) Then
+                                frmPurchase_List.picLoading.Visible = False
                                 Exit Sub
                             Else
                                 rpt.PrintOptions.PrinterName = strPrints
@@ -1091,7 +1094,7 @@ Partial Public Class rptPurchase
             Exit Do
         Loop
         ' Reached only when the method runs to its end. The early exits for a cancelled printer
-        ' choice or the last printed copy leave the indicator visible.
+        ' choice or the last printed copy hide the indicator themselves.
         frmPurchase_List.picLoading.Visible = False
     End Sub
 

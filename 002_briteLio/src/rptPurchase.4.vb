@@ -32,7 +32,9 @@ Partial Public Class rptPurchase
         If strPrintButtonInvLst = "PrintFire" Then
             If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 prtName = PrintDialog1.PrinterSettings.PrinterName
-            Else : Exit Sub
+            Else
+                frmPurchase_List.picLoading.Visible = False
+                Exit Sub
             End If
         End If
 
@@ -1042,8 +1044,9 @@ PrintRecord:
                         ' intCopyNo counts the copies already sent. With "2#Original,Duplicate",
                         ' the Original prints at 0 and the Duplicate at 1. The third pass rebuilds
                         ' the report once more and then returns here at 2. This return also skips
-                        ' the page-button setup and the loading-indicator reset at the end.
+                        ' the page-button setup, so the loading indicator is hidden first.
                         If intCopyNo = Val(strCopyname(0)) Then
+                            frmPurchase_List.picLoading.Visible = False
                             Exit Sub
                         End If
                         rpt.PrintOptions.PrinterName = prtName
@@ -1109,7 +1112,7 @@ PrintRecord:
         End Try
 
         ' Also reached after an error swallowed by the Catch above, but not after the early
-        ' returns at the printer dialog or at the end of the copy loop.
+        ' returns at the printer dialog or at the end of the copy loop, which hide it themselves.
         frmPurchase_List.picLoading.Visible = False
     End Sub
 
