@@ -193,8 +193,8 @@ Partial Public Class frmChallanDetails
                         comboFill(txtParti, "Product_Name", "Product_Details_tb", " Prod_Id in(select Prod_Id from Product_CustProvider_dtls where Customer_Id=" & lngCustId.ToString() & ")")
                     End If
                     ' The full product list is loaded when the customer ID is not a number or when
-                    ' the customer's own list has fewer than two items.
-                    If blnCustId AndAlso txtParti.Items.Count - 1 > 0 Then
+                    ' the customer has no linked product.
+                    If blnCustId AndAlso txtParti.Items.Count > 0 Then
                     Else
                         comboFill(txtParti, "Product_Name", "Product_Details_tb", "")
                     End If

@@ -161,9 +161,8 @@ Partial Public Class frmChallanDetails
             ds.Tables("Customer_Details_tb").Rows.Clear()
 
             comboFill(txtParti, "Product_Name", "Product_Details_tb", " Prod_Id in(select Prod_Id from Product_CustProvider_dtls where Customer_Id=" & lblcustID.Text & ")")
-            ' Count - 1 > 0 means two or more items. A customer with no linked products, or only
-            ' one, gets the full product list instead.
-            If txtParti.Items.Count - 1 > 0 Then
+            ' A customer with no linked product gets the full product list instead.
+            If txtParti.Items.Count > 0 Then
             Else
                 comboFill(txtParti, "Product_Name", "Product_Details_tb", "")
             End If
