@@ -329,7 +329,7 @@ Partial Public Class frmCreditNote
     Private Sub dgvOrdOth_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgvOrdOth.CellFormatting
 
         ' Cells showing "Error" keep their default formatting.
-        If e.Value.Equals("Error") Then Exit Sub
+        If e.Value Is Nothing OrElse e.Value.Equals("Error") Then Exit Sub
         ' Any text other than "OK" in the first column wraps, and the column and rows resize so
         ' the whole message shows.
         If (e.Value <> "OK" And e.ColumnIndex = 0) Then

@@ -383,7 +383,7 @@ Partial Public Class frmDebitNote
     Private Sub dgvOrdOth_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgvOrdOth.CellFormatting
         ' Cells holding "Error" keep their default formatting. Any other first-column value except
         ' "OK" turns on wrapping and auto-sizes the rows so longer text shows in full.
-        If e.Value.Equals("Error") Then
+        If e.Value Is Nothing OrElse e.Value.Equals("Error") Then
             Exit Sub
         End If
 
