@@ -351,13 +351,13 @@ Partial Public Class frmChallanDetails
         cmbUnit.SelectedItem = -1
 
         Try
-            dtpChlDate.MinDate = ("01/01/1753")
+            dtpChlDate.MinDate = DateTimePicker.MinimumDateTime
             ' The pickers are first widened to the full range so that the narrower limits below
             ' can be set in either order. A MinDate later than the current MaxDate would throw.
-            dtpChlDate.MaxDate = ("31/12/9998")
+            dtpChlDate.MaxDate = DateTimePicker.MaximumDateTime
 
-            dtpOrdrDt.MinDate = ("01/01/1753")
-            dtpOrdrDt.MaxDate = ("31/12/9998")
+            dtpOrdrDt.MinDate = DateTimePicker.MinimumDateTime
+            dtpOrdrDt.MaxDate = DateTimePicker.MaximumDateTime
 
 
             ' The order date is limited to the span from 1 April of year Y-1 to 31 March of Y+1,

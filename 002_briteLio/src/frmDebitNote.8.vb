@@ -123,10 +123,10 @@ Partial Public Class frmDebitNote
         getTaxClearance()
 
         Try
-            dtpDateDt.MinDate = "01/01/1753"
-            dtpDateDt.MaxDate = "31/12/9998"
-            dtpOrdrDt.MinDate = "01/01/1753"
-            dtpOrdrDt.MaxDate = "31/12/9998"
+            dtpDateDt.MinDate = DateTimePicker.MinimumDateTime
+            dtpDateDt.MaxDate = DateTimePicker.MaximumDateTime
+            dtpOrdrDt.MinDate = DateTimePicker.MinimumDateTime
+            dtpOrdrDt.MaxDate = DateTimePicker.MaximumDateTime
         Catch ex As Exception
         End Try
         dtpDateDt.Value = Date.Today

@@ -71,10 +71,10 @@ Partial Public Class frmGRNDetails
             ' Widen both pickers to the full range first, because setting MinDate above the
             ' current MaxDate (or the reverse) throws. The narrowing below then cannot collide
             ' with a window left from an earlier year.
-            dtpDateDt.MinDate = "01/01/1753"
-            dtpDateDt.MaxDate = "31/12/9998"
-            dtpOrdrDt.MinDate = "01/01/1753"
-            dtpOrdrDt.MaxDate = "31/12/9998"
+            dtpDateDt.MinDate = DateTimePicker.MinimumDateTime
+            dtpDateDt.MaxDate = DateTimePicker.MaximumDateTime
+            dtpOrdrDt.MinDate = DateTimePicker.MinimumDateTime
+            dtpOrdrDt.MaxDate = DateTimePicker.MaximumDateTime
             ' The order-date window runs from 1 April of the year before strInvYear to 31 March of
             ' the year after. Any exception here is swallowed, so if a step fails the later ones
             ' are skipped and a wider range may stay in place.

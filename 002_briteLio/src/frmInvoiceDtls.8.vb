@@ -139,10 +139,10 @@ Partial Public Class frmInvoiceDtls
         getTaxClearance()
 
         Try
-            dtpDateDt.MinDate = "01/01/1753"
-            dtpDateDt.MaxDate = "31/12/9998"
-            dtpOrdrDt.MinDate = "01/01/1753"
-            dtpOrdrDt.MaxDate = "31/12/9998"
+            dtpDateDt.MinDate = DateTimePicker.MinimumDateTime
+            dtpDateDt.MaxDate = DateTimePicker.MaximumDateTime
+            dtpOrdrDt.MinDate = DateTimePicker.MinimumDateTime
+            dtpOrdrDt.MaxDate = DateTimePicker.MaximumDateTime
             dtpOrdrDt.MinDate = "01/04/" & Val(strInvYear) - 1
             dtpOrdrDt.MaxDate = "31/03/" & Val(strInvYear) + 1
         Catch ex As Exception
