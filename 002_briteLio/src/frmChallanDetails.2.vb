@@ -51,7 +51,7 @@ Partial Public Class frmChallanDetails
     ''' "Ok", or when strAllwEsc is anything else; otherwise the close is cancelled and the form
     ''' stays open.
     ''' </summary>
-    Private Sub frmInvoiceDetails_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmChallanDetails_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         strFirstTime = ""
         If strAllwEsc = "True" Then
             If frmMessgage.strClickbtn = "Ok" Then
@@ -63,7 +63,7 @@ Partial Public Class frmChallanDetails
             Me.Dispose()
         End If
     End Sub
-    Private Sub frmInvDup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmChallanDetails_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' "FT" marks that Load is running; it is cleared again once setup is done.
         strFirstTime = "FT"
         strLastInvFlowControl = ""

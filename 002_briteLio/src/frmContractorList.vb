@@ -71,7 +71,7 @@ Public Class frmContractorList
         End Try
     End Sub
 
-    Private Sub frmCustList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmContractorList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' When Esc is allowed, closing goes through only if the last message dialog returned "Ok".
         If strAllwEsc = "True" Then
             If frmMessgage.strClickbtn = "Ok" Then
@@ -82,7 +82,7 @@ Public Class frmContractorList
         End If
     End Sub
 
-    Private Sub frmCustDetails_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmContractorList_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = lblTitle.Text
         txtSearch.Text = ""
         txtSearch.Select()

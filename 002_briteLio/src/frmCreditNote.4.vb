@@ -9,7 +9,7 @@ Partial Public Class frmCreditNote
     ''' Both grids are cleared first, so a failed or skipped load leaves them empty rather than
     ''' showing the previous invoice's lines.
     ''' </summary>
-    Private Sub txtRevInv_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRevPO.SelectedIndexChanged
+    Private Sub txtRevPO_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRevPO.SelectedIndexChanged
         dgvPurOrd.Rows.Clear()
         dgvOrdOth.Rows.Clear()
         ' Nothing loads unless strRevPo has been set to a non-empty value before the selection

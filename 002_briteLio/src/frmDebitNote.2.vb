@@ -87,7 +87,7 @@ Partial Class frmDebitNote
     ''' Handles Me.FormClosing binds this to every close request on this form, whatever the method
     ''' name says.
     ''' </summary>
-    Private Sub frmInvoiceDetails_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmDebitNote_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' This is cleared before any branch, so the reset also happens when the close is cancelled
         ' below.
         strFirstTime = ""

@@ -11,7 +11,7 @@ Partial Public Class frmDebitNote
     ''' Both grids are cleared before any check, so a blank guard, an unknown bill or a failed load
     ''' leaves them empty.
     ''' </summary>
-    Private Sub txtRevInv_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRevPO.SelectedIndexChanged
+    Private Sub txtRevPO_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtRevPO.SelectedIndexChanged
 
         dgvPurOrd.Rows.Clear()
         dgvOrdOth.Rows.Clear()

@@ -76,7 +76,7 @@ Partial Class frmGRNDetails
     ''' <summary>
     ''' Closing clears strFirstTime first, so it is reset even when the close is cancelled below.
     ''' </summary>
-    Private Sub frmInvoiceDetails_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmGRNDetails_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         strFirstTime = ""
         ' Both tests are exact, case-sensitive string compares. Only "True" turns on the
         ' confirmation check, and only "Ok" then lets the form close. Any other value, including
@@ -92,7 +92,7 @@ Partial Class frmGRNDetails
         End If
     End Sub
 
-    Private Sub frmInvDup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmGRNDetails_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim columnindex As Integer
         Dim s As Integer
 

@@ -80,7 +80,7 @@ Public Class frmGRNList
         End Try
     End Sub
 
-    Private Sub frmCustList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmGRNList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' When Esc is allowed, closing goes through only if the last message dialog returned "Ok".
         ' That covers the confirmation in picClose_Click.
         If strAllwEsc = "True" Then
@@ -92,7 +92,7 @@ Public Class frmGRNList
         End If
     End Sub
 
-    Private Sub frmCustDetails_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmGRNList_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The form is sized to the primary screen less 400 wide and 200 high, then centred. For
         ' example, 1366x768 gives 966x568 at (200, 100).
         Dim intscrH As Integer = Screen.PrimaryScreen.Bounds.Width - 400

@@ -62,7 +62,7 @@ Partial Public Class frmPurchase_Dtls
     Friend WithEvents picLoading As System.Windows.Forms.PictureBox
     Friend WithEvents Label225 As System.Windows.Forms.Label
 
-    Private Sub frmInvoiceDetails_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmPurchase_Dtls_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' This is cleared even when the close is then cancelled.
         strFirstTime = ""
         ' With the confirmation flag set to "True", the form closes only if the message form
@@ -80,7 +80,7 @@ Partial Public Class frmPurchase_Dtls
 
     End Sub
 
-    Private Sub frmInvDup_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPurchase_Dtls_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' strFirstTime holds "FT" only while the load steps run, and it is cleared before the
         ' final scan.
         strFirstTime = "FT"

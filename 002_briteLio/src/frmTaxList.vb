@@ -67,7 +67,7 @@ Public Class frmTaxList
         End Try
     End Sub
 
-    Private Sub frmCustList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmTaxList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' When Esc is allowed, closing goes through only if the last message dialog returned "Ok".
         If strAllwEsc = "True" Then
             If frmMessgage.strClickbtn = "Ok" Then
@@ -78,7 +78,7 @@ Public Class frmTaxList
         End If
     End Sub
 
-    Private Sub frmCustDetails_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTaxList_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         txtSearch.Text = ""
         txtSearch.Select()

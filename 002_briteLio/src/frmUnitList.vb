@@ -67,7 +67,7 @@ Public Class frmUnitList
         End Try
     End Sub
 
-    Private Sub frmCustList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmUnitList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' When Esc is allowed, closing goes through only if the last message dialog returned "Ok".
         If strAllwEsc = "True" Then
             If frmMessgage.strClickbtn = "Ok" Then
@@ -78,7 +78,7 @@ Public Class frmUnitList
         End If
     End Sub
 
-    Private Sub frmCustDetails_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmUnitList_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         clearUnit()
         txtSearch.Text = ""
         txtSearch.Select()

@@ -46,7 +46,7 @@ Public Class rptChallans
     'Code For Moving Form End Here
     Dim TotalPage As Integer = 0
 
-    Private Sub rptReporting_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub rptChallans_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ltpRow As Integer
         strPrintButtonInvLst = ""
         ' Both flags are cleared so the first reportView runs without a copy selection or the

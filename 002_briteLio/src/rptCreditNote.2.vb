@@ -8,7 +8,7 @@ Partial Public Class rptCreditNote
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub rptInvoice_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub rptCreditNote_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         strPrintButtonInvLst = ""
         For inti As Integer = 0 To flwCnt.Controls.Count - 1

@@ -7,7 +7,7 @@ Imports System.Drawing.Printing
 Partial Public Class rptDebitNote
     Inherits System.Windows.Forms.Form
 
-    Private Sub rptInvoice_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub rptDebitNote_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         strPrintButtonInvLst = ""
         Dim i As Integer
         ' Only controls already in flwCnt at load get the hover handlers.

@@ -14,7 +14,7 @@ Partial Public Class rptPurchase
     Inherits System.Windows.Forms.Form
 
     Dim rpt As Object
-    Private Sub rptReporting_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub rptPurchase_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i, wdth, hght, hdiff, wdiff As Integer
         strPrintButtonInvLst = ""
         For i = 0 To flwCnt.Controls.Count - 1

@@ -10,7 +10,7 @@ Public Class rptRcpt
     Private MouseDownX As Integer
     Private MouseDownY As Integer
     Private IsFormBeingDragged As Boolean = False
-    Private Sub rptReporting_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub rptRcpt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblRpt.Text = "Receipt Voucher - Print Preview"
         For intBtn As Integer = 0 To flwCnt.Controls.Count - 1
             AddHandler flwCnt.Controls(intBtn).MouseEnter, AddressOf btn_MouseEnter
