@@ -51,7 +51,7 @@ Public Class frmAddMoreSupplier
         Me.Close()
     End Sub
 
-    Private Sub frmProductDetails_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmAddMoreSupplier_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If strAllwEsc = "True" Then Exit Sub
         Me.Dispose()
     End Sub

@@ -134,7 +134,7 @@ Partial Public Class frmContractorDtls
 
     End Sub
 
-    Private Sub frmCreateCust_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmContractorDtls_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
 
 
@@ -261,7 +261,7 @@ Partial Public Class frmContractorDtls
         End If
     End Sub
 
-    Private Sub frmCreateCust_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmContractorDtls_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         strLastControl = ""
         Call clear()
         Call Refershdata()

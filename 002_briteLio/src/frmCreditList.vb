@@ -100,7 +100,7 @@ Public Class frmCreditList
     ''' With strAllwEsc set, closing goes ahead only if the last frmMessgage answer was Ok, which
     ''' picClose_Click asks for before calling Close.
     ''' </summary>
-    Private Sub frmInvoiceList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmCreditList_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If strAllwEsc = "True" Then
             If frmMessgage.strClickbtn = "Ok" Then
                 Me.Dispose()
@@ -111,7 +111,7 @@ Public Class frmCreditList
             Me.Dispose()
         End If
     End Sub
-    Private Sub frmCustDetails_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCreditList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         picLoading.Visible = False
         ' TotalCount must run before search, since search reads its row limit from cmbPages. Its
         ' selection change runs a first search before strPONoSettin and the search box are set,

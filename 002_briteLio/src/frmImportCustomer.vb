@@ -7,7 +7,7 @@ Public Class frmImportCustomer
     Dim DtSet As New DataSet
     Dim qry As String = ""
 
-    Private Sub frmDataMerger_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmImportCustomer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Proceed stays hidden until a spreadsheet has loaded into the grid.
         btnLogin.Visible = False
         picLoading.Visible = False

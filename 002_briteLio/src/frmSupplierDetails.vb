@@ -96,7 +96,7 @@ Partial Public Class frmSupplierDetails
         End If
     End Sub
 
-    Private Sub frmCreateCust_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmSupplierDetails_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
     End Sub
 
@@ -202,7 +202,7 @@ Partial Public Class frmSupplierDetails
         End If
     End Sub
 
-    Private Sub frmCreateCust_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmSupplierDetails_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         strLastControl = ""
         ' clear() must run before Refershdata. It resets fields and refills the combos, so running
         ' it afterwards would wipe the loaded record. It also applies strMode, which must be set
