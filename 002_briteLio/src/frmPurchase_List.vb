@@ -123,7 +123,7 @@ Public Class frmPurchase_List
     End Sub
 
     Private Sub txtSearch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSearch.KeyPress
-        If Asc(e.KeyChar) = 13 Then search()
+        If Asc(e.KeyChar) = Keys.Enter Then search()
     End Sub
 
     Private Sub btnShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShow.Click
