@@ -104,9 +104,7 @@ Module Validation
 
     End Function
     Public Function applyRuppeesformat(ByVal dVal As Double)
-        Dim strAmt As String
-        strAmt = dVal.ToString(strRsSign, System.Globalization.CultureInfo.CreateSpecificCulture(strFormatRs))
-        Return strAmt
+        Return dVal.ToString(strRsSign, System.Globalization.CultureInfo.CreateSpecificCulture(strFormatRs))
     End Function
     Public Sub txt_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
         sender.BackColor = System.Drawing.ColorTranslator.FromHtml("250,250,250")
