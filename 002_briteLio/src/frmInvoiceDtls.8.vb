@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 Partial Public Class frmInvoiceDtls
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmInvoiceDetails_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmInvoiceDtls_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         strFirstTime = ""
         If strAllwEsc = "True" Then
             If frmMessgage.strClickbtn = "Ok" Then
@@ -16,7 +16,7 @@ Partial Public Class frmInvoiceDtls
         End If
     End Sub
 
-    Private Sub frmInvDup_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmInvoiceDtls_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' "FT" keeps the customer handlers quiet while the form is set up.
         strFirstTime = "FT"
         pnlOthCotrol.Width = 24
