@@ -1,4 +1,0 @@
-Partial Public Class frmNewMain
-    Inherits System.Windows.Forms.Form
-
-End Class
