@@ -243,11 +243,6 @@ Partial Public Class frmContractorDtls
                 Next
                 ds.Tables("Vendor_Details_tb").Rows.Clear()
 
-                oReadda1.Dispose()
-                ds1.Dispose()
-                oReadda.Dispose()
-
-                con.Close()
             Catch ex As Exception
                 ' Errors are logged and swallowed; the form still opens with whatever had been
                 ' filled in.

@@ -189,10 +189,6 @@ Partial Public Class frmCustomerDetails
                 End If
                 sqlDS.Tables("Customer_Details_tb").Rows.Clear()
 
-                adp.Dispose()
-                ds.Dispose()
-                sqlAdp.Dispose()
-                con.Close()
             Catch ex As Exception
                 writeinLog("Error in Retriving Customer Data - " & ex.Message())
             Finally

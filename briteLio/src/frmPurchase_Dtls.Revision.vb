@@ -178,7 +178,6 @@ Partial Public Class frmPurchase_Dtls
 
                     Newds.Dispose()
                     sqldata.Dispose()
-                    con.Close()
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
                 Finally

@@ -157,9 +157,6 @@ Partial Public Class frmReportWizard
             chk.DataSource = list
             ' Binding selects the first entry, and this leaves nothing selected.
             chk.SelectedIndex = -1
-            dt.Dispose()
-            da.Dispose()
-            con.Close()
         Catch ex As Exception
 
         Finally

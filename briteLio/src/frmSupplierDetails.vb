@@ -187,10 +187,6 @@ Partial Public Class frmSupplierDetails
                 End If
                 sqlDS.Tables("Supplier_Details_tb").Rows.Clear()
 
-                adp.Dispose()
-                ds.Dispose()
-                sqlAdp.Dispose()
-                con.Close()
             Catch ex As Exception
                 writeinLog("Error in Retriving Supplier Data - " & ex.Message())
             Finally

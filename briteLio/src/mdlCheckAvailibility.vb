@@ -30,7 +30,6 @@ Module mdlCheckAvailibility
             ds.Tables("tbl_Dtls").Rows.Clear()
             ds.Dispose()
             da.Dispose()
-            con.Close()
         Catch ex As Exception
            
         Finally
