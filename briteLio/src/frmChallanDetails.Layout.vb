@@ -337,7 +337,7 @@ Partial Public Class frmChallanDetails
                 txtCHNo.Text = sqlDst.Tables("Challan_tb").Rows(0).Item("Chl_No")
                 cmbCustNM.Text = sqlDst.Tables("Challan_tb").Rows(0).Item("Customer_Name")
                 If strInvYear <> "" Then cmbCustNM.Enabled = False
-                dtpChlDate.Value = Convert.ToDateTime(sqlDst.Tables("Challan_tb").Rows(0).Item("Chl_Date")).Date
+                dtpChlDate.Value = CDate(sqlDst.Tables("Challan_tb").Rows(0).Item("Chl_Date")).Date
 
                 strcustId = sqlDst.Tables("Challan_tb").Rows(0).Item("c.Customer_Id")
                 strPORepID = sqlDst.Tables("Challan_tb").Rows(0).Item("RepId")

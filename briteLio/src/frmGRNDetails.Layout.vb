@@ -258,7 +258,7 @@ Partial Public Class frmGRNDetails
                 If strUpFlg <> "" Then
                     cmbCustNM.Enabled = False
                 End If
-                dtpDateDt.Value = DateTime.Parse(dstInfo.Tables("GRN_Tb").Rows(0)("GRN_Date")).Date
+                dtpDateDt.Value = CDate(dstInfo.Tables("GRN_Tb").Rows(0)("GRN_Date")).Date
                 splt = dstInfo.Tables("GRN_Tb").Rows(0)("c.Supplier_Id")
 
                 ' loadOthControls reads this value to choose its setting rows.

@@ -310,10 +310,10 @@ Partial Public Class rptDebitNote
                     ' "]" or line break. Only that trailing character is removed.
                     strHeader = strHeader.TrimEnd().Replace("HSN CODE :", "")
                     If Microsoft.VisualBasic.Right(strHeader, 1) = "[" Then
-                      strHeader = strHeader.Substring(0, strHeader.Length - 1)
+                      strHeader = strHeader.Remove(strHeader.Length - 1)
                     End If
                     If Microsoft.VisualBasic.Right(strHeader, 1) = "]" Then
-                      strHeader = strHeader.Substring(0, strHeader.Length - 1)
+                      strHeader = strHeader.Remove(strHeader.Length - 1)
                     End If
                     If Microsoft.VisualBasic.Right(strHeader, 1) = vbCr Then
                       strHeader = strHeader.TrimEnd()
