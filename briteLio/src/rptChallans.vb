@@ -512,8 +512,8 @@ Public Class rptChallans
                     rowData.Item("picCompDetails") = imgBkOth
                     ' Every item becomes exactly one row, but the last one is added only after the
                     ' loop. Earlier rows get ADImage and ADImage2 (images three and four, as in the
-                    ' other reports) after being added, which still
-                    ' changes the row now held in the table.
+                    ' other reports) after being added, which still changes the row now held in the
+                    ' table.
                     If intRow = LLIntLtp Then
                     Else
                         challanDataTable.Rows.Add(rowData)
