@@ -30,7 +30,7 @@ Public Class PurchaseJobTests
 
     ''' <summary>Raises a control's event as the user's action does (focus lost, key, mouse click).</summary>
     Private Shared Sub Raise(c As Control, method As String, e As EventArgs)
-        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+        c.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
     End Sub
 
     Private Shared Function Find(f As Form, name As String) As Control
@@ -87,7 +87,7 @@ Public Class PurchaseJobTests
                                                       Dim cmb = DirectCast(Find(f, "cmbCustNM"), ComboBox)
                                                       cmb.SelectedIndex = -1
                                                       cmb.Text = "New Co"
-                                                      GetType(ComboBox).GetMethod("OnSelectedIndexChanged", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(cmb, {EventArgs.Empty})
+                                                      Raise(cmb, "OnSelectedIndexChanged", EventArgs.Empty)
                                                       Assert.Equal("", f.lblcustID.Text)
                                                       Assert.DoesNotContain("Please Enter GST State Of New Co", ui.Messages)
                                                       cmb.SelectedIndex = cmb.Items.IndexOf("Steel Co")
