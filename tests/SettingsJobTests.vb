@@ -147,6 +147,10 @@ Public Class SettingsJobTests
             Ui.Run(Sub(ui)
                        Dim main = ui.Login()
                        ui.Answer(Of frmSettings)(Sub(f)
+                                                     ' A chosen folder that is gone (the stick taken out): the failed copy is said.
+                                                     f.fld.SelectedPath = Path.Combine(dir, "gone")
+                                                     Apply(f.btnBackupNow)
+                                                     Assert.Equal("frmMessgage", ui.Dialogs.Last())
                                                      f.fld.SelectedPath = dir
                                                      Apply(f.btnBackupNow)
                                                      f.lblPath.Text = dir

@@ -236,8 +236,8 @@ Partial Public Class frmSettings
         Try
             If con.State = ConnectionState.Closed Then con.Open()
             sqlback.Connection = con
-            ' The log row is written before the backup runs. If anything fails, the empty catch
-            ' shows nothing and frmDone is skipped.
+            ' The log row is written before the backup runs. If anything fails, the catch shows
+            ' the error and frmDone is skipped.
             sqlback.CommandText = "Insert into UserLog_BackUp_dtls(BackUpDate,BackUpTime,BackupPath) values(?,?,?)"
             sqlback.Parameters.AddWithValue("@BackUpDate", Format(Date.Today, "MM-dd-yyyy"))
             sqlback.Parameters.AddWithValue("@BackUpTime", CStr(TimeOfDay))
@@ -250,8 +250,8 @@ Partial Public Class frmSettings
             IO.File.Copy(Application.StartupPath & "\plugins\jar\bin\com\techEInvent_db.mdb", IO.Path.Combine(strPath, "ZennotroBackUP" & strBkMonth & "," & strBkDate & "," & strBkYear & ".bak"), True)
             frmDone.ShowDialog(Me)
         Catch ex As Exception
-
-
+            frmMessgage.lblMessage.Text = ex.Message
+            frmMessgage.ShowDialog(Me)
         End Try
 
     End Sub
