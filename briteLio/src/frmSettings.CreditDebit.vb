@@ -273,11 +273,11 @@ Partial Public Class frmSettings
             ts.Commit()
             con.Close()
         Catch ex As Exception
-            ts.Rollback()
+            If ts IsNot Nothing Then ts.Rollback()
         End Try
         ' These run whether the save committed or rolled back.
         ApplyChange()
-        ts.Dispose()
+        If ts IsNot Nothing Then ts.Dispose()
 
     End Sub
 #End Region

@@ -180,11 +180,11 @@ Partial Public Class frmSettings
             ts.Commit()
             con.Close()
         Catch ex As Exception
-            ts.Rollback()
+            If ts IsNot Nothing Then ts.Rollback()
         End Try
         ' Runs after both commit and rollback.
         ApplyChange()
-        ts.Dispose()
+        If ts IsNot Nothing Then ts.Dispose()
     End Sub
 
 
@@ -331,9 +331,9 @@ Partial Public Class frmSettings
             ' Runs only after a successful commit.
             ApplyChange()
         Catch ex As Exception
-            ts.Rollback()
+            If ts IsNot Nothing Then ts.Rollback()
         End Try
-        ts.Dispose()
+        If ts IsNot Nothing Then ts.Dispose()
     End Sub
 
     Private Sub btnGenSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
@@ -425,10 +425,10 @@ Partial Public Class frmSettings
             strUid = strLoginID
             con.Close()
         Catch ex As Exception
-            ts.Rollback()
+            If ts IsNot Nothing Then ts.Rollback()
         End Try
         ApplyChange()
-        ts.Dispose()
+        If ts IsNot Nothing Then ts.Dispose()
     End Sub
 #End Region
 

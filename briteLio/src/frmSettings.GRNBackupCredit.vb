@@ -180,10 +180,10 @@ Partial Public Class frmSettings
             con.Close()
         Catch ex As Exception
             ' On failure the transaction is rolled back, but ApplyChange still runs afterward.
-            ts.Rollback()
+            If ts IsNot Nothing Then ts.Rollback()
         End Try
         ApplyChange()
-        ts.Dispose()
+        If ts IsNot Nothing Then ts.Dispose()
     End Sub
 
     Private Sub chkISPre_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkISPre.CheckedChanged
@@ -315,10 +315,10 @@ Partial Public Class frmSettings
                 tsBackup.Commit()
                 con.Close()
             Catch ex As Exception
-                tsBackup.Rollback()
+                If tsBackup IsNot Nothing Then tsBackup.Rollback()
             End Try
             ApplyChange()
-            tsBackup.Dispose()
+            If tsBackup IsNot Nothing Then tsBackup.Dispose()
         End If
     End Sub
     Private Sub btnBackupSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackupSave.Click
