@@ -266,6 +266,13 @@ Public Class ReportsJobTests
         Ui.Run(Sub(ui)
                    Seed()
                    Dim main = ui.Login()
+                   ' The default period, This Financial Year, is April to March of the working year in any month.
+                   ui.Answer(Of frmReportWizard)(Sub(w)
+                                                     Dim y = CInt(Left(strInvYear, 4))
+                                                     Assert.Equal({New Date(y, 4, 1), New Date(y + 1, 3, 31)}, {w.dtpStart.Value.Date, w.dtpEnd.Value.Date})
+                                                     w.Close()
+                                                 End Sub)
+                   ui.Click(main.SalesReportToolStripMenuItem)
                    Assert.Equal("", Wizard(ui, main.SalesReportToolStripMenuItem, month:=6))
                    Assert.Contains("Sorry! There is no data as per your search", ui.Messages)
                    Assert.Equal("", Wizard(ui, main.SalesReportToolStripMenuItem, party:="Zeta Mart"))

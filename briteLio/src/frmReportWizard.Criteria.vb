@@ -156,15 +156,10 @@ Partial Public Class frmReportWizard
             dtpStart.Enabled = False
             dtpEnd.Enabled = False
             Try
-                ' The year runs April to March. With StartYear 2016, a run in February gives
-                ' 01/04/2015 to 31/03/2016, and any other month gives 01/04/2016 to 31/03/2017.
-                If Date.Now.Month = 1 Or Date.Now.Month = 2 Or Date.Now.Month = 3 Then
-                    dtpStart.Value = "01/04/" & Val(StartYear) - 1
-                    dtpEnd.Value = "31/03/" & StartYear
-                Else
-                    dtpStart.Value = "01/04/" & StartYear
-                    dtpEnd.Value = "31/03/" & Val(StartYear) + 1
-                End If
+                ' The year runs April to March. StartYear is the working year's first year, so
+                ' StartYear 2016 gives 01/04/2016 to 31/03/2017 in any month of the run.
+                dtpStart.Value = "01/04/" & StartYear
+                dtpEnd.Value = "31/03/" & Val(StartYear) + 1
             Catch ex As Exception
                 dtpStart.Value = "01/04/" & StartYear
                 dtpEnd.Value = "31/03/" & Val(StartYear) + 1
