@@ -996,7 +996,7 @@ Partial Public Class frmReportWizard
                     Loop
                     sqlDspending.Tables("pending").Rows.Clear()
                 Catch ex As Exception
-
+                    MsgBox("Report " & ex.Message)
                 End Try
             ElseIf strReportNm = "Product Ranking Report" Then
                 dtTbl.Columns.Add("Code", System.Type.GetType("System.String"))
@@ -1473,7 +1473,7 @@ Partial Public Class frmReportWizard
             End If
 
         Catch ex As Exception
-
+            MsgBox("Report " & ex.Message)
         End Try
 
         ' Through the form: Mono runs an Invoke on a control without a window (the hidden grid) on
