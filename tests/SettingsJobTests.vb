@@ -309,6 +309,11 @@ Public Class SettingsJobTests
         run("insert into 1_Challan_Other_tb values ('CH/1-19', 1, 0, 3, 3, 1, 30, 90, '', '', '', '', '', '', '', '', '')")
         run("insert into 1_Invoice_tb (Customer_ID, Inv_No, Inv_Dt, Challan_No, Challan_Dt, Ord_Dt, LR_Dt, Grd_Amt, InvYear) values (4, 'INV/1-19', '2019-05-06', 'CH/1-19', '2019-05-04', '2019-05-01', '2019-05-06', 106, '2019/20')")
         run("insert into 1_Inv_Other_tb (Inv_No, Prod_iD, Qty, Unit_Id, Rate, Inv_Amt) values ('INV/1-19', 1, 3, 3, 30, 90)")
+        ' A challan and an invoice whose customer the older file no longer has.
+        run("insert into 1_Challan_tb values (8, 'CH/2-19', '2019-05-05', 'PO8', '2019-05-01', 30, 0, '2019/20', '', '', '', '', '')")
+        run("insert into 1_Challan_Other_tb values ('CH/2-19', 1, 0, 1, 3, 1, 30, 30, '', '', '', '', '', '', '', '', '')")
+        run("insert into 1_Invoice_tb (Customer_ID, Inv_No, Inv_Dt, Challan_No, Challan_Dt, Ord_Dt, LR_Dt, Grd_Amt, InvYear) values (8, 'INV/2-19', '2019-05-07', 'CH/2-19', '2019-05-05', '2019-05-01', '2019-05-07', 35, '2019/20')")
+        run("insert into 1_Inv_Other_tb (Inv_No, Prod_iD, Qty, Unit_Id, Rate, Inv_Amt) values ('INV/2-19', 1, 1, 3, 30, 30)")
         run("insert into Invoice_No_Setting values ('2019/20', 'INV', 4)")
         run("insert into ChallanNo_Setting values ('2019/20', 'CH', 6)")
         Return file
@@ -382,6 +387,10 @@ Public Class SettingsJobTests
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Challan_Oth_Details where trim(Chl_No)='CH/1-19' and Qty=3")))
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_Details_tb where Inv_No='INV/1-19' and Grd_Amt=106 and Customer_ID=?", cust)))
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_Oth_Details where Inv_No='INV/1-19' and Qty=3")))
+                       ' Those of the customer the older file lacks come in under a customer of the name found there (none).
+                       Dim gone = Ui.Value("select Customer_ID from Customer_Details_tb where Customer_Name=''")
+                       Assert.Equal(1, CInt(Ui.Value("select count(*) from Challan_Details_tb where trim(Chl_No)='CH/2-19' and Customer_ID=?", gone)))
+                       Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_Details_tb where Inv_No='INV/2-19' and Customer_ID=?", gone)))
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_No_Setting where Inv_Setting_Year='2019/20' and Inv_StartId=4")))
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Chl_No_Setting where Chl_Setting_Year='2019/20' and Chl_StartId=6")))
                    End Sub)

@@ -357,6 +357,11 @@ Public Class frmDataMerger
 ChckChlnExst:
                 SCustname = GetValuefromID("Customer_ID", "Customer_Details_tb", "Customer_Name='" & StrQuoteReplace(BCustname) & "'")
                 If SCustname = "" Then
+                    Dim cmdCust As OleDbCommand = New OleDbCommand("insert into Customer_Details_tb(Customer_Name,CreatedBy,CreationDate)values(?,?," & strCurrDate & ")", con)
+                    cmdCust.Parameters.AddWithValue("?", BCustname)
+                    cmdCust.Parameters.AddWithValue("?", strLoginID)
+                    If con.State = ConnectionState.Closed Then con.Open()
+                    cmdCust.ExecuteNonQuery()
                     GoTo ChckChlnExst
                 End If
 
@@ -475,6 +480,11 @@ ChckChlnExst:
 ChckCustExst:
                 SCustname = GetValuefromID("Customer_ID", "Customer_Details_tb", "Customer_Name='" & StrQuoteReplace(BCustname) & "'")
                 If SCustname = "" Then
+                    Dim cmdCust As OleDbCommand = New OleDbCommand("insert into Customer_Details_tb(Customer_Name,CreatedBy,CreationDate)values(?,?," & strCurrDate & ")", con)
+                    cmdCust.Parameters.AddWithValue("?", BCustname)
+                    cmdCust.Parameters.AddWithValue("?", strLoginID)
+                    If con.State = ConnectionState.Closed Then con.Open()
+                    cmdCust.ExecuteNonQuery()
                     GoTo ChckCustExst
                 End If
 
