@@ -138,7 +138,7 @@ Public Class frmDataMerger
 
             getCustDataFromEss()
         Catch ex As Exception
-
+            MsgBox("Error : " & ex.Message)
         End Try
     End Sub
     Sub getCustDataFromEss()
