@@ -460,7 +460,7 @@ Partial Public Class frmSettings
 #Region "rbDbtBlank_CheckedChanged"
     Private Sub rdDbtBlank_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdDbtBlank.CheckedChanged
         If rdDbtBlank.Checked = True Then
-            strInvPrnt = "blank"
+            strDbtPrnt = "blank"
             grpDbtStrip.Enabled = True
             grpDbtMargin.Enabled = False
         End If
