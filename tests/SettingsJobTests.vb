@@ -186,6 +186,18 @@ Public Class SettingsJobTests
                    ui.Click(main.SettingToolStripMenuItem1)
                    Assert.Equal({"Please Select Valid Challan Financial Year"}, ui.Messages)
                    Assert.Equal(1, CInt(Ui.Value("select PO_StartId from PO_No_Setting where PO_Setting_Year=?", mdlConnect.strInvYear)))
+
+                   ' The database folder cannot be reached: the challan and invoice saves fail without a crash.
+                   ui.Answer(Of frmSettings)(Sub(f)
+                                                 Dim con = GetType(frmSettings).GetField("con", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                                                 Dim cs As String = con.ConnectionString
+                                                 con.Close() : con.ConnectionString = cs.Replace("techEInvent_db.mdb", "gone\techEInvent_db.mdb")
+                                                 f.txtChlStart.Text = "70" : Apply(f.btnChlSave)
+                                                 f.txtIStart.Text = "71" : Apply(f.btnInvSave)
+                                                 con.ConnectionString = cs
+                                                 f.Close()
+                                             End Sub)
+                   ui.Click(main.SettingToolStripMenuItem1)
                End Sub)
     End Sub
 

@@ -206,8 +206,9 @@ Partial Public Class frmSettings
             ts.Dispose()
             con.Close()
         Catch ex As Exception
-            ts.Rollback()
-            ts.Dispose()
+            ' Rolls back only a transaction that was begun and is still pending (not committed).
+            If ts IsNot Nothing AndAlso ts.Connection IsNot Nothing Then ts.Rollback()
+            If ts IsNot Nothing Then ts.Dispose()
         End Try
         ' Clears the shared strYear so other handlers start without a stale year.
         strYear = ""

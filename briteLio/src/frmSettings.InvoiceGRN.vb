@@ -187,12 +187,12 @@ Partial Public Class frmSettings
             con.Close()
 
         Catch ex As Exception
-            ts.Rollback()
+            If ts IsNot Nothing Then ts.Rollback()
         End Try
         ' ApplyChange runs after both a commit and a rollback.
         Call ApplyChange()
 
-        ts.Dispose()
+        If ts IsNot Nothing Then ts.Dispose()
     End Sub
 
     ''' <summary>
