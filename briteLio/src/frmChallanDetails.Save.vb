@@ -275,7 +275,7 @@ Partial Public Class frmChallanDetails
             frmDone.ShowDialog(Me)
         Catch ex As Exception
             MsgBox("Error in save :  " & ex.Message.ToString)
-            tran.Rollback()
+            If tran IsNot Nothing Then tran.Rollback()
             If strEditChlNo = "" Then
                 strChlNo = ""
             End If

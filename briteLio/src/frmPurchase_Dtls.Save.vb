@@ -214,7 +214,7 @@ Partial Public Class frmPurchase_Dtls
             End If
             frmDone.ShowDialog(Me)
         Catch ex As Exception
-            tnx.Rollback()
+            If tnx IsNot Nothing Then tnx.Rollback()
             If strOrder = "" Then
                 strPurNo = ""
             End If
