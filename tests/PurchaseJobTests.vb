@@ -115,6 +115,25 @@ Public Class PurchaseJobTests
                    Assert.Equal(20.0, CDbl(Ui.Value("select Qty from PO_Oth_Details where PO_No=? and Prod_Id=2", no)))
                    Assert.Equal(106.0, CDbl(Ui.Value("select Grd_Amt from PO_Details_tb where PO_No=?", no)))
                    Assert.Contains("frmCopyPrint", ui.Dialogs)
+
+                   ' Another year's order, found by its supplier, is not in the working year: its save is no success.
+                   Ui.Exec("insert into PO_Details_tb (PO_No,InvYear,Supplier_ID,PO_Date,RepId) values ('2015/16-1','2015/16',1,?,1)", Date.Today)
+                   Dim shown = ui.Messages.Count
+                   ui.Answer(Of frmPurchase_List)(Sub(l)
+                                                      l.txtSearch.Text = "steel"
+                                                      Ui.Press(l.btnShow)
+                                                      l.dgvInv.CurrentCell = l.dgvInv.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(1).Value = "2015/16-1").Cells(1)
+                                                      ui.Answer(Of frmPurchase_Dtls)(Sub(f)
+                                                                                         Supplier(f, "Steel Co")
+                                                                                         AddLine(f, "Nut", "2")
+                                                                                         f.btnSave.PerformClick()
+                                                                                         f.Close()
+                                                                                     End Sub)
+                                                      Ui.Press(l.picEdit)
+                                                      l.Close()
+                                                  End Sub)
+                   ui.Click(main.OrderListToolStripMenuItem)
+                   Assert.DoesNotContain("Done Successfully", ui.Messages.Skip(shown))
                End Sub)
     End Sub
 

@@ -118,6 +118,24 @@ Public Class SalesJobTests
                    Assert.Contains("Are you sure want to Delete?", ui.Messages)
                    Assert.Equal(0, CInt(Ui.Value("select count(*) from Challan_Details_tb")))
                    Assert.Equal(0, CInt(Ui.Value("select count(*) from Challan_Oth_Details")))
+
+                   ' Another year's challan, found by its customer, is not in the working year: its save is no success.
+                   Ui.Exec("insert into Challan_Details_tb (Chl_No,InvYear,Customer_ID,Chl_Date) values ('2015/16-1','2015/16',2,?)", Date.Today)
+                   Dim shown = ui.Messages.Count
+                   ui.Answer(Of frmChallanList)(Sub(l)
+                                                    l.txtSearch.Text = "guj"
+                                                    Ui.Press(l.btnShow)
+                                                    ui.Answer(Of frmChallanDetails)(Sub(f)
+                                                                                        Customer(f, "Gujarat Traders")
+                                                                                        AddLine(f, f.dgvChallan, "Nut", "2")
+                                                                                        f.btnSave.PerformClick()
+                                                                                        f.Close()
+                                                                                    End Sub)
+                                                    Ui.Press(l.picEdit)
+                                                    l.Close()
+                                                End Sub)
+                   ui.Click(main.ChallanListToolStripMenuItem1)
+                   Assert.DoesNotContain("Done Successfully", ui.Messages.Skip(shown))
                End Sub)
     End Sub
     <Fact>

@@ -269,13 +269,13 @@ Partial Public Class frmChallanDetails
                 Next
                 tran.Commit()
             Else
-
+                Throw New Exception("Challan " & strChlNo & " not found")
             End If
 
             frmDone.ShowDialog(Me)
         Catch ex As Exception
-            MsgBox("Error in save :  " & ex.Message.ToString)
             If tran IsNot Nothing Then tran.Rollback()
+            MsgBox("Error in save :  " & ex.Message.ToString)
             If strEditChlNo = "" Then
                 strChlNo = ""
             End If

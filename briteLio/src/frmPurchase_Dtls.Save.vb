@@ -211,10 +211,13 @@ Partial Public Class frmPurchase_Dtls
                 Next
                 sqlselect.Parameters.Clear()
                 tnx.Commit()
+            Else
+                Throw New Exception("PO " & strPurNo & " not found")
             End If
             frmDone.ShowDialog(Me)
         Catch ex As Exception
             If tnx IsNot Nothing Then tnx.Rollback()
+            MsgBox("Error in save :  " & ex.Message.ToString)
             If strOrder = "" Then
                 strPurNo = ""
             End If
