@@ -278,6 +278,24 @@ Public Class SalesJobTests
                    Assert.Contains("Are you sure want to Delete?", ui.Messages)
                    Assert.Equal(0, CInt(Ui.Value("select count(*) from Inv_Details_tb")))
                    Assert.Equal(0, CInt(Ui.Value("select count(*) from Inv_Oth_Details")))
+
+                   ' Another year's invoice, found by its customer, is not in the working year: its save fails without a crash.
+                   Ui.Exec("insert into Inv_Details_tb (Inv_No,InvYear,Customer_ID,Inv_Date,CreationDate) values ('2015/16-1','2015/16',1,?,?)", Date.Today, Date.Today)
+                   Dim shown = ui.Messages.Count
+                   ui.Answer(Of frmInvoiceList)(Sub(l)
+                                                    l.txtSearch.Text = "acme"
+                                                    Ui.Press(l.btnShow)
+                                                    ui.Answer(Of frmInvoiceDtls)(Sub(f)
+                                                                                     Customer(f, "Acme Stores")
+                                                                                     AddLine(f, f.dgvPurOrd, "Nut", "2")
+                                                                                     f.btnSave.PerformClick()
+                                                                                     f.Close()
+                                                                                 End Sub)
+                                                    Ui.Press(l.picEdit)
+                                                    l.Close()
+                                                End Sub)
+                   ui.Click(main.InvoiceLisToolStripMenuItem)
+                   Assert.DoesNotContain("Done Successfully", ui.Messages.Skip(shown))
                End Sub)
     End Sub
 End Class

@@ -952,8 +952,8 @@ Partial Public Class frmInvoiceDtls
             con.Close()
             strInvNo = strSaveNo
         Catch ex As Exception
-            MsgBox("Error in save :  " & ex.Message.ToString)
             If tran IsNot Nothing Then tran.Rollback()
+            MsgBox("Error in save :  " & ex.Message.ToString)
             con.Close()
             Exit Sub
         End Try
