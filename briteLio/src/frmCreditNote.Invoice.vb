@@ -37,7 +37,7 @@ Partial Public Class frmCreditNote
                     AdapterPODsp2.Fill(DsPODsp2, "Inv_Tb")
 
                     ' Rows(0) throws when no invoice matches. The outer catch then ends the load
-                    ' silently, leaving the header fields as they were.
+                    ' with its message, leaving the header fields as they were.
                     cmbCustNM.Text = DsPODsp2.Tables("Inv_Tb").Rows(0).Item("Customer_Name").ToString
                     dtpDateDt.Value = DsPODsp2.Tables("Inv_Tb").Rows(0).Item("Inv_Date")
                     strCustId = DsPODsp2.Tables("Inv_Tb").Rows(0).Item("Customer_Id")
@@ -132,7 +132,7 @@ Partial Public Class frmCreditNote
                     con.Close()
 
                 Catch ex As Exception
-
+                    MsgBox(ex.Message)
                 End Try
             End If
         End If

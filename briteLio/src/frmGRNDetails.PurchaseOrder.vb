@@ -15,8 +15,8 @@ Partial Public Class frmGRNDetails
 
     ''' <summary>
     ''' Loads the order named in txtRevPO into the header fields and both grids. Nothing runs unless
-    ''' strRevPo is non-empty, and any exception ends the load silently with only the fields filled
-    ''' so far.
+    ''' strRevPo is non-empty, and any exception ends the load with its message, with only the fields
+    ''' filled so far.
     ''' </summary>
     Private Sub txtRevPO_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRevPO.SelectedIndexChanged
         'this index changed is to fill the data from the PO details to the diff data controls
@@ -186,6 +186,7 @@ Partial Public Class frmGRNDetails
                     con.Close()
 
                 Catch ex As Exception
+                    MsgBox(ex.Message)
                 End Try
             End If
         End If
