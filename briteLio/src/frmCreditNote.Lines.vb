@@ -257,6 +257,7 @@ Partial Public Class frmCreditNote
     Private Sub dgvPurOrd_CellMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dgvPurOrd.CellMouseClick
         If strType = "PO" Then
             lblFluc.Text = ""
+            If e.RowIndex < 0 Then Exit Sub
             ' Columns 5 and 33 hold the current and default values of the clicked row.
             Dim dFlcVal As Double = Val(GetValuefromID("Flu_Variable", "Customer_Details_tb", "Customer_ID=" & lblcustID.Text))
             Dim dCurrntValue As Double = dgvPurOrd.Item(5, e.RowIndex).Value

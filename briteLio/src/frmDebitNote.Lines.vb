@@ -309,6 +309,7 @@ Partial Public Class frmDebitNote
 
         If strType = "PO" Then
             lblFluc.Text = ""
+            If e.RowIndex < 0 Then Exit Sub
             Dim dFlu As Double
             Dim dQty As Double
             Dim dOldQty As Double
