@@ -210,6 +210,13 @@ Public Class SettingsJobTests
                    ui.Answer(Of frmSelectDate)(Sub(f)
                                                    Assert.Equal(YearText(), f.CmbFinan.Text)
                                                    f.CmbFinan.Text = start & " to " & (start + 1)
+                                                   ' The database folder cannot be reached: the failed save is said and the dialog stays for a second try.
+                                                   Dim con = GetType(frmSelectDate).GetField("con", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                                                   Dim cs As String = con.ConnectionString
+                                                   con.Close() : con.ConnectionString = cs.Replace("techEInvent_db.mdb", "gone\techEInvent_db.mdb")
+                                                   f.btnSave.PerformClick()
+                                                   con.ConnectionString = cs
+                                                   Assert.Equal("frmMessgage", ui.Dialogs.Last())
                                                    f.btnSave.PerformClick()
                                                End Sub)
                    ui.Click(main.FinaYearToolStripMenuItem)

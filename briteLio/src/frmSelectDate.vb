@@ -249,11 +249,14 @@ Public Class frmSelectDate
                     sqlCmd.Parameters.AddWithValue("?", CLng(strLoginID))
                     sqlCmd.ExecuteNonQuery()
 
-                    ' The Done dialog shows only if the write succeeded. Failures are swallowed,
-                    ' and the main window refresh below runs either way.
+                    ' The Done dialog shows only if the write succeeded. A failure is shown and
+                    ' the dialog stays open, so the main window is not refreshed as if it was saved.
                     frmDone.ShowDialog(Me)
 
                 Catch ex As Exception
+                    frmMessgage.lblMessage.Text = ex.Message
+                    frmMessgage.ShowDialog(Me)
+                    Exit Sub
                 End Try
                 Threading.Thread.Sleep(1000)
                 frmNewMain.strChkedWrkDates = "Updated"
