@@ -270,6 +270,13 @@ Public Class PurchaseJobTests
                                                 Assert.Equal(19.0, CDbl(Ui.Value("select Total_Amt from GRN_Details_tb")))
                                                 Assert.Equal("0.12", shown)
                                                 Assert.Equal(0.12, CDbl(Ui.Value("select Round_Off from GRN_Details_tb")), 2)
+                                                ' The database folder cannot be reached: the delete fails without a crash and keeps the note.
+                                                Dim con = GetType(frmGRNList).GetField("con", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(l)
+                                                Dim cs As String = con.ConnectionString
+                                                con.Close() : con.ConnectionString = cs.Replace("techEInvent_db.mdb", "gone\techEInvent_db.mdb")
+                                                Ui.Press(l.picDelete)
+                                                con.ConnectionString = cs
+                                                Assert.Equal(1, CInt(Ui.Value("select count(*) from GRN_Details_tb")))
                                                 Ui.Press(l.picDelete)
                                                 l.Close()
                                             End Sub)

@@ -318,7 +318,7 @@ Public Class frmGRNList
                 frmMessgage.ShowDialog(Me)
                 Exit Sub
             Else
-                sqlTrans.Rollback()
+                If sqlTrans IsNot Nothing Then sqlTrans.Rollback()
                 Exit Sub
             End If
         End Try
