@@ -315,6 +315,8 @@ Public Class frmGRNList
                 frmMessgage.btnOk.Visible = True
                 frmMessgage.btnOk.Text = "Ok"
                 frmMessgage.lblMessage.Text = "This Entry Already is in Used" & vbNewLine & "Can't Delete this Entry"
+                If sqlTrans IsNot Nothing Then sqlTrans.Rollback()
+                con.Close()
                 frmMessgage.ShowDialog(Me)
                 Exit Sub
             Else
