@@ -258,6 +258,12 @@ Public Class ReportsJobTests
                    For Each kv In expect
                        Assert.Contains(kv.Value, Wizard(ui, kv.Key))
                    Next
+                   ' The ledger's opening and closing rows are bold and their date is blank.
+                   Wizard(ui, main.CustomerLedgerReportToolStripMenuItem, act:=Sub(r)
+                                                                                  Dim heads = Ui.Forms.frmReportWizard.dgvData.Rows.Cast(Of DataGridViewRow).Where(Function(x) x.Cells(2).Value.ToString.EndsWith(" Balance")).ToList()
+                                                                                  Assert.Equal(2, heads.Count)
+                                                                                  Assert.All(heads, Sub(x) Assert.True(IsDBNull(x.Cells(1).Value) AndAlso x.DefaultCellStyle.Font.Bold))
+                                                                              End Sub)
                End Sub)
     End Sub
 

@@ -275,14 +275,14 @@ Partial Public Class frmReportWizard
                 ' so the date is blanked here.
                 If dgvData(2, i).Value = "Opening Balance" Then
                     dgvData.Rows(i).DefaultCellStyle.Font = New System.Drawing.Font("Segoe UI", 9.75F, FontStyle.Bold)
-                    dgvData(1, i).Value = ""
+                    dgvData(1, i).Value = DBNull.Value
                 ElseIf dgvData(2, i).Value = "Closing Balance" Then
                     dgvData.Rows(i).DefaultCellStyle.Font = New System.Drawing.Font("Segoe UI", 9.75F, FontStyle.Bold)
-                    dgvData(1, i).Value = ""
+                    dgvData(1, i).Value = DBNull.Value
                     dgvData(0, i).Value = ""
                 ElseIf dgvData(2, i).Value = "" Then
                     dgvData(0, i).Value = ""
-                    dgvData(1, i).Value = ""
+                    dgvData(1, i).Value = DBNull.Value
                     dgvData(7, i).Value = ""
                 Else
                     dgvData(0, i).Value = ""
