@@ -258,12 +258,14 @@ Public Class ReportsJobTests
                    For Each kv In expect
                        Assert.Contains(kv.Value, Wizard(ui, kv.Key))
                    Next
-                   ' The ledger's opening and closing rows are bold and their date is blank.
-                   Wizard(ui, main.CustomerLedgerReportToolStripMenuItem, act:=Sub(r)
+                   ' With another customer's invoice between Acme's invoice and receipt, each party's rows
+                   ' stay together; the ledger's opening and closing rows are bold and their date is blank.
+                   Ins("Inv_Details_tb", "Inv_No", "2026/27-2", "InvYear", "2026/27", "Inv_Date", "d:12", "Customer_ID", 2, "Balance_Amt", 200)
+                   Assert.Contains("Closing Balance" & vbTab & vbTab & vbTab & vbTab & vbTab & "680.00", Wizard(ui, main.CustomerLedgerReportToolStripMenuItem, act:=Sub(r)
                                                                                   Dim heads = Ui.Forms.frmReportWizard.dgvData.Rows.Cast(Of DataGridViewRow).Where(Function(x) x.Cells(2).Value.ToString.EndsWith(" Balance")).ToList()
-                                                                                  Assert.Equal(2, heads.Count)
+                                                                                  Assert.Equal(4, heads.Count)
                                                                                   Assert.All(heads, Sub(x) Assert.True(IsDBNull(x.Cells(1).Value) AndAlso x.DefaultCellStyle.Font.Bold))
-                                                                              End Sub)
+                                                                              End Sub))
                End Sub)
     End Sub
 

@@ -1259,7 +1259,7 @@ Partial Public Class frmReportWizard
                 Loop
                 sqlDataGRN.Tables("custRcpt").Rows.Clear()
                 sqlDataGRN.Dispose()
-                dtTbl.DefaultView.Sort = "Date,Customer Name  desc"
+                dtTbl.DefaultView.Sort = "Customer Name,Date"
             ElseIf strReportNm = "Customer Ledger Report" Then
                 dtTbl.Columns.Add("Customer Name", GetType(String))
                 dtTbl.Columns.Add("Date", GetType(DateTime))
@@ -1340,7 +1340,7 @@ Partial Public Class frmReportWizard
                 Loop
                 sqlData.Tables("custRcpt").Rows.Clear()
                 sqlData.Dispose()
-                dtTbl.DefaultView.Sort = "Date ,Customer Name desc"
+                dtTbl.DefaultView.Sort = "Customer Name,Date"
 
             ElseIf strReportNm = "GSTR1 Report" Then
 
