@@ -43,9 +43,9 @@ Public Class ReportsJobTests
 
     ''' <summary>
     ''' Answers the next print, file or folder dialog (Mono shows each as CommonDialog's form):
-    ''' a file name typed into the name box when given, then OK or Save.
+    ''' a file name typed into the name box when given, then OK or Save (Cancel when not ok).
     ''' </summary>
-    Private Shared Sub AnswerDialog(ui As Ui, Optional fileName As String = Nothing)
+    Private Shared Sub AnswerDialog(ui As Ui, Optional fileName As String = Nothing, Optional ok As Boolean = True)
         Dim t = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)
         Dim act As Action(Of Form) = Sub(f)
                                          Dim all As New List(Of Control)
@@ -57,7 +57,7 @@ Public Class ReportsJobTests
                                                                           End Sub
                                          walk(f)
                                          If fileName IsNot Nothing Then all.OfType(Of ComboBox).First(Function(c) c.Text.EndsWith(".txt")).Text = fileName
-                                         all.OfType(Of Button).First(Function(b) {"OK", "Save", "&Save"}.Contains(b.Text)).PerformClick()
+                                         all.OfType(Of Button).First(Function(b) If(ok, {"OK", "Save", "&Save"}, {"Cancel"}).Contains(b.Text)).PerformClick()
                                      End Sub
         GetType(Ui).GetMethod("Answer").MakeGenericMethod(t).Invoke(ui, {act})
     End Sub
@@ -334,6 +334,10 @@ Public Class ReportsJobTests
                    Dim dir = Folder("gstr1")
                    Directory.CreateDirectory(dir)
                    ui.Answer(Of frmReportWizard)(Sub(w)
+                                                     ' Cancelling the folder leaves Print there to run the report.
+                                                     AnswerDialog(ui, ok:=False)
+                                                     Ui.Press(w.picPrint)
+                                                     Assert.True(w.picPrint.Visible)
                                                      w.cmbPeriod.Text = "Custom Date"
                                                      w.dtpStart.Value = New Date(2026, 5, 1)
                                                      w.dtpEnd.Value = New Date(2026, 5, 31)

@@ -48,6 +48,7 @@ Partial Public Class frmReportWizard
                 strPath = FolderBrowserDialog1.SelectedPath
             Else
                 picLoading.Visible = False
+                picPrint.Visible = True
                 Exit Sub
             End If
         End If
