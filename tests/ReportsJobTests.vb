@@ -330,6 +330,9 @@ Public Class ReportsJobTests
     Public Sub R4_Gstr1FillsTheWorkbookFromTheTemplateInTheChosenFolder()
         Ui.Run(Sub(ui)
                    Seed()
+                   ' Customer 1 ships to a city of its own.
+                   Ins("Master_City_info", "Master_ID", 2, "Master_City", "Panaji", "Master_State", "Goa", "Master_Country", "India")
+                   Ui.Exec("update Customer_Details_tb set Master_ID2=2 where Customer_ID=1")
                    Dim main = ui.Login()
                    Dim dir = Folder("gstr1")
                    Directory.CreateDirectory(dir)
@@ -355,6 +358,8 @@ Public Class ReportsJobTests
                    Dim book = File.ReadAllText(Directory.GetFiles(dir, "briteLio_GSTR1*").Single())
                    Assert.Contains("27AAAAA0000A1Z5", book)
                    Assert.Contains("1180", book)
+                   ' Billing and shipping state.
+                   Assert.Contains("Maharashtra" & vbTab & "Goa", book)
                End Sub)
     End Sub
 End Class

@@ -1412,7 +1412,7 @@ Partial Public Class frmReportWizard
                         If sqldtsetGSTR.Tables("Inv_Dtls").Rows(pp).Item("Master_ID2").ToString = "0" Then
                             strShippingState = ""
                         Else
-                            strShippingState = GetValuefromID("Master_State", "Master_City_info", "Master_ID2=" & sqldtsetGSTR.Tables("Inv_Dtls").Rows(pp).Item("Master_ID2").ToString)
+                            strShippingState = GetValuefromID("Master_State", "Master_City_info", "Master_ID=" & sqldtsetGSTR.Tables("Inv_Dtls").Rows(pp).Item("Master_ID2").ToString)
                         End If
                         Dim spArr() As String
                         spArr = strInvNo.ToString.Split("-"c)
