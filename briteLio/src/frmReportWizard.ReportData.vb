@@ -1436,7 +1436,7 @@ Partial Public Class frmReportWizard
 
                             strProductID = sqldtsetInv.Tables("Invoice_Oth").Rows(intmf).Item("Prod_Id").ToString
                             If strProductID = strProdHsnClone Then
-                                oSheet.Cells(intInc, 10).value = Format(Val(Val(sqldtsetInv.Tables("Invoice_Oth").Rows(intmf).Item("Qty").ToString) * Val(sqldtsetInv.Tables("Invoice_Oth").Rows(intmf).Item("Qty").ToString)), "0.##")
+                                oSheet.Cells(intInc, 10).value = Format(Val(sqldtsetInv.Tables("Invoice_Oth").Rows(intmf).Item("Ass_Value").ToString), "#.00")
                             Else
                                 oSheet.Cells(intInc, 10).value = Format(Val(sqldtsetInv.Tables("Invoice_Oth").Rows(intmf).Item("Ass_Value").ToString), "#.00")
                                 strProdHsnClone = strProductID
