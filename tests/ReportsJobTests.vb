@@ -333,8 +333,8 @@ Public Class ReportsJobTests
                    ' Customer 1 ships to a city of its own.
                    Ins("Master_City_info", "Master_ID", 2, "Master_City", "Panaji", "Master_State", "Goa", "Master_Country", "India")
                    Ui.Exec("update Customer_Details_tb set Master_ID2=2 where Customer_ID=1")
-                   ' A second May invoice of the same product.
-                   For Each inv In {({"2026/27-2", New Date(2026, 5, 12), 3})}
+                   ' A second May invoice of the same product, and one of June.
+                   For Each inv In {({"2026/27-2", New Date(2026, 5, 12), 3}), ({"2026/27-3", New Date(2026, 6, 2), 7})}
                        Ins("Inv_Details_tb", "Inv_No", inv(0), "InvYear", "2026/27", "Inv_Date", inv(1), "Customer_ID", 1)
                        Ins("Inv_Oth_Details", "Inv_No", inv(0), "InvYear", "2026/27", "Prod_Id", 1, "Qty", inv(2), "Unit_Id", 0, "Rate", 100, "Ass_Value", inv(2) * 100, "Inv_Amt", inv(2) * 118, "Tax_Per1", 9, "Tax_Per2", 9, "Tax_Per3", 0)
                    Next
@@ -363,10 +363,11 @@ Public Class ReportsJobTests
                    Dim book = File.ReadAllText(Directory.GetFiles(dir, "briteLio_GSTR1*").Single())
                    Assert.Contains("27AAAAA0000A1Z5", book)
                    Assert.Contains("1180", book)
-                   ' Billing and shipping state; each line's taxable value and quantity.
+                   ' Billing and shipping state; each line's taxable value and quantity; May only.
                    Assert.Contains("Maharashtra" & vbTab & "Goa", book)
                    Assert.Contains(vbTab & "1000.00" & vbTab & "10" & vbTab, book)
                    Assert.Contains(vbTab & "300.00" & vbTab & "3" & vbTab, book)
+                   Assert.DoesNotContain(vbTab & "826.00" & vbTab, book)
                End Sub)
     End Sub
 End Class

@@ -1368,7 +1368,7 @@ Partial Public Class frmReportWizard
                 Try
                     If con.State Then con.Close()
                     con.Open()
-                    strSql = "Select c.Customer_Name,c.Master_ID2,c.Master_ID,c.Customer_GST_NO,i.Inv_No,i.Inv_Date from Inv_Details_tb i,Customer_Details_tb c where i.Customer_ID=c.Customer_ID  "
+                    strSql = "Select c.Customer_Name,c.Master_ID2,c.Master_ID,c.Customer_GST_NO,i.Inv_No,i.Inv_Date from Inv_Details_tb i,Customer_Details_tb c where i.Customer_ID=c.Customer_ID  " & strWhrClause
                     sqlcmd.Connection = con
                     sqlCmdInv.Connection = con
                     Dim oXL As Excel.Application

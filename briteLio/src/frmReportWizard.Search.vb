@@ -104,7 +104,7 @@ Partial Public Class frmReportWizard
         ElseIf cmbRptNm.Text = "Supplier Payment" Then
             strWhrClause = strWhrClause & " and s.Recpt_Date >=#" & Format(dtpStart.Value, strAcDtFormat) & " 00:00:00# and s.Recpt_Date<=#" & Format(dtpEnd.Value, strAcDtFormat) & " 23:59:59#"
 
-        ElseIf cmbRptNm.Text = "Sales Report" Or cmbRptNm.Text = "OutStanding Report" Or cmbRptNm.Text = "Sales Item Wise Report" Or cmbRptNm.Text = "Customer Ranking Report" Or cmbRptNm.Text = "Product Ranking Report" Then
+        ElseIf cmbRptNm.Text = "Sales Report" Or cmbRptNm.Text = "OutStanding Report" Or cmbRptNm.Text = "Sales Item Wise Report" Or cmbRptNm.Text = "Customer Ranking Report" Or cmbRptNm.Text = "Product Ranking Report" Or cmbRptNm.Text = "GSTR1 Report" Then
             strWhrClause = strWhrClause & " and i.Inv_Date >=#" & Format(dtpStart.Value, strAcDtFormat) & " 00:00:00# and i.Inv_Date<=#" & Format(dtpEnd.Value, strAcDtFormat) & " 23:59:59#"
 
         ElseIf cmbRptNm.Text = "Purchase Report" Or cmbRptNm.Text = "Purchase Item Wise Report" Then
