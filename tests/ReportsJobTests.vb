@@ -362,6 +362,7 @@ Public Class ReportsJobTests
                    Assert.Contains("GSTR1 Report Export Successfully", ui.Messages)
                    Dim book = File.ReadAllText(Directory.GetFiles(dir, "briteLio_GSTR1*").Single())
                    Assert.Contains("27AAAAA0000A1Z5", book)
+                   Assert.Contains("Financial year" & vbTab & "2026-27", book)
                    Assert.Contains("1180", book)
                    ' Billing and shipping state; each line's taxable value and quantity; May only.
                    Assert.Contains("Maharashtra" & vbTab & "Goa", book)

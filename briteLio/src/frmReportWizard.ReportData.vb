@@ -1386,6 +1386,9 @@ Partial Public Class frmReportWizard
                         strFinYear = "2018-19"
                     ElseIf dtpStart.Value >= DateTime.Parse("01-04-2019") And dtpEnd.Value <= DateTime.Parse("31-03-2020") Then
                         strFinYear = "2019-20"
+                    ElseIf Year(dtpStart.Value.AddMonths(-3)) = Year(dtpEnd.Value.AddMonths(-3)) Then
+                        ' Any other year: the April to March year that both dates fall in, such as "2026-27".
+                        strFinYear = Year(dtpStart.Value.AddMonths(-3)) & "-" & Microsoft.VisualBasic.Right(Year(dtpStart.Value.AddMonths(-3)) + 1, 2)
                     End If
                     oSheet = oWB.Worksheets(1)
                     oSheet.Cells(1, 2).value = strCmpGST
