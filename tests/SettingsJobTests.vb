@@ -187,17 +187,25 @@ Public Class SettingsJobTests
                    Assert.Equal({"Please Select Valid Challan Financial Year"}, ui.Messages)
                    Assert.Equal(1, CInt(Ui.Value("select PO_StartId from PO_No_Setting where PO_Setting_Year=?", mdlConnect.strInvYear)))
 
-                   ' The database folder cannot be reached: the challan and invoice saves fail without a crash.
+                   ' The database folder cannot be reached: each save fails without a crash and says so, and
+                   ' Save shows no success.
+                   Dim before = ui.Dialogs.Count
                    ui.Answer(Of frmSettings)(Sub(f)
                                                  Dim con = GetType(frmSettings).GetField("con", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
                                                  Dim cs As String = con.ConnectionString
                                                  con.Close() : con.ConnectionString = cs.Replace("techEInvent_db.mdb", "gone\techEInvent_db.mdb")
+                                                 Apply(f.picSave)
                                                  f.txtChlStart.Text = "70" : Apply(f.btnChlSave)
                                                  f.txtIStart.Text = "71" : Apply(f.btnInvSave)
+                                                 f.lblPath.Text = Ui.Folder
+                                                 For Each b In {f.btnCompSave, f.btnPOSave, f.btnISerSave, f.btnBackupSave, f.btnCrdSave, f.btnDbtSave, f.btnGenSave, f.btnAutoLogOffSave, f.btnBillingSave}
+                                                     Apply(b)
+                                                 Next
                                                  con.ConnectionString = cs
                                                  f.Close()
                                              End Sub)
                    ui.Click(main.SettingToolStripMenuItem1)
+                   Assert.Equal({"frmSettings"}.Concat(Enumerable.Repeat("frmMessgage", 12)), ui.Dialogs.Skip(before))
                End Sub)
     End Sub
 

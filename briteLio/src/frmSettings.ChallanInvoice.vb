@@ -209,6 +209,9 @@ Partial Public Class frmSettings
             ' Rolls back only a transaction that was begun and is still pending (not committed).
             If ts IsNot Nothing AndAlso ts.Connection IsNot Nothing Then ts.Rollback()
             If ts IsNot Nothing Then ts.Dispose()
+            frmMessgage.lblMessage.Text = ex.Message
+            frmMessgage.ShowDialog(Me)
+            strErr = "err"
         End Try
         ' Clears the shared strYear so other handlers start without a stale year.
         strYear = ""

@@ -61,6 +61,9 @@ Partial Public Class frmSettings
             con.Close()
         Catch ex As Exception
             If ts IsNot Nothing Then ts.Rollback()
+            frmMessgage.lblMessage.Text = ex.Message
+            frmMessgage.ShowDialog(Me)
+            strErr = "err"
         End Try
         ApplyChange()
     End Sub
@@ -318,6 +321,9 @@ Partial Public Class frmSettings
             con.Close()
         Catch ex As Exception
             If ts IsNot Nothing Then ts.Rollback()
+            frmMessgage.lblMessage.Text = ex.Message
+            frmMessgage.ShowDialog(Me)
+            strErr = "err"
         End Try
         ApplyChange()
         strYear = ""
@@ -673,6 +679,9 @@ Partial Public Class frmSettings
             con.Close()
         Catch ex As Exception
             If tsRights IsNot Nothing Then tsRights.Rollback()
+            frmMessgage.lblMessage.Text = ex.Message
+            frmMessgage.ShowDialog(Me)
+            strErr = "err"
         End Try
         ApplyChange()
     End Sub
@@ -715,6 +724,9 @@ Partial Public Class frmSettings
             con.Close()
         Catch ex As Exception
             If ts IsNot Nothing Then ts.Rollback()
+            frmMessgage.lblMessage.Text = ex.Message
+            frmMessgage.ShowDialog(Me)
+            strErr = "err"
         End Try
         ApplyChange()
     End Sub

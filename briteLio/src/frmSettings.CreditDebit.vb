@@ -274,6 +274,9 @@ Partial Public Class frmSettings
             con.Close()
         Catch ex As Exception
             If ts IsNot Nothing Then ts.Rollback()
+            frmMessgage.lblMessage.Text = ex.Message
+            frmMessgage.ShowDialog(Me)
+            strErr = "err"
         End Try
         ' These run whether the save committed or rolled back.
         ApplyChange()

@@ -181,6 +181,9 @@ Partial Public Class frmSettings
             con.Close()
         Catch ex As Exception
             If ts IsNot Nothing Then ts.Rollback()
+            frmMessgage.lblMessage.Text = ex.Message
+            frmMessgage.ShowDialog(Me)
+            strErr = "err"
         End Try
         ' Runs after both commit and rollback.
         ApplyChange()
@@ -332,6 +335,9 @@ Partial Public Class frmSettings
             ApplyChange()
         Catch ex As Exception
             If ts IsNot Nothing Then ts.Rollback()
+            frmMessgage.lblMessage.Text = ex.Message
+            frmMessgage.ShowDialog(Me)
+            strErr = "err"
         End Try
         If ts IsNot Nothing Then ts.Dispose()
     End Sub
@@ -426,6 +432,9 @@ Partial Public Class frmSettings
             con.Close()
         Catch ex As Exception
             If ts IsNot Nothing Then ts.Rollback()
+            frmMessgage.lblMessage.Text = ex.Message
+            frmMessgage.ShowDialog(Me)
+            strErr = "err"
         End Try
         ApplyChange()
         If ts IsNot Nothing Then ts.Dispose()

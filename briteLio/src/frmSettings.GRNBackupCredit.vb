@@ -181,6 +181,9 @@ Partial Public Class frmSettings
         Catch ex As Exception
             ' On failure the transaction is rolled back, but ApplyChange still runs afterward.
             If ts IsNot Nothing Then ts.Rollback()
+            frmMessgage.lblMessage.Text = ex.Message
+            frmMessgage.ShowDialog(Me)
+            strErr = "err"
         End Try
         ApplyChange()
         If ts IsNot Nothing Then ts.Dispose()
@@ -316,6 +319,9 @@ Partial Public Class frmSettings
                 con.Close()
             Catch ex As Exception
                 If tsBackup IsNot Nothing Then tsBackup.Rollback()
+                frmMessgage.lblMessage.Text = ex.Message
+                frmMessgage.ShowDialog(Me)
+                strErr = "err"
             End Try
             ApplyChange()
             If tsBackup IsNot Nothing Then tsBackup.Dispose()

@@ -188,6 +188,9 @@ Partial Public Class frmSettings
 
         Catch ex As Exception
             If ts IsNot Nothing Then ts.Rollback()
+            frmMessgage.lblMessage.Text = ex.Message
+            frmMessgage.ShowDialog(Me)
+            strErr = "err"
         End Try
         ' ApplyChange runs after both a commit and a rollback.
         Call ApplyChange()
