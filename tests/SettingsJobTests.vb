@@ -164,6 +164,8 @@ Public Class SettingsJobTests
                        Assert.StartsWith("ZennotroBackUP", Path.GetFileName(copy))
                        Assert.Equal(New FileInfo(Path.Combine(Ui.Folder, "plugins", "jar", "bin", "com", "techEInvent_db.mdb")).Length, New FileInfo(copy).Length)
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from AutoBackUp_db where BackUp_Day='Monday' and BackUp_Time='5' and BackUp_Path=?", dir)))
+                       ' Only the copy that was made is logged.
+                       Assert.Equal(1, CInt(Ui.Value("select count(*) from UserLog_BackUp_dtls")))
                    End Sub)
         Finally
             Directory.Delete(dir, True)

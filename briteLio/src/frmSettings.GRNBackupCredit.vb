@@ -239,18 +239,18 @@ Partial Public Class frmSettings
         Try
             If con.State = ConnectionState.Closed Then con.Open()
             sqlback.Connection = con
-            ' The log row is written before the backup runs. If anything fails, the catch shows
-            ' the error and frmDone is skipped.
+            ' The database file is copied into the chosen folder, as the main window's scheduled
+            ' backup does. The file name is month,day,two-digit year; for example, 5 March 2014
+            ' gives ZennotroBackUP03,05,14.bak.
+            IO.File.Copy(Application.StartupPath & "\plugins\jar\bin\com\techEInvent_db.mdb", IO.Path.Combine(strPath, "ZennotroBackUP" & strBkMonth & "," & strBkDate & "," & strBkYear & ".bak"), True)
+            ' The log row is written only once the copy is made. If anything fails, the catch
+            ' shows the error and frmDone is skipped.
             sqlback.CommandText = "Insert into UserLog_BackUp_dtls(BackUpDate,BackUpTime,BackupPath) values(?,?,?)"
             sqlback.Parameters.AddWithValue("@BackUpDate", Format(Date.Today, "MM-dd-yyyy"))
             sqlback.Parameters.AddWithValue("@BackUpTime", CStr(TimeOfDay))
             sqlback.Parameters.AddWithValue("@BackupPath", strPath & "ZennotroBackUp\" & strMonth & "," & strDate & "," & strYear & ",ZennotroBackUP.bak")
             sqlback.ExecuteNonQuery()
             sqlback.Parameters.Clear()
-            ' The database file is copied into the chosen folder, as the main window's scheduled
-            ' backup does. The file name is month,day,two-digit year; for example, 5 March 2014
-            ' gives ZennotroBackUP03,05,14.bak.
-            IO.File.Copy(Application.StartupPath & "\plugins\jar\bin\com\techEInvent_db.mdb", IO.Path.Combine(strPath, "ZennotroBackUP" & strBkMonth & "," & strBkDate & "," & strBkYear & ".bak"), True)
             frmDone.ShowDialog(Me)
         Catch ex As Exception
             frmMessgage.lblMessage.Text = ex.Message
