@@ -674,6 +674,7 @@ ChckCustExst:
             tnx.Commit()
         Catch ex As Exception
             MsgBox("Error in MasterInfo " & ex.Message)
+            Throw
         End Try
 
     End Sub
@@ -694,7 +695,7 @@ ChckCustExst:
             tnx.Commit()
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -741,6 +742,7 @@ ChckCustExst:
         Catch ex As Exception
             MsgBox("Error in Prod and Unit save :  " & ex.Message & vbCrLf & strQuery)
             tnx.Rollback()
+            Throw
         End Try
 
     End Sub

@@ -141,8 +141,9 @@ Public Class frmImportCustomer
                         MasterCityInfoId = 0
                     Else
                         ' Look the city/state pair up, insert it if absent, then look again. The
-                        ' loop exits only when the lookup returns a non-zero ID. Val turns a
-                        ' non-numeric result into 0, which counts as not found.
+                        ' loop exits when the lookup returns a non-zero ID, or when the insert fails:
+                        ' its error ends the import. Val turns a non-numeric result into 0, which
+                        ' counts as not found.
                         While (True)
                             MasterCityInfoId = Val(GetValuefromID("Master_ID", "Master_City_info", "Master_City='" & MasterCity1.Replace("'", "''") & "' and Master_State='" & MasterState1.Replace("'", "''") & "'").ToString)
                             If MasterCityInfoId <> 0 Then Exit While
