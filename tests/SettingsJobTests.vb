@@ -333,11 +333,16 @@ Public Class SettingsJobTests
         run("insert into Unit_Details_tb values (3, 'Box')")
         run("insert into Product_Details_tb values (1, 'Hex Bolt', 'M8', '7318', 9, 9, 0)")
         run("insert into Prod_OthDetails_tb values (1, 3)")
+        ' A product with no unit: it comes in with a unit of no name, as an item with no unit does.
+        run("insert into Product_Details_tb values (2, 'Washer', 'M8', '7318', 9, 9, 0)")
         run("insert into Customer_Details_tb (Customer_ID, Customer_Name, Customer_Mob, CreditLmt) values (4, 'Old Traders', '98450', 500)")
         run("insert into 1_Challan_tb values (4, 'CH/1-19', '2019-05-04', 'PO7', '2019-05-01', 90, 0, '2019/20', '', '', '', '', '')")
         run("insert into 1_Challan_Other_tb values ('CH/1-19', 1, 0, 3, 3, 1, 30, 90, '', '', '', '', '', '', '', '', '')")
         run("insert into 1_Invoice_tb (Customer_ID, Inv_No, Inv_Dt, Challan_No, Challan_Dt, Ord_Dt, LR_Dt, Grd_Amt, InvYear) values (4, 'INV/1-19', '2019-05-06', 'CH/1-19', '2019-05-04', '2019-05-01', '2019-05-06', 106, '2019/20')")
         run("insert into 1_Inv_Other_tb (Inv_No, Prod_iD, Qty, Unit_Id, Rate, Inv_Amt) values ('INV/1-19', 1, 3, 3, 30, 90)")
+        ' A challan with no customer in it comes in under a customer of no name, as those below do.
+        run("insert into 1_Challan_tb values (NULL, 'CH/3-19', '2019-05-05', 'PO9', '2019-05-01', 30, 0, '2019/20', '', '', '', '', '')")
+        run("insert into 1_Challan_Other_tb values ('CH/3-19', 1, 0, 1, 3, 1, 30, 30, '', '', '', '', '', '', '', '', '')")
         ' A challan and an invoice whose customer the older file no longer has.
         run("insert into 1_Challan_tb values (8, 'CH/2-19', '2019-05-05', 'PO8', '2019-05-01', 30, 0, '2019/20', '', '', '', '', '')")
         run("insert into 1_Challan_Other_tb values ('CH/2-19', 1, 0, 1, 3, 1, 30, 30, '', '', '', '', '', '', '', '', '')")
@@ -409,6 +414,9 @@ Public Class SettingsJobTests
                        ui.Click(main.MegeDataToolStripMenuItem)
                        Assert.Equal({"Invalid Master Password"}, ui.Messages)
                        Assert.Equal("All Data Imported Successfully", finished)
+                       ' No error box came up on the way.
+                       Assert.DoesNotContain("MessageBoxForm", ui.Dialogs)
+                       Assert.Equal(1, CInt(Ui.Value("select count(*) from Product_Details_tb where Product_Name='Washer'")))
                        Assert.Equal("7318", Ui.Value("select Prod_HSN from Product_Details_tb where Product_Name='Hex Bolt' and Product_size1='NA'"))
                        Assert.Equal("98450", Ui.Value("select Customer_Mob1 from Customer_Details_tb where Customer_Name='Old Traders'"))
                        Dim cust = Ui.Value("select Customer_ID from Customer_Details_tb where Customer_Name='Old Traders'")
@@ -419,6 +427,7 @@ Public Class SettingsJobTests
                        ' Those of the customer the older file lacks come in under a customer of the name found there (none).
                        Dim gone = Ui.Value("select Customer_ID from Customer_Details_tb where Customer_Name=''")
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Challan_Details_tb where trim(Chl_No)='CH/2-19' and Customer_ID=?", gone)))
+                       Assert.Equal(1, CInt(Ui.Value("select count(*) from Challan_Details_tb where trim(Chl_No)='CH/3-19' and Customer_ID=?", gone)))
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_Details_tb where Inv_No='INV/2-19' and Customer_ID=?", gone)))
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_No_Setting where Inv_Setting_Year='2019/20' and Inv_StartId=4")))
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Chl_No_Setting where Chl_Setting_Year='2019/20' and Chl_StartId=6")))

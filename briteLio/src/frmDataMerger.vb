@@ -93,7 +93,7 @@ Public Class frmDataMerger
                 unitId = GetValuefromIDEss("Unit_Id", "Prod_OthDetails_tb", "Prod_iD=" & dsEssdetl.Tables("p").Rows(sd).Item("Prod_iD").ToString & "")
                 unitNm = GetValuefromIDEss("Unit_Name", "Unit_Details_tb", "Unit_Id=" & unitId & " order by Unit_Id desc ")
 
-                If mdlCmbFunction.GetValuefromID("Unit_Name", "Unit_Dtls", "Unit_Name='" & StrQuoteReplace(unitNm) & "'").ToString.ToUpper = unitNm.ToUpper Then
+                If isNoPresent("Unit_Id", "Unit_Dtls", "Unit_Name='" & StrQuoteReplace(unitNm) & "'") = True Then
                 Else
                     insertUnitNmIntoInvent(StrQuoteReplace(unitNm))
                 End If
@@ -625,7 +625,7 @@ ChckCustExst:
         Dim cmdidFromName As OleDbCommand = New OleDbCommand
         Dim dtaGetValueName As OleDbDataAdapter = New OleDbDataAdapter
         Dim dsGetValuefromId As DataSet = New DataSet
-        Dim retVal As String
+        Dim retVal As String = ""
         Dim cntr As Integer = 0
 
         Try
