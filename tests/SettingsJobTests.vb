@@ -348,6 +348,9 @@ Public Class SettingsJobTests
         run("insert into 1_Challan_Other_tb values ('CH/2-19', 1, 0, 1, 3, 1, 30, 30, '', '', '', '', '', '', '', '', '')")
         run("insert into 1_Invoice_tb (Customer_ID, Inv_No, Inv_Dt, Challan_No, Challan_Dt, Ord_Dt, LR_Dt, Grd_Amt, InvYear) values (8, 'INV/2-19', '2019-05-07', 'CH/2-19', '2019-05-05', '2019-05-01', '2019-05-07', 35, '2019/20')")
         run("insert into 1_Inv_Other_tb (Inv_No, Prod_iD, Qty, Unit_Id, Rate, Inv_Amt) values ('INV/2-19', 1, 1, 3, 30, 30)")
+        ' An invoice with no challan and no lorry receipt: it keeps its invoice date there.
+        run("insert into 1_Invoice_tb (Customer_ID, Inv_No, Inv_Dt, Ord_Dt, Grd_Amt, InvYear) values (4, 'INV/3-19', '2019-05-16', '2019-05-16', 50, '2019/20')")
+        run("insert into 1_Inv_Other_tb (Inv_No, Prod_iD, Qty, Unit_Id, Rate, Inv_Amt) values ('INV/3-19', 1, 5, 3, 10, 50)")
         run("insert into Invoice_No_Setting values ('2019/20', 'INV', 4)")
         run("insert into ChallanNo_Setting values ('2019/20', 'CH', 6)")
         Return file
@@ -423,6 +426,8 @@ Public Class SettingsJobTests
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Challan_Details_tb where trim(Chl_No)='CH/1-19' and Customer_ID=?", cust)))
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Challan_Oth_Details where trim(Chl_No)='CH/1-19' and Qty=3")))
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_Details_tb where Inv_No='INV/1-19' and Grd_Amt=106 and Customer_ID=?", cust)))
+                       Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_Details_tb where Inv_No='INV/3-19' and Challan_Dt=Inv_Date and LR_Dt=Inv_Date")))
+                       Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_Oth_Details where Inv_No='INV/3-19' and Qty=5")))
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_Oth_Details where Inv_No='INV/1-19' and Qty=3")))
                        ' Those of the customer the older file lacks come in under a customer of the name found there (none).
                        Dim gone = Ui.Value("select Customer_ID from Customer_Details_tb where Customer_Name=''")

@@ -820,6 +820,9 @@ ChckCustExst:
             con.Open()
             cmd.Connection = con
 
+            ' An invoice without a challan or lorry receipt date gets the invoice date there, as a new invoice of the invoice form does.
+            If Challan_Dt = "" Then Challan_Dt = Inv_Dt
+            If LR_Dt = "" Then LR_Dt = Inv_Dt
             cmd.CommandText = "insert into Inv_Details_tb(Customer_ID,Inv_No,Inv_Date,Challan_No,Challan_Dt,Order_No,Ord_Dt,LR_No,LR_Dt,Dispatch_through,Inv_Tot_Amt,Dis_Per,Dis_Amt,P_F_Charg,Sub_Total,Tax_Name1,Tax_Per1,Tax_Amt1,Tax_Name2 ,Tax_Per2,Tax_Amt2,Tax_Name3,Tax_Per3,Tax_Amt3,Other_ChrNm,Other_Amt,Grd_Amt,Round_Off,InvYear,RepId,Inv_Cust1,Inv_Cust2,Inv_Cust3,Inv_Cust4,Inv_Note,CreatedBy,CreationDate)values(" & strCLientId & ",'" & StrQuoteReplace(Inv_No) & "' ,'" & Format(Date.Parse(Inv_Dt), strAcDtFormat) & "',  '" & StrQuoteReplace(Challan_No) & "' ,   '" & Format(Date.Parse(Challan_Dt), strAcDtFormat) & "' ,   '" & StrQuoteReplace(Order_No) & "' ,   '" & Format(Date.Parse(Ord_Dt), strAcDtFormat) & "' ,   '" & LR_No & "' ,   '" & Format(Date.Parse(LR_Dt), strAcDtFormat) & "' ,   '" & Disp_thro & "' ,   " & Val(Inv_Tot_Amt) & " ,   " & Val(Dis_Per) & " ,   " & Val(Dis_Amt) & " ,   " & Val(P_F_Charg) & " ,   " & Val(Sub_Total) & " ,  '" & TaxNm & "' ,   " & Val(TaxPer) & " ,   " & Val(Tax_Amt) & " ,   '" & LBTNm & "' ,   " & Val(LBT_Per) & " ,   " & Val(LBT_Amt) & " ,'" & Tax_Head3 & "' ,   " & Val(Tax_Per3) & " ,   " & Val(Tax_Amt3) & " ,  '" & Other_ChrNm & "' ,   " & Val(Other_Amt) & " ,   " & Val(Grd_Amt) & " ,   " & Val(Round_Off) & ",'" & StrQuoteReplace(InvYear) & "', " & Val(RepId) & ", ' " & Inv_Cust1 & "',   '" & StrQuoteReplace(Inv_Cust2) & "' ,   '" & StrQuoteReplace(Inv_Cust3) & "' ,   '" & StrQuoteReplace(Inv_Cust4) & "' ,  '" & Inv_Note & "' , " & strLoginID & " ,   " & strCurrDate & ")"
 
             cmd.ExecuteNonQuery()
