@@ -426,6 +426,7 @@ Public Class SettingsJobTests
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Challan_Details_tb where trim(Chl_No)='CH/1-19' and Customer_ID=?", cust)))
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Challan_Oth_Details where trim(Chl_No)='CH/1-19' and Qty=3")))
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_Details_tb where Inv_No='INV/1-19' and Grd_Amt=106 and Customer_ID=?", cust)))
+                       Assert.Equal(#5/6/2019#, Ui.Value("select Inv_Date from Inv_Details_tb where Inv_No='INV/1-19'"))
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_Details_tb where Inv_No='INV/3-19' and Challan_Dt=Inv_Date and LR_Dt=Inv_Date")))
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_Oth_Details where Inv_No='INV/3-19' and Qty=5")))
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_Oth_Details where Inv_No='INV/1-19' and Qty=3")))
