@@ -400,20 +400,21 @@ Public Class SettingsJobTests
                                                      End Sub
                        GetType(Ui).GetMethod("Answer").MakeGenericMethod(GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)).Invoke(ui, {pick})
                        Dim finished = ""
-                       ui.Answer(Of frmDataMerger)(Sub(f)
-                                                       Ui.Press(f.btnBrowse)
-                                                       Assert.Equal(source, f.txtPath.Text)
-                                                       Dim previous = Threading.SynchronizationContext.Current
-                                                       Threading.SynchronizationContext.SetSynchronizationContext(New FormContext(f))
-                                                       Ui.Press(f.btnLogin)
-                                                       Dim until = Now.AddSeconds(60)
-                                                       Do While f.lblText.Text <> "All Data Imported Successfully" AndAlso Now < until
-                                                           ui.Pump(1)
-                                                       Loop
-                                                       Threading.SynchronizationContext.SetSynchronizationContext(previous)
-                                                       finished = f.lblText.Text
-                                                       f.Close()
-                                                   End Sub)
+                       Dim merge As Action(Of frmDataMerger) = Sub(f)
+                                                                   Ui.Press(f.btnBrowse)
+                                                                   Assert.Equal(source, f.txtPath.Text)
+                                                                   Dim previous = Threading.SynchronizationContext.Current
+                                                                   Threading.SynchronizationContext.SetSynchronizationContext(New FormContext(f))
+                                                                   Ui.Press(f.btnLogin)
+                                                                   Dim until = Now.AddSeconds(60)
+                                                                   Do While f.BGWbackup.IsBusy AndAlso Now < until
+                                                                       ui.Pump(1)
+                                                                   Loop
+                                                                   Threading.SynchronizationContext.SetSynchronizationContext(previous)
+                                                                   finished = f.lblText.Text
+                                                                   f.Close()
+                                                               End Sub
+                       ui.Answer(merge)
                        ui.Click(main.MegeDataToolStripMenuItem)
                        Assert.Equal({"Invalid Master Password"}, ui.Messages)
                        Assert.Equal("All Data Imported Successfully", finished)
@@ -437,6 +438,19 @@ Public Class SettingsJobTests
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_Details_tb where Inv_No='INV/2-19' and Customer_ID=?", gone)))
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Inv_No_Setting where Inv_Setting_Year='2019/20' and Inv_StartId=4")))
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from Chl_No_Setting where Chl_Setting_Year='2019/20' and Chl_StartId=6")))
+
+                       ' A file with no tables in it: the error is shown, and the end is no success.
+                       source = Path.Combine(dir, "empty.mdb")
+                       IO.File.WriteAllText(source, "")
+                       ui.Answer(Of frmPasswordProcess)(Sub(f)
+                                                            f.txtPassword.Text = CStr(Ui.Value("select * from MasterPassword_tb"))
+                                                            f.btnOk.PerformClick()
+                                                        End Sub)
+                       GetType(Ui).GetMethod("Answer").MakeGenericMethod(GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic)).Invoke(ui, {pick})
+                       ui.Answer(merge)
+                       ui.Click(main.MegeDataToolStripMenuItem)
+                       Assert.Contains("MessageBoxForm", ui.Dialogs)
+                       Assert.StartsWith("Error : ", finished)
                    End Sub)
         Finally
             Directory.Delete(dir, True)

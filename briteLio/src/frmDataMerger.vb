@@ -2,6 +2,7 @@ Imports System.Data.OleDb
 Public Class frmDataMerger
     Dim con As New OleDbConnection(constr)
     Dim conEss As OleDbConnection = Nothing
+    Dim strErr As String = ""
     Private Sub frmDataMerger_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         btnLogin.Visible = False
         picLoading.Visible = False
@@ -36,6 +37,7 @@ Public Class frmDataMerger
         picLoading.Visible = True
 
         lblProcess.Visible = True
+        strErr = ""
         BGWbackup.RunWorkerAsync()
 
 
@@ -139,6 +141,7 @@ Public Class frmDataMerger
             getCustDataFromEss()
         Catch ex As Exception
             MsgBox("Error : " & ex.Message)
+            strErr = ex.Message
         End Try
     End Sub
     Sub getCustDataFromEss()
@@ -273,6 +276,7 @@ Public Class frmDataMerger
 
         Catch ex As Exception
             MsgBox("Error : " & ex.Message)
+            strErr = ex.Message
         End Try
 
         getChallanDataFromEss()
@@ -400,6 +404,7 @@ ChckChlnExst:
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            strErr = ex.Message
         End Try
     End Sub
     Sub getInvoiceDataFromEss()
@@ -549,6 +554,7 @@ ChckCustExst:
             getSettingFromEss()
         Catch ex As Exception
             MsgBox(ex.Message)
+            strErr = ex.Message
         End Try
 
     End Sub
@@ -593,6 +599,7 @@ ChckCustExst:
 
         Catch ex As Exception
             MsgBox("Setting Issue : ")
+            strErr = ex.Message
 
         End Try
     End Sub
@@ -611,7 +618,7 @@ ChckCustExst:
     End Sub
 
     Private Sub BGWbackup_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BGWbackup.RunWorkerCompleted
-        lblText.Text = "All Data Imported Successfully"
+        lblText.Text = IIf(strErr = "", "All Data Imported Successfully", "Error : " & strErr)
         picLoading.Visible = False
         pgProces.Visible = False
         lblProcess.Visible = False
