@@ -182,6 +182,10 @@ Public Class ReportsJobTests
                                                                                                                      End Sub)
                    PrintFromList(Of frmChallanList, rptChallans)(ui, main.ChallanListToolStripMenuItem1, Sub(r)
                                                                                                                          shown("Chl") = Viewer(r)
+                                                                                                                         ' The copy choice is off in the settings: Print goes straight to the print dialog.
+                                                                                                                         AnswerDialog(ui)
+                                                                                                                         r.btnPrint.PerformClick()
+                                                                                                                         Assert.DoesNotContain("frmCopyPrint", ui.Dialogs)
                                                                                                                          r.Close()
                                                                                                                      End Sub)
                    PrintFromList(Of frmCreditList, rptCreditNote)(ui, main.CreditNoteListToolStripMenuItem, Sub(r)

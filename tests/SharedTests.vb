@@ -74,12 +74,18 @@ Public Class SharedTests
     <Fact>
     Public Sub ChallanPrintStopsWhenTheCopyChoiceIsCancelled()
         Dim forms = briteLio.My.MyProject.Forms
-        Dim rpt As New briteLio.rptChallans
-        Answer(forms.frmCopyPrint, Sub() forms.frmCopyPrint.btnCancel.PerformClick())
-        rpt.btnPrint_Click(Nothing, Nothing)
-        Assert.Equal("Cancel", forms.frmCopyPrint.strClsValue)
-        Assert.Equal("", rpt.strPrintFrom)
-        rpt.Dispose()
+        ' The copy choice of the challan print is on in the settings.
+        briteLio.mdlConnect.strChlCpyDef = "True"
+        Try
+            Dim rpt As New briteLio.rptChallans
+            Answer(forms.frmCopyPrint, Sub() forms.frmCopyPrint.btnCancel.PerformClick())
+            rpt.btnPrint_Click(Nothing, Nothing)
+            Assert.Equal("Cancel", forms.frmCopyPrint.strClsValue)
+            Assert.Equal("", rpt.strPrintFrom)
+            rpt.Dispose()
+        Finally
+            briteLio.mdlConnect.strChlCpyDef = ""
+        End Try
     End Sub
 
 End Class

@@ -214,6 +214,7 @@ Partial Public Class frmNewMain
             strInvDef = ds.Tables("Comp_dtls").Rows(0)("InvoiceDef").ToString
             strDelAllw = ds.Tables("Comp_dtls").Rows(0)("DelAllow").ToString
             strPOCpyDef = ds.Tables("Comp_dtls").Rows(0)("POCopyDef").ToString
+            strChlCpyDef = ds.Tables("Comp_dtls").Rows(0)("ChlCopyDef").ToString
             strDirctEntry = ds.Tables("Comp_dtls").Rows(0)("DirectCust").ToString
 
             ds.Tables("Comp_dtls").Rows.Clear()

@@ -196,6 +196,7 @@ Module mdlConnect
     Public strPOCpyDef As String = ""
     Public strGRNCpyDef As String = ""
     Public strInvCpyDef As String = ""
+    Public strChlCpyDef As String = "" 'Challan Copy Print Display Default Variable
 
     Public strDirctEntry As String = "" ' Entry directly in Current Account
 

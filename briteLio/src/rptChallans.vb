@@ -34,7 +34,6 @@ Public Class rptChallans
     ''' is created.
     ''' </summary>
     Dim rpt
-    Dim strChlCpyDef As String 'Challan Copy Print Display Default Variable
     Dim strFontNm As String = "" 'Challan Footer Note Font Name
     Dim strFontSize As String = "" 'Challan Footer Note Font Size
     Dim strFontStyle As String = "" 'Challan Footer Note Font Style
