@@ -70,6 +70,8 @@ Public Class SalesJobTests
                    Seed()
                    Ui.Exec("insert into Product_Details_tb (Prod_Id,Product_Name,Product_Price,Unit_Id,Product_size1,Product_size2) values (3,'Pipe',7,1,'10','20')")
                    Ui.Exec("insert into Product_Details_tb (Prod_Id,Product_Name,Product_Price,Unit_Id,Product_size1,Product_size2) values (4,'Pipe',8,1,'10','30')")
+                   ' The layout shows the width and the first custom column of the lines.
+                   Ui.Exec("update Challan_AlignCumFormulaSetting_tb set Challan_Visible='True' where RepId=2 and Challan_TextNm in ('txtWdth','txtCol1')")
                    Dim main = ui.Login()
                    ui.Answer(Of frmChallanDetails)(Sub(f)
                                                        Assert.Equal("1", f.txtCHNo.Text)
@@ -82,6 +84,8 @@ Public Class SalesJobTests
                                                        Raise(f.cmbSize, "OnLostFocus", EventArgs.Empty)
                                                        Assert.Equal("4", f.txtProdID.Text)
                                                        Assert.Equal("8.00", f.txtRate.Text)
+                                                       f.txtWdth.Text = "2 ft"
+                                                       f.txtCol1.Text = "Blue"
                                                        AddLine(f, f.dgvChallan, "Bolt", "4")
                                                        f.btnSave.PerformClick()
                                                    End Sub)
@@ -89,6 +93,8 @@ Public Class SalesJobTests
                    Dim no = Year() & "-1"
                    Assert.Equal(41.0, CDbl(Ui.Value("select Chl_Tot_Amt from Challan_Details_tb where Chl_No=? and Customer_ID=1", no)))
                    Assert.Equal(4.0, CDbl(Ui.Value("select Qty from Challan_Oth_Details where Chl_No=? and Prod_Id=1", no)))
+                   ' A new line keeps the text of its width and custom columns.
+                   Assert.Equal("2 ft|Blue", String.Join("|", Ui.Table("select Chl_Wdth,Chl_Cust1 from Challan_Oth_Details where Chl_No=?", no).Rows(0).ItemArray))
 
                    ui.Answer(Of frmChallanList)(Sub(l)
                                                     l.txtSearch.Text = "zzz"
