@@ -132,6 +132,8 @@ Public Class SalesJobTests
                                                     l.txtSearch.Text = "guj"
                                                     Ui.Press(l.btnShow)
                                                     ui.Answer(Of frmChallanDetails)(Sub(f)
+                                                                                        ' Its load finds no challan and says so before the form shows.
+                                                                                        Assert.Equal("MessageBoxForm", ui.Dialogs(ui.Dialogs.Count - 2))
                                                                                         Customer(f, "Gujarat Traders")
                                                                                         AddLine(f, f.dgvChallan, "Nut", "2")
                                                                                         f.btnSave.PerformClick()

@@ -87,7 +87,11 @@ Public Class Ui
     ''' <summary>On the test's thread: answers each modal dialog not answered since it was shown.</summary>
     Private Sub Sweep()
         sweepPending = False
+        ' Inside a message box's loop only the box is answered: the form under it may be in its Load,
+        ' and is answered once the box's loop has ended, as the user answers the box first.
+        Dim inBox = New StackTrace().GetFrames().Any(Function(s) s.GetMethod()?.DeclaringType Is GetType(MessageBox))
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            If inBox AndAlso f.GetType().Name <> "MessageBoxForm" Then Continue For
             If f.IsDisposed OrElse Not f.Visible OrElse Not f.Modal OrElse handled.Contains(f) Then Continue For
             handled.Add(f)
             ' The same default instance is often shown again at once: once hidden, it is a new dialog.

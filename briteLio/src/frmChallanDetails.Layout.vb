@@ -328,8 +328,8 @@ Partial Public Class frmChallanDetails
                 con.Open()
                 sqlselect.Connection = con
                 sqlCmd.Connection = con
-                ' Only the first matching row is read. If no challan matches, the exception is
-                ' swallowed and the fields stay as they were.
+                ' Only the first matching row is read. If no challan matches, the Catch shows the
+                ' error and the fields stay as they were.
                 sqlselect.CommandText = "Select * from Challan_Details_tb i , Customer_Details_tb c Where i.Customer_Id=c.Customer_Id and Chl_No ='" & Replace(strChlNo, "'", "''") & "' and InvYear='" & Replace(strInvYear, "'", "''") & "'"
 
                 sqlAdp.SelectCommand = sqlselect
@@ -419,6 +419,7 @@ Partial Public Class frmChallanDetails
                 con.Close()
 
             Catch ex As Exception
+                MsgBox(ex.Message.ToString)
             End Try
 
         End If
