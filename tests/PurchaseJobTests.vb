@@ -124,6 +124,8 @@ Public Class PurchaseJobTests
                                                       Ui.Press(l.btnShow)
                                                       l.dgvInv.CurrentCell = l.dgvInv.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(1).Value = "2015/16-1").Cells(1)
                                                       ui.Answer(Of frmPurchase_Dtls)(Sub(f)
+                                                                                         ' Its load finds no order and says so before the form shows.
+                                                                                         Assert.Equal("MessageBoxForm", ui.Dialogs(ui.Dialogs.Count - 2))
                                                                                          Supplier(f, "Steel Co")
                                                                                          AddLine(f, "Nut", "2")
                                                                                          f.btnSave.PerformClick()

@@ -294,6 +294,8 @@ Public Class SalesJobTests
                                                     l.txtSearch.Text = "acme"
                                                     Ui.Press(l.btnShow)
                                                     ui.Answer(Of frmInvoiceDtls)(Sub(f)
+                                                                                     ' Its load finds no invoice and says so before the form shows.
+                                                                                     Assert.Equal("MessageBoxForm", ui.Dialogs(ui.Dialogs.Count - 2))
                                                                                      Customer(f, "Acme Stores")
                                                                                      AddLine(f, f.dgvPurOrd, "Nut", "2")
                                                                                      f.btnSave.PerformClick()

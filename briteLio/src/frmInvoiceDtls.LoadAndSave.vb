@@ -443,6 +443,7 @@ Partial Public Class frmInvoiceDtls
             txtInvTaxPer3.Text = r("Tax_Per3").ToString
         Catch ex As Exception
             sqlselect.Parameters.Clear()
+            MsgBox(ex.Message)
         End Try
     End Sub
 

@@ -281,6 +281,7 @@ Partial Public Class frmPurchase_Dtls
             txtPurTaxAmt3.Text = r("Tax_Amt3").ToString
         Catch ex As Exception
             sqlselect.Parameters.Clear()
+            MsgBox(ex.Message)
         End Try
     End Sub
 
