@@ -262,6 +262,15 @@ Public Class ReportsJobTests
                    For Each kv In expect
                        Assert.Contains(kv.Value, Wizard(ui, kv.Key))
                    Next
+                   ' A GRN made without an order, and a product with no code and no reorder level, as Merge
+                   ' Data brings one in: the GRN report shows the line with no order quantity, and the low
+                   ' stock report runs without an error.
+                   Ins("GRN_Details_tb", "GRN_No", "2026/27-2", "InvYear", "2026/27", "GRN_Date", "d:6", "PO_No", "", "Bill_No", "B-78", "Bill_Date", "d:6", "Supplier_ID", 1)
+                   Ins("GRN_Oth_Details", "GRN_No", "2026/27-2", "InvYear", "2026/27", "Prod_Id", 1, "Qty", 2, "Unit_Id", 0, "Rate", 50)
+                   Ui.Exec("update Product_Details_tb set Product_Code=NULL, WQty=NULL")
+                   Assert.Contains("B-78" & vbTab & "06-05-2026" & vbTab & vbTab & "Steel Rod" & vbTab & vbTab & "0" & vbTab & "2", Wizard(ui, main.GRNReportToolStripMenuItem))
+                   Wizard(ui, main.LowLevelStockReportToolStripMenuItem)
+                   Assert.DoesNotContain("MessageBoxForm", ui.Dialogs)
                    ' With another customer's invoice between Acme's invoice and receipt, each party's rows
                    ' stay together; the ledger's opening and closing rows are bold and their date is blank.
                    Ins("Inv_Details_tb", "Inv_No", "2026/27-2", "InvYear", "2026/27", "Inv_Date", "d:12", "Customer_ID", 2, "Balance_Amt", 200)
@@ -270,6 +279,10 @@ Public Class ReportsJobTests
                                                                                   Assert.Equal(4, heads.Count)
                                                                                   Assert.All(heads, Sub(x) Assert.True(IsDBNull(x.Cells(1).Value) AndAlso x.DefaultCellStyle.Font.Bold))
                                                                               End Sub))
+                   ' The sales report lists invoices in number order: 2 before 10.
+                   Ins("Inv_Details_tb", "Inv_Id", 10, "Inv_No", "2026/27-10", "InvYear", "2026/27", "Inv_Date", "d:11", "Customer_ID", 2, "Balance_Amt", 100)
+                   Dim sales = Wizard(ui, main.SalesReportToolStripMenuItem)
+                   Assert.InRange(sales.IndexOf("2026/27-2" & vbTab), 0, sales.IndexOf("2026/27-10" & vbTab))
                End Sub)
     End Sub
 

@@ -243,7 +243,7 @@ Partial Public Class frmReportWizard
                     dtSetGrnQty.Tables("dbtNote").Rows.Clear()
 
                     dblStock = dblOpeingQty + dblGRN - (dblSalQty + intDebitQty) + dblLoc
-                    If dblStock <= Val(dtsetInv.Tables("inv").Rows(pp).Item("WQty")) Then
+                    If dblStock <= Val(dtsetInv.Tables("inv").Rows(pp).Item("WQty").ToString) Then
                         dtTbl.Rows.Add(pp + 1, dtsetInv.Tables("inv").Rows(pp).Item("Product_Name").ToString, dtsetInv.Tables("inv").Rows(pp).Item("Product_size1").ToString, dtsetInv.Tables("inv").Rows(pp).Item("Prod_Type").ToString, dtsetInv.Tables("inv").Rows(pp).Item("Prod_Location").ToString, dblStock, dblOrder, dtsetInv.Tables("inv").Rows(pp).Item("Product_Code").ToString, dtsetInv.Tables("inv").Rows(pp).Item("WQty").ToString)
                     End If
                     pp = pp + 1
@@ -265,7 +265,7 @@ Partial Public Class frmReportWizard
                 dtTbl.Columns.Add("Grand Amount", System.Type.GetType("System.String"))
                 dtTbl.Columns.Add("Advance", System.Type.GetType("System.String"))
                 dtTbl.Columns.Add("Balance", System.Type.GetType("System.String"))
-                dtTbl.Columns.Add("Inv Id", System.Type.GetType("System.String"))
+                dtTbl.Columns.Add("Inv Id", System.Type.GetType("System.Int32"))
 
                 strCmpName = ""
 
@@ -314,7 +314,7 @@ Partial Public Class frmReportWizard
                 dtTbl.Columns.Add("SGST", System.Type.GetType("System.String"))
                 dtTbl.Columns.Add("IGST", System.Type.GetType("System.String"))
                 dtTbl.Columns.Add("Grand Amount", System.Type.GetType("System.String"))
-                dtTbl.Columns.Add("Po ID", System.Type.GetType("System.String"))
+                dtTbl.Columns.Add("Po ID", System.Type.GetType("System.Int32"))
 
                 strCmpName = ""
 
@@ -513,7 +513,7 @@ Partial Public Class frmReportWizard
                     sqlAdpPODtls.Fill(dsPODtls, "Prod_Dtls")
                     If dsPODtls.Tables("Prod_Dtls").Rows.Count >= 0 Then
                         strProd = dsPODtls.Tables("Prod_Dtls").Rows(0).Item("Product_Name")
-                        strProdCode = dsPODtls.Tables("Prod_Dtls").Rows(0).Item("Product_Code")
+                        strProdCode = dsPODtls.Tables("Prod_Dtls").Rows(0).Item("Product_Code").ToString
                         strProdSize = dsPODtls.Tables("Prod_Dtls").Rows(0).Item("Product_size1")
                     End If
                     dsPODtls.Tables("Prod_Dtls").Rows.Clear()
@@ -524,7 +524,8 @@ Partial Public Class frmReportWizard
                     sqlCmdPODtls.Parameters.AddWithValue("@PO_No", dsGRNdRpt.Tables("GRNRpt_tb").Rows(pp).Item("PO_No"))
                     sqlAdpPODtls.SelectCommand = sqlCmdPODtls
                     sqlAdpPODtls.Fill(dsPODtls, "PO_Dtls")
-                    If dsPODtls.Tables("PO_Dtls").Rows.Count >= 0 Then
+                    dblPOQty = 0.0
+                    If dsPODtls.Tables("PO_Dtls").Rows.Count > 0 Then
                         dblPOQty = Val(dsPODtls.Tables("PO_Dtls").Rows(0).Item("Qty").ToString)
                     End If
                     dsPODtls.Tables("PO_Dtls").Rows.Clear()
@@ -668,7 +669,7 @@ Partial Public Class frmReportWizard
                 dtTbl.Columns.Add("Phone No.", GetType(String))
                 dtTbl.Columns.Add("Email ", GetType(String))
                 dtTbl.Columns.Add("Orders", GetType(String))
-                dtTbl.Columns.Add("Amount", GetType(String))
+                dtTbl.Columns.Add("Amount", GetType(Double))
                 Dim strPhNo, strEmailId As String
                 strPhNo = ""
                 strEmailId = ""
@@ -690,6 +691,8 @@ Partial Public Class frmReportWizard
                 Dim dblBal As Double
                 dblBal = 0.0
                 Do While pp <= dtSalRpt.Tables("Rank").Rows.Count - 1
+                    strPhNo = ""
+                    strEmailId = ""
                     If dtSalRpt.Tables("Rank").Rows(pp).Item("custIdRank").ToString > "1" Then
                         If dtSalRpt.Tables("Rank").Rows(pp).Item("Customer_Tele1").ToString = "" Then
                         Else
@@ -724,7 +727,7 @@ Partial Public Class frmReportWizard
                             strEmailId = strEmailId & "" & dtSalRpt.Tables("Rank").Rows(pp).Item("Customer_Email2").ToString & "/"
                         End If
 
-                        dtTbl.Rows.Add(dtSalRpt.Tables("Rank").Rows(pp).Item("Customer_Name").ToString, strPhNo.Substring(0, strPhNo.LastIndexOf("/")), strEmailId.Substring(0, strEmailId.LastIndexOf("/")), dtSalRpt.Tables("Rank").Rows(pp).Item("custIdRank").ToString, dtSalRpt.Tables("Rank").Rows(pp).Item("bal").ToString)
+                        dtTbl.Rows.Add(dtSalRpt.Tables("Rank").Rows(pp).Item("Customer_Name").ToString, strPhNo.Substring(0, Math.Max(strPhNo.LastIndexOf("/"), 0)), strEmailId.Substring(0, Math.Max(strEmailId.LastIndexOf("/"), 0)), dtSalRpt.Tables("Rank").Rows(pp).Item("custIdRank").ToString, Val(dtSalRpt.Tables("Rank").Rows(pp).Item("bal").ToString))
                     End If
                     pp = pp + 1
                 Loop
