@@ -154,8 +154,15 @@ Public Class SettingsJobTests
                                                      f.fld.SelectedPath = dir
                                                      Apply(f.btnBackupNow)
                                                      f.lblPath.Text = dir
-                                                     f.cmbDays.Text = "Monday"
+                                                     f.cmbDays.Text = "All"
+                                                     ' An hour typed that is not one of the list's is refused.
+                                                     f.txtTime.Text = "2pm"
+                                                     Apply(f.btnBackupSave)
+                                                     Assert.Equal("Please Select Valid Backup Time", ui.Messages.Last())
                                                      f.txtTime.Text = "5"
+                                                     Apply(f.btnBackupSave)
+                                                     ' Saved again, the schedule is changed, not added to.
+                                                     f.cmbDays.Text = "Monday"
                                                      Apply(f.btnBackupSave)
                                                      f.Close()
                                                  End Sub)
@@ -164,6 +171,7 @@ Public Class SettingsJobTests
                        Assert.StartsWith("ZennotroBackUP", Path.GetFileName(copy))
                        Assert.Equal(New FileInfo(Path.Combine(Ui.Folder, "plugins", "jar", "bin", "com", "techEInvent_db.mdb")).Length, New FileInfo(copy).Length)
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from AutoBackUp_db where BackUp_Day='Monday' and BackUp_Time='5' and BackUp_Path=?", dir)))
+                       Assert.Equal(1, CInt(Ui.Value("select count(*) from AutoBackUp_db")))
                        ' Only the copy that was made is logged.
                        Assert.Equal(1, CInt(Ui.Value("select count(*) from UserLog_BackUp_dtls")))
                    End Sub)

@@ -536,8 +536,8 @@ Partial Public Class frmNewMain
 
         If strBackDay = TodaysDay Then
             ' Several ticks can fall within the matching hour. Setting iCountTotBack before the
-            ' copy means only the first of them takes a backup.
-            If strBackTime = CDate(Now).Hour Then
+            ' copy means only the first of them takes a backup. Hour 24 is midnight.
+            If strBackTime Mod 24 = CDate(Now).Hour Then
                 iCountTotBack = 1
 
                 getAutoBackUp()
@@ -545,7 +545,7 @@ Partial Public Class frmNewMain
 
         ElseIf strBackDay = "All" Then
             ' A BackUp_Day of "All" backs up every day at the stored hour.
-            If strBackTime = CDate(Now).Hour Then
+            If strBackTime Mod 24 = CDate(Now).Hour Then
                 iCountTotBack = 1
 
                 getAutoBackUp()

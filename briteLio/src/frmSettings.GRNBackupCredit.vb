@@ -277,9 +277,26 @@ Partial Public Class frmSettings
             If iCount = 0 Then
                 frmMessgage.lblMessage.Text = "Please Select Valid Backup Day"
                 frmMessgage.ShowDialog(Me)
-                tbSetting.SelectedTab = tbSetting.TabPages(5)
+                tbSetting.SelectedTab = tbSetting.TabPages(7)
                 strErr = "err"
                 cmbDays.Select()
+                Exit Sub
+            End If
+        End If
+        ' The hour is checked the same way: the timers read it as a whole number.
+        iCount = 0
+        If Validation.isBlank(txtTime.Text) = False Then
+            For iloop As Integer = 0 To txtTime.Items.Count - 1
+                If txtTime.Text = txtTime.Items(iloop).ToString Then
+                    iCount = iCount + 1
+                End If
+            Next
+            If iCount = 0 Then
+                frmMessgage.lblMessage.Text = "Please Select Valid Backup Time"
+                frmMessgage.ShowDialog(Me)
+                tbSetting.SelectedTab = tbSetting.TabPages(7)
+                strErr = "err"
+                txtTime.Select()
                 Exit Sub
             End If
         End If
@@ -354,8 +371,8 @@ Partial Public Class frmSettings
                     strBackPT = "D:\"
                 Else
                     ' CInt throws on text that is not a number, and the catch reports it by
-                    ' message box. Only the first AutoBackUp_db row returned is used, even though
-                    ' each save inserts another row.
+                    ' message box. The schedule is the one AutoBackUp_db row that BackupSave
+                    ' leaves.
                     strTime = CInt(sqlautoBK.Item("BackUp_Time"))
                     strday = sqlautoBK.Item("BackUp_Day")
                     strBackPT = sqlautoBK.Item("BackUp_Path") & "\"
@@ -403,15 +420,16 @@ Partial Public Class frmSettings
             Exit Sub
         End If
         ' BackUp_Time holds a whole hour, compared with the current hour. For example, 14 fires on
-        ' any tick from 14:00 to 14:59 when the day is today or "All".
+        ' any tick from 14:00 to 14:59 when the day is today or "All"; 24, the list's last hour,
+        ' is midnight.
         If strday = TodaysDay Then
-            If strTime = Date.Now.Hour Then
+            If strTime Mod 24 = Date.Now.Hour Then
                 iCountTotBack = 1
                 getAutoBackUp()
             End If
         Else
             If strday = "All" Then
-                If strTime = Date.Now.Hour Then
+                If strTime Mod 24 = Date.Now.Hour Then
                     iCountTotBack = 1
                     getAutoBackUp()
                 End If
