@@ -85,6 +85,9 @@ Public Class SettingsJobTests
                                                  f.chkSv.Checked = Not f.chkSv.Checked : Apply(f.btnGenSave)
                                                  f.rdnYes.Checked = True : f.txtMinute.SelectedIndex = 2 : Apply(f.btnAutoLogOffSave)
                                                  f.txtMinute.SelectedIndex = 4 : Apply(f.btnAutoLogOffSave)
+                                                 Assert.Equal(5, CInt(Ui.Value("select IdealTimeMin from IdealTime_tb where UserID=1")))
+                                                 ' A minute typed into the box is the one saved.
+                                                 f.txtMinute.Text = "7" : Apply(f.btnAutoLogOffSave)
                                                  f.chkGrn.Checked = Not f.chkGrn.Checked : Apply(f.btnBillingSave)
                                                  f.cmbUserNM.Text = "clerk"
                                                  For i = 0 To f.CheckedListBox1.Items.Count - 1
@@ -99,7 +102,7 @@ Public Class SettingsJobTests
                    ui.Click(main.SettingToolStripMenuItem1)
                    Assert.Equal((Not sv).ToString, Ui.Value("select SaveAllow from Comapany_General_Setting_tb where CompId=1"))
                    Assert.Equal("Acme Works", Ui.Value("select Company_Name from Company_Details_tb where CompId=1"))
-                   Assert.Equal("Yes", Ui.Value("select Status from IdealTime_tb where UserID=1 and IdealTimeMin=5"))
+                   Assert.Equal("Yes", Ui.Value("select Status from IdealTime_tb where UserID=1 and IdealTimeMin=7"))
                    Assert.Equal(1, CInt(Ui.Value("select count(*) from IdealTime_tb where UserID=1")))
                    Assert.Equal("Invoice", Ui.Value("select Form_Name from User_Control where User_Name='2' and Desc_Control='Form'"))
                    Assert.Equal((Not grn).ToString, mdlConnect.strGRNRequired)
@@ -108,7 +111,7 @@ Public Class SettingsJobTests
                                                  Assert.Equal("Acme Works", f.txtCmpName.Text)
                                                  Assert.Equal(Not sv, f.chkSv.Checked)
                                                  Assert.True(f.rdnYes.Checked)
-                                                 Assert.Equal("5", f.txtMinute.Text)
+                                                 Assert.Equal("7", f.txtMinute.Text)
                                                  Assert.Equal(Not grn, f.chkGrn.Checked)
                                                  f.cmbUserNM.Text = "clerk"
                                                  Assert.Equal({"Invoice"}, f.CheckedListBox1.CheckedItems.Cast(Of Object).Select(Function(o) o.ToString))

@@ -399,6 +399,8 @@ Partial Public Class frmSettings
         ' This local ts hides the form-level ts, so the form's transaction field is not touched
         ' here.
         Dim ts As OleDbTransaction = Nothing
+        ' A minute typed into the box counts only once it is the box's selected item.
+        txtMinute.SelectedIndex = txtMinute.Items.IndexOf(Trim(txtMinute.Text))
         Try
             If con.State <> ConnectionState.Closed Then
                 con.Close()
