@@ -201,9 +201,10 @@ Public Class SettingsJobTests
                    Assert.Equal(1, CInt(Ui.Value("select PO_StartId from PO_No_Setting where PO_Setting_Year=?", mdlConnect.strInvYear)))
 
                    ' The database folder cannot be reached: each save fails without a crash and says so, and
-                   ' Save shows no success.
+                   ' Save shows no success. The form's 5-second backup check, which would find it gone too, is held.
                    Dim before = ui.Dialogs.Count
                    ui.Answer(Of frmSettings)(Sub(f)
+                                                 f.timAutoBk.Stop()
                                                  Dim con = GetType(frmSettings).GetField("con", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
                                                  Dim cs As String = con.ConnectionString
                                                  con.Close() : con.ConnectionString = cs.Replace("techEInvent_db.mdb", "gone\techEInvent_db.mdb")
