@@ -35,6 +35,9 @@ Public Class Ui
     ''' <summary>Runs a test on its own STA thread with a fresh database; its failure is the test's.</summary>
     Public Shared Sub Run(body As Action(Of Ui))
         Dim err As Exception = Nothing
+        ' Mono's file dialogs reopen in the folder last shown, often the Desktop, and stop on a message
+        ' box when it is missing, as in a home with no Desktop folder: it is made, as a desktop has it.
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
         Dim ui As New Ui
         Dim t As New Thread(Sub()
                                 Try
